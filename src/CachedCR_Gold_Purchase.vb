@@ -1,0 +1,50 @@
+''' <summary>
+''' Cached source for CR_Gold_Purchase. All three properties return constants; their setters discard
+''' the value.
+''' </summary>
+<Global.System.Drawing.ToolboxBitmap(GetType(Global.CrystalDecisions.[Shared].ExportOptions), "report.bmp")> _
+Public Class CachedCR_Gold_Purchase
+    Inherits System.ComponentModel.Component
+    Implements Global.CrystalDecisions.ReportSource.ICachedReport
+
+    Public Overridable Function CreateReport() As Global.CrystalDecisions.CrystalReports.Engine.ReportDocument Implements Global.CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim _rpt As CR_Gold_Purchase = New CR_Gold_Purchase
+        ' Copying Site lets the new report use this component's container and services.
+        _rpt.Site = Me.Site
+        Return _rpt
+    End Function
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As Global.CrystalDecisions.[Shared].RequestContext) As String Implements Global.CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        ' Nothing supplies no custom cache key.
+        Dim key As String = Nothing
+
+        Return key
+    End Function
+
+
+    Public Overridable Property IsCacheable() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            ' Always True; setting False does not stop caching.
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            ' Logon info is never shared.
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements Global.CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return Global.CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal value As TimeSpan)
+        End Set
+    End Property
+End Class

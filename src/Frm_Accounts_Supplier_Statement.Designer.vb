@@ -1,0 +1,516 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_Accounts_Supplier_Statement
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Accounts_Supplier_Statement))
+        Me.DG = New System.Windows.Forms.DataGridView()
+        Me.B_Print = New System.Windows.Forms.Button()
+        Me.B_CLOSE = New System.Windows.Forms.Button()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.DTP_From = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.DTP_TO = New System.Windows.Forms.DateTimePicker()
+        Me.B_Search = New System.Windows.Forms.Button()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.T_S_ID = New System.Windows.Forms.TextBox()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.T_NAME = New System.Windows.Forms.TextBox()
+        Me.T_Account_Gold = New System.Windows.Forms.TextBox()
+        Me.L_Gold = New System.Windows.Forms.Label()
+        Me.T_Account = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.T_Total_Balance_g = New System.Windows.Forms.TextBox()
+        Me.L_balance = New System.Windows.Forms.Label()
+        Me.T_Total_Credit_g = New System.Windows.Forms.TextBox()
+        Me.L_Credit = New System.Windows.Forms.Label()
+        Me.T_Total_Debit_g = New System.Windows.Forms.TextBox()
+        Me.L_Debit = New System.Windows.Forms.Label()
+        Me.T_Total_Balance = New System.Windows.Forms.TextBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.T_Total_Credit = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.T_Total_Debit = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
+        CType(Me.DG, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'DG
+        '
+        Me.DG.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG.BackgroundColor = System.Drawing.Color.White
+        Me.DG.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.White
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DG.DefaultCellStyle = DataGridViewCellStyle1
+        Me.DG.Location = New System.Drawing.Point(6, 104)
+        Me.DG.Name = "DG"
+        Me.DG.RowHeadersVisible = False
+        Me.DG.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DG.Size = New System.Drawing.Size(1089, 371)
+        Me.DG.TabIndex = 619
+        '
+        'B_Print
+        '
+        Me.B_Print.BackgroundImage = CType(resources.GetObject("B_Print.BackgroundImage"), System.Drawing.Image)
+        Me.B_Print.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.B_Print.FlatAppearance.BorderColor = System.Drawing.Color.Black
+        Me.B_Print.FlatAppearance.BorderSize = 0
+        Me.B_Print.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.B_Print.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.B_Print.ForeColor = System.Drawing.Color.White
+        Me.B_Print.Location = New System.Drawing.Point(670, 540)
+        Me.B_Print.Margin = New System.Windows.Forms.Padding(4)
+        Me.B_Print.Name = "B_Print"
+        Me.B_Print.Size = New System.Drawing.Size(120, 43)
+        Me.B_Print.TabIndex = 618
+        Me.B_Print.Text = "Print"
+        Me.B_Print.UseVisualStyleBackColor = True
+        '
+        'B_CLOSE
+        '
+        Me.B_CLOSE.FlatAppearance.BorderColor = System.Drawing.Color.WhiteSmoke
+        Me.B_CLOSE.FlatAppearance.BorderSize = 4
+        Me.B_CLOSE.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.B_CLOSE.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.B_CLOSE.ForeColor = System.Drawing.Color.White
+        Me.B_CLOSE.Location = New System.Drawing.Point(1525, 764)
+        Me.B_CLOSE.Margin = New System.Windows.Forms.Padding(4)
+        Me.B_CLOSE.Name = "B_CLOSE"
+        Me.B_CLOSE.Size = New System.Drawing.Size(231, 82)
+        Me.B_CLOSE.TabIndex = 611
+        Me.B_CLOSE.Text = "Close"
+        Me.B_CLOSE.UseVisualStyleBackColor = True
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label15.ForeColor = System.Drawing.Color.Black
+        Me.Label15.Location = New System.Drawing.Point(248, 15)
+        Me.Label15.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(47, 16)
+        Me.Label15.TabIndex = 608
+        Me.Label15.Text = "FROM"
+        Me.Label15.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'DTP_From
+        '
+        Me.DTP_From.CalendarForeColor = System.Drawing.Color.Navy
+        Me.DTP_From.CalendarTitleForeColor = System.Drawing.Color.Navy
+        Me.DTP_From.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DTP_From.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DTP_From.Location = New System.Drawing.Point(304, 12)
+        Me.DTP_From.Margin = New System.Windows.Forms.Padding(5)
+        Me.DTP_From.Name = "DTP_From"
+        Me.DTP_From.Size = New System.Drawing.Size(106, 22)
+        Me.DTP_From.TabIndex = 607
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.Black
+        Me.Label2.Location = New System.Drawing.Point(251, 47)
+        Me.Label2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(27, 16)
+        Me.Label2.TabIndex = 610
+        Me.Label2.Text = "TO"
+        '
+        'DTP_TO
+        '
+        Me.DTP_TO.CalendarForeColor = System.Drawing.Color.Navy
+        Me.DTP_TO.CalendarTitleForeColor = System.Drawing.Color.Navy
+        Me.DTP_TO.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DTP_TO.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DTP_TO.Location = New System.Drawing.Point(304, 44)
+        Me.DTP_TO.Margin = New System.Windows.Forms.Padding(5)
+        Me.DTP_TO.Name = "DTP_TO"
+        Me.DTP_TO.Size = New System.Drawing.Size(106, 22)
+        Me.DTP_TO.TabIndex = 609
+        '
+        'B_Search
+        '
+        Me.B_Search.BackgroundImage = CType(resources.GetObject("B_Search.BackgroundImage"), System.Drawing.Image)
+        Me.B_Search.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.B_Search.FlatAppearance.BorderColor = System.Drawing.Color.Black
+        Me.B_Search.FlatAppearance.BorderSize = 0
+        Me.B_Search.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.B_Search.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.B_Search.ForeColor = System.Drawing.Color.White
+        Me.B_Search.Location = New System.Drawing.Point(440, 19)
+        Me.B_Search.Margin = New System.Windows.Forms.Padding(4)
+        Me.B_Search.Name = "B_Search"
+        Me.B_Search.Size = New System.Drawing.Size(120, 43)
+        Me.B_Search.TabIndex = 606
+        Me.B_Search.Text = "Search"
+        Me.B_Search.UseVisualStyleBackColor = True
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.ForeColor = System.Drawing.Color.Black
+        Me.Label10.Location = New System.Drawing.Point(588, 15)
+        Me.Label10.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(72, 16)
+        Me.Label10.TabIndex = 605
+        Me.Label10.Text = "Account ID"
+        '
+        'T_S_ID
+        '
+        Me.T_S_ID.BackColor = System.Drawing.Color.White
+        Me.T_S_ID.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.T_S_ID.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_S_ID.ForeColor = System.Drawing.Color.Black
+        Me.T_S_ID.Location = New System.Drawing.Point(670, 12)
+        Me.T_S_ID.Margin = New System.Windows.Forms.Padding(4)
+        Me.T_S_ID.Name = "T_S_ID"
+        Me.T_S_ID.Size = New System.Drawing.Size(151, 22)
+        Me.T_S_ID.TabIndex = 604
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label7.ForeColor = System.Drawing.Color.Black
+        Me.Label7.Location = New System.Drawing.Point(594, 53)
+        Me.Label7.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(51, 16)
+        Me.Label7.TabIndex = 603
+        Me.Label7.Text = "Name :"
+        '
+        'T_NAME
+        '
+        Me.T_NAME.BackColor = System.Drawing.Color.White
+        Me.T_NAME.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.T_NAME.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_NAME.ForeColor = System.Drawing.Color.Black
+        Me.T_NAME.Location = New System.Drawing.Point(670, 51)
+        Me.T_NAME.Margin = New System.Windows.Forms.Padding(5)
+        Me.T_NAME.Name = "T_NAME"
+        Me.T_NAME.Size = New System.Drawing.Size(271, 22)
+        Me.T_NAME.TabIndex = 602
+        '
+        'T_Account_Gold
+        '
+        Me.T_Account_Gold.BackColor = System.Drawing.Color.White
+        Me.T_Account_Gold.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_Account_Gold.ForeColor = System.Drawing.Color.Black
+        Me.T_Account_Gold.Location = New System.Drawing.Point(9, 75)
+        Me.T_Account_Gold.Margin = New System.Windows.Forms.Padding(4)
+        Me.T_Account_Gold.Name = "T_Account_Gold"
+        Me.T_Account_Gold.Size = New System.Drawing.Size(169, 22)
+        Me.T_Account_Gold.TabIndex = 624
+        Me.T_Account_Gold.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'L_Gold
+        '
+        Me.L_Gold.AutoSize = True
+        Me.L_Gold.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.L_Gold.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L_Gold.ForeColor = System.Drawing.Color.Black
+        Me.L_Gold.Location = New System.Drawing.Point(9, 53)
+        Me.L_Gold.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.L_Gold.Name = "L_Gold"
+        Me.L_Gold.Size = New System.Drawing.Size(173, 18)
+        Me.L_Gold.TabIndex = 623
+        Me.L_Gold.Text = "ACCOUNT BALANCE Gold"
+        '
+        'T_Account
+        '
+        Me.T_Account.BackColor = System.Drawing.Color.White
+        Me.T_Account.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_Account.ForeColor = System.Drawing.Color.Black
+        Me.T_Account.Location = New System.Drawing.Point(6, 27)
+        Me.T_Account.Margin = New System.Windows.Forms.Padding(4)
+        Me.T_Account.Name = "T_Account"
+        Me.T_Account.Size = New System.Drawing.Size(169, 22)
+        Me.T_Account.TabIndex = 622
+        Me.T_Account.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Location = New System.Drawing.Point(6, 5)
+        Me.Label1.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(173, 18)
+        Me.Label1.TabIndex = 621
+        Me.Label1.Text = "ACCOUNT BALANCE USD"
+        '
+        'T_Total_Balance_g
+        '
+        Me.T_Total_Balance_g.BackColor = System.Drawing.Color.White
+        Me.T_Total_Balance_g.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_Total_Balance_g.ForeColor = System.Drawing.Color.Black
+        Me.T_Total_Balance_g.Location = New System.Drawing.Point(372, 605)
+        Me.T_Total_Balance_g.Margin = New System.Windows.Forms.Padding(4)
+        Me.T_Total_Balance_g.Name = "T_Total_Balance_g"
+        Me.T_Total_Balance_g.Size = New System.Drawing.Size(186, 22)
+        Me.T_Total_Balance_g.TabIndex = 636
+        Me.T_Total_Balance_g.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'L_balance
+        '
+        Me.L_balance.AutoSize = True
+        Me.L_balance.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.L_balance.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L_balance.ForeColor = System.Drawing.Color.Black
+        Me.L_balance.Location = New System.Drawing.Point(372, 574)
+        Me.L_balance.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.L_balance.Name = "L_balance"
+        Me.L_balance.Size = New System.Drawing.Size(138, 18)
+        Me.L_balance.TabIndex = 635
+        Me.L_balance.Text = "TOTAL BALANCE (g)"
+        '
+        'T_Total_Credit_g
+        '
+        Me.T_Total_Credit_g.BackColor = System.Drawing.Color.White
+        Me.T_Total_Credit_g.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_Total_Credit_g.ForeColor = System.Drawing.Color.Black
+        Me.T_Total_Credit_g.Location = New System.Drawing.Point(186, 605)
+        Me.T_Total_Credit_g.Margin = New System.Windows.Forms.Padding(4)
+        Me.T_Total_Credit_g.Name = "T_Total_Credit_g"
+        Me.T_Total_Credit_g.Size = New System.Drawing.Size(159, 22)
+        Me.T_Total_Credit_g.TabIndex = 634
+        Me.T_Total_Credit_g.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'L_Credit
+        '
+        Me.L_Credit.AutoSize = True
+        Me.L_Credit.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.L_Credit.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L_Credit.ForeColor = System.Drawing.Color.Black
+        Me.L_Credit.Location = New System.Drawing.Point(186, 574)
+        Me.L_Credit.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.L_Credit.Name = "L_Credit"
+        Me.L_Credit.Size = New System.Drawing.Size(126, 18)
+        Me.L_Credit.TabIndex = 633
+        Me.L_Credit.Text = "TOTAL CREDIT (g)"
+        '
+        'T_Total_Debit_g
+        '
+        Me.T_Total_Debit_g.BackColor = System.Drawing.Color.White
+        Me.T_Total_Debit_g.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_Total_Debit_g.ForeColor = System.Drawing.Color.Black
+        Me.T_Total_Debit_g.Location = New System.Drawing.Point(13, 605)
+        Me.T_Total_Debit_g.Margin = New System.Windows.Forms.Padding(4)
+        Me.T_Total_Debit_g.Name = "T_Total_Debit_g"
+        Me.T_Total_Debit_g.Size = New System.Drawing.Size(154, 22)
+        Me.T_Total_Debit_g.TabIndex = 632
+        Me.T_Total_Debit_g.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'L_Debit
+        '
+        Me.L_Debit.AutoSize = True
+        Me.L_Debit.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.L_Debit.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L_Debit.ForeColor = System.Drawing.Color.Black
+        Me.L_Debit.Location = New System.Drawing.Point(13, 574)
+        Me.L_Debit.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.L_Debit.Name = "L_Debit"
+        Me.L_Debit.Size = New System.Drawing.Size(116, 18)
+        Me.L_Debit.TabIndex = 631
+        Me.L_Debit.Text = "TOTAL DEBIT (g)"
+        '
+        'T_Total_Balance
+        '
+        Me.T_Total_Balance.BackColor = System.Drawing.Color.White
+        Me.T_Total_Balance.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_Total_Balance.ForeColor = System.Drawing.Color.Black
+        Me.T_Total_Balance.Location = New System.Drawing.Point(372, 529)
+        Me.T_Total_Balance.Margin = New System.Windows.Forms.Padding(4)
+        Me.T_Total_Balance.Name = "T_Total_Balance"
+        Me.T_Total_Balance.Size = New System.Drawing.Size(186, 22)
+        Me.T_Total_Balance.TabIndex = 630
+        Me.T_Total_Balance.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.ForeColor = System.Drawing.Color.Black
+        Me.Label5.Location = New System.Drawing.Point(372, 498)
+        Me.Label5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(129, 18)
+        Me.Label5.TabIndex = 629
+        Me.Label5.Text = "TOTAL BALANCE $"
+        '
+        'T_Total_Credit
+        '
+        Me.T_Total_Credit.BackColor = System.Drawing.Color.White
+        Me.T_Total_Credit.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_Total_Credit.ForeColor = System.Drawing.Color.Black
+        Me.T_Total_Credit.Location = New System.Drawing.Point(186, 529)
+        Me.T_Total_Credit.Margin = New System.Windows.Forms.Padding(4)
+        Me.T_Total_Credit.Name = "T_Total_Credit"
+        Me.T_Total_Credit.Size = New System.Drawing.Size(159, 22)
+        Me.T_Total_Credit.TabIndex = 628
+        Me.T_Total_Credit.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.ForeColor = System.Drawing.Color.Black
+        Me.Label4.Location = New System.Drawing.Point(186, 498)
+        Me.Label4.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(117, 18)
+        Me.Label4.TabIndex = 627
+        Me.Label4.Text = "TOTAL CREDIT $"
+        '
+        'T_Total_Debit
+        '
+        Me.T_Total_Debit.BackColor = System.Drawing.Color.White
+        Me.T_Total_Debit.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.T_Total_Debit.ForeColor = System.Drawing.Color.Black
+        Me.T_Total_Debit.Location = New System.Drawing.Point(13, 529)
+        Me.T_Total_Debit.Margin = New System.Windows.Forms.Padding(4)
+        Me.T_Total_Debit.Name = "T_Total_Debit"
+        Me.T_Total_Debit.Size = New System.Drawing.Size(154, 22)
+        Me.T_Total_Debit.TabIndex = 626
+        Me.T_Total_Debit.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Black
+        Me.Label3.Location = New System.Drawing.Point(13, 498)
+        Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(107, 18)
+        Me.Label3.TabIndex = 625
+        Me.Label3.Text = "TOTAL DEBIT $"
+        '
+        'Button1
+        '
+        Me.Button1.BackgroundImage = CType(resources.GetObject("Button1.BackgroundImage"), System.Drawing.Image)
+        Me.Button1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Button1.FlatAppearance.BorderColor = System.Drawing.Color.White
+        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button1.ForeColor = System.Drawing.Color.Black
+        Me.Button1.Location = New System.Drawing.Point(909, 529)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(169, 68)
+        Me.Button1.TabIndex = 1887
+        Me.Button1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.Button1.UseCompatibleTextRendering = True
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'Frm_Accounts_Supplier_Statement
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(1107, 683)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.T_Total_Balance_g)
+        Me.Controls.Add(Me.L_balance)
+        Me.Controls.Add(Me.T_Total_Credit_g)
+        Me.Controls.Add(Me.L_Credit)
+        Me.Controls.Add(Me.T_Total_Debit_g)
+        Me.Controls.Add(Me.L_Debit)
+        Me.Controls.Add(Me.T_Total_Balance)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.T_Total_Credit)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.T_Total_Debit)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.T_Account_Gold)
+        Me.Controls.Add(Me.L_Gold)
+        Me.Controls.Add(Me.T_Account)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.DG)
+        Me.Controls.Add(Me.B_Print)
+        Me.Controls.Add(Me.B_CLOSE)
+        Me.Controls.Add(Me.Label15)
+        Me.Controls.Add(Me.DTP_From)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.DTP_TO)
+        Me.Controls.Add(Me.B_Search)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.T_S_ID)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.T_NAME)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "Frm_Accounts_Supplier_Statement"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Accounts  Statement"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.DG, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents DG As DataGridView
+    Friend WithEvents B_Print As Button
+    Friend WithEvents B_CLOSE As Button
+    Friend WithEvents Label15 As Label
+    Friend WithEvents DTP_From As DateTimePicker
+    Friend WithEvents Label2 As Label
+    Friend WithEvents DTP_TO As DateTimePicker
+    Friend WithEvents B_Search As Button
+    Friend WithEvents Label10 As Label
+    Friend WithEvents T_S_ID As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents T_NAME As TextBox
+    Friend WithEvents T_Account_Gold As TextBox
+    Friend WithEvents L_Gold As Label
+    Friend WithEvents T_Account As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents T_Total_Balance_g As TextBox
+    Friend WithEvents L_balance As Label
+    Friend WithEvents T_Total_Credit_g As TextBox
+    Friend WithEvents L_Credit As Label
+    Friend WithEvents T_Total_Debit_g As TextBox
+    Friend WithEvents L_Debit As Label
+    Friend WithEvents T_Total_Balance As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents T_Total_Credit As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents T_Total_Debit As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Button1 As Button
+End Class

@@ -1,0 +1,57 @@
+Partial Class Frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents MI_File_Menu As ToolStripMenuItem
+    Friend WithEvents MI_Change_Password As ToolStripMenuItem
+    Friend WithEvents LogOutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MiscToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CalculatorToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NotePadToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DG_Temp As DataGridView
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents MI_Setup As ToolStripMenuItem
+    Friend WithEvents MI_New_User As ToolStripMenuItem
+    Friend WithEvents MI_User_Maintenance As ToolStripMenuItem
+    Friend WithEvents MI_Accounts As ToolStripMenuItem
+    Friend WithEvents MI_Reports As ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As ToolStrip
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents T_Clock_Temp As TextBox
+    Friend WithEvents T_CLOCK As TextBox
+    Friend WithEvents MI_Maintenance As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents TB_Exit As ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents TB_New_Client As ToolStripButton
+    Friend WithEvents ToolStripSeparator16 As ToolStripSeparator
+    Friend WithEvents OtherContactsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TB_Maintenance_Order As ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents TB_Special_Order As ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As ToolStripSeparator
+    Friend WithEvents TB_Buy As ToolStripButton
+    Friend WithEvents MI_Bulk_SMS As ToolStripMenuItem
+    Friend WithEvents SendSMSToAllClientsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SendSingleSMSToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents SMSReportAndStatisticsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MI_Daily_Management As ToolStripMenuItem
+    Friend WithEvents MI_Start_Day As ToolStripMenuItem
+    Friend WithEvents MI_Start_Shift As ToolStripMenuItem
+    Friend WithEvents MI_Operations As ToolStripMenuItem
+    Friend WithEvents MI_Expenses As ToolStripMenuItem
+    Friend WithEvents NewExpensesEntryToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MI_Delete_Expense As ToolStripMenuItem
+    Friend WithEvents ClientsToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents NewReceiptVoucherToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RePrintReceiptVoucherToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SuppliersToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents NewPaymentVoucherToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RePrintPaymentVoucherToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents MI_Stock As ToolStripMenuItem
+    Friend WithEvents NewStockToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,52 @@
+Partial Class Frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StockMaintenanceToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MI_Adjustment As ToolStripMenuItem
+    Friend WithEvents AdjustmentNewToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DailyRatesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ClientsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewClientToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UpdateClientInformationToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SuppliersToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewSupplierToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UpdateSupplierInformationToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents FundsManagementToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TB_Sales As ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents TransferStockToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GoldItemToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DiamondToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As ToolStripSeparator
+    Friend WithEvents StockColorToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StockItemSizeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StockItemStoneTypeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StockItemDiamondQualityToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents GoldItemCategoryToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents L_Pending_SMS As Label
+    Friend WithEvents L_Open_Orders As Label
+    Friend WithEvents TIMER_Orders_Counter As Timer
+    Friend WithEvents GoldItemToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents DiamondOtherToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SendSMSToOtherContactsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExpenseTypeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As ToolStripSeparator
+    Friend WithEvents BankAccountsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StockReportToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents T_Ticker As TextBox
+    Friend WithEvents MI_Reports_Clients As ToolStripMenuItem
+    Friend WithEvents MI_Reports_Suppliers As ToolStripMenuItem
+    Friend WithEvents ListOfSuppliersToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SupplierStatementToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ListOfClientsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ClientStatementToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MI_Reports_Bank_History As ToolStripMenuItem
+    Friend WithEvents MI_Reports_Adjustments As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator17 As ToolStripSeparator
+End Class

@@ -1,0 +1,51 @@
+Partial Class Frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MI_Reports_Funds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MI_Reports_Purchases As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StockReportToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StockTransferLogToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExpensesReportToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeletedExpensesToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BanksToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CardTypesToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewPaymentVoucherToolStripMenuItem1 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents RePrintPaymentVoucherToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TB_Payment As Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ClientReceiptVoucherToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClientPaymentVoucherToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents SupplierPaymentVoucherToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddItemsToStockToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoldItemToolStripMenuItem2 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DiamondOtherToolStripMenuItem1 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SupplierINToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExpensePaymentNewPVToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents RePrintPVToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBox1 As Windows.Forms.PictureBox
+    Friend WithEvents ExpensePaymentPVToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteSupplierINToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents P_Cost_Price As Windows.Forms.Panel
+    Friend WithEvents T_Access_Card As Windows.Forms.TextBox
+    Friend WithEvents Label1 As Windows.Forms.Label
+    Friend WithEvents T_S_REF_NUMBER As Windows.Forms.TextBox
+    Friend WithEvents Label23 As Windows.Forms.Label
+    Friend WithEvents T_Cost_Price_Gram As Windows.Forms.TextBox
+    Friend WithEvents Label2 As Windows.Forms.Label
+    Friend WithEvents B_CLR As Windows.Forms.Button
+    Friend WithEvents TypeOfServiceToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents MI_Reports_Management_Report As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalesReportToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpecialMaintenanceOrdersToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoldPurchaseReportToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrdersReturnToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintersSetupToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents P_Check_Yes As Windows.Forms.Panel
+    Friend WithEvents P_Check_No As Windows.Forms.Panel
+    Friend WithEvents B_Check_Product_Price As Windows.Forms.Button
+End Class

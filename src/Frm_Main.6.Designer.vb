@@ -1,0 +1,51 @@
+Partial Class Frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OrderToPayToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents CancelRVPVToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MI_Reports_Trans_Details As ToolStripMenuItem
+    Friend WithEvents ReceivablesPayablesReportToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents RevokeSpecialMaintenanceOrderToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PrintInvoiceDetailsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RevokeClientInvoiceToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator34 As ToolStripSeparator
+    Friend WithEvents DiamondStockReportMovementToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DailySalesReportToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator35 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator36 As ToolStripSeparator
+    Friend WithEvents PeriodicStockEntryToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Panel_Stock As Panel
+    Friend WithEvents Button6 As Button
+    Friend WithEvents Button5 As Button
+    Friend WithEvents Button4 As Button
+    Friend WithEvents Button7 As Button
+    Friend WithEvents Button8 As Button
+    Friend WithEvents Button9 As Button
+    Friend WithEvents B_Switch_User_Off As Button
+    Friend WithEvents Button10 As Button
+    Friend WithEvents ToolStripSeparator37 As ToolStripSeparator
+    Friend WithEvents AttendanceReportToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Panel_Maintenance As Panel
+    Friend WithEvents Button16 As Button
+    Friend WithEvents Button12 As Button
+    Friend WithEvents Button11 As Button
+    Friend WithEvents Button13 As Button
+    Friend WithEvents Button14 As Button
+    Friend WithEvents PaymentRemindersToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As ToolStripSeparator
+    Friend WithEvents MI_Reset_Account_Balance As ToolStripMenuItem
+    Friend WithEvents ClientDetailsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents MyChartsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EmailManagementToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ClientStatementToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator39 As ToolStripSeparator
+    Friend WithEvents GoldByPieceToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MI_Manager_Reports As ToolStripMenuItem
+    Friend WithEvents ExchangeRatesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SetupFundsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator40 As ToolStripSeparator
+    Friend WithEvents GoldPurchaseReportToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents MI_Accountant As ToolStripMenuItem
+    Friend WithEvents ClientsReportsToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,57 @@
+Partial Class Frm_Operations_Stock_Maintenance
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents P_Details As System.Windows.Forms.Panel
+    Friend WithEvents T_Set_Number As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents CB_Number_Of_Stones As System.Windows.Forms.ComboBox
+    Friend WithEvents CB_Quality_Diamond As System.Windows.Forms.ComboBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents T_Ref_Number As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents T_Weight_Diamonds As System.Windows.Forms.TextBox
+    Friend WithEvents T_Weight_Gold As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents CB_Type_Stone As System.Windows.Forms.ComboBox
+    Friend WithEvents T_Selling_Price_EUR As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents T_Cost_Price_EUR As System.Windows.Forms.TextBox
+    Friend WithEvents L_EUR As System.Windows.Forms.Label
+    Friend WithEvents T_Description As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents T_Selling_Price_LBP As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents T_Cost_Price_LBP As System.Windows.Forms.TextBox
+    Friend WithEvents L_LBP As System.Windows.Forms.Label
+    Friend WithEvents T_Percentage_Inc As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents T_Selling_Price_USD As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents T_Cost_Price_Usd As System.Windows.Forms.TextBox
+    Friend WithEvents L_USD As System.Windows.Forms.Label
+    Friend WithEvents CB_SIZE As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents CB_COLOR As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents T_QTY As System.Windows.Forms.TextBox
+    Friend WithEvents CB_Category As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents B_Update As System.Windows.Forms.Button
+    Friend WithEvents DG_DROP As System.Windows.Forms.DataGridView
+    Friend WithEvents B_Delete As System.Windows.Forms.Button
+    Friend WithEvents T_Qty_B As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents T_Supplier_Name As System.Windows.Forms.TextBox
+    Friend WithEvents B_Load_Client_2 As System.Windows.Forms.Button
+    Friend WithEvents T_S_ID As System.Windows.Forms.TextBox
+    Friend WithEvents B_Search As System.Windows.Forms.Button
+    Friend WithEvents DG As System.Windows.Forms.DataGridView
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents CB_S_Category As System.Windows.Forms.ComboBox
+    Friend WithEvents T_S_Description As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+End Class

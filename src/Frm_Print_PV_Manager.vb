@@ -1,0 +1,22 @@
+Imports System.Drawing.Printing
+Public Class Frm_Print_PV_Manager
+
+    Private Sub Frm_Print_PV_Manager_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Try
+            ' Nothing prints unless the cashier printer is installed; the form then stays open
+            ' showing the report.
+            For Each printer As String In PrinterSettings.InstalledPrinters
+                If printer = Frm_Main.Printer_Cashier Then
+                    CR_PV_Manager1.PrintOptions.PrinterName = Frm_Main.Printer_Orders_1
+                    ' One collated copy of pages 1 to 10 only.
+                    CR_PV_Manager1.PrintToPrinter(1, True, 1, 10)
+                    CR_PV_Manager1.Close()
+                    CR_PV_Manager1.Dispose()
+                    Me.Close()
+                End If
+            Next
+        Catch
+        End Try
+    End Sub
+
+End Class
