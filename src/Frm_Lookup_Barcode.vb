@@ -26,7 +26,7 @@ Public Class Frm_Lookup_Barcode
             L_Source.Text = "Client Payment Voucher"
         ElseIf Receiver = "Client RV Sales Order" Then
             L_Source.Text = "Client Receipt Voucher"
-        ElseIf Receiver = "Client RV Sepcial Order" Then
+        ElseIf Receiver = "Client RV Special Order" Then
             L_Source.Text = "Client Receipt Voucher"
         ElseIf Receiver = "Client RV Maintenance Order" Then
             L_Source.Text = "Client Receipt Voucher"

@@ -5,7 +5,7 @@ Partial Public Class Frm_Main
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Frm_Main_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub Frm_Main_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         ' A nonzero flag means a user switch. The form closes without asking and the login form is
         ' shown again.
@@ -146,7 +146,7 @@ Partial Public Class Frm_Main
 
     End Sub
 
-    Private Sub Frm_Main_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Frm_Login.Visible = False
         GIVE_ACCESS = 0
         con = New SqlClient.SqlConnection

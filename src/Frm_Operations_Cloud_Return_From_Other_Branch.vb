@@ -29,7 +29,7 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
         ' the config file matters.
         con.ConnectionString = ConfigurationManager.AppSettings.[Get](0)
         Con2 = New SqlConnection()
-        Con2.ConnectionString = "Server=tcp:cloud-db.example,1433;Initial Catalog=CloudDatabase;Persist Security Info=False;User ID=<user>;Password=<password>;MultipleActiveResultSets=False;Encrypt=True;TrustServerCertificate=False;Connection Timeout=30"
+        Con2.ConnectionString = ConfigurationManager.AppSettings.[Get]("Cloud Connectionstring")
         ' A missing Tenant key leaves this Nothing; the queries then pass an empty string, so
         ' every tenant's sales match "<> @Tenant".
         Tenant = ConfigurationManager.AppSettings.[Get]("Tenant")

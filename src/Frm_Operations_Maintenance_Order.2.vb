@@ -90,7 +90,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
         TC_Production.SelectTab(TP_Summary)
     End Sub
 
-    Private Sub DG_Products_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DG_Products_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG_Products.CellContentClick
         ' The grid's last row is treated as the empty new-row entry and opens nothing. Column 1 of
         ' a real row holds the order ID.
         If Not DG_Products.SelectedRows(0).Index = DG_Products.RowCount - 1 Then
@@ -190,7 +190,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
 
     End Sub
 
-    Private Sub B_New_Click(sender As Object, e As EventArgs)
+    Private Sub B_New_Click(sender As Object, e As EventArgs) Handles B_New.Click
         Receiver = "New"
         TC_Production.Controls.Add(TP_Details)
         Clear_Boxes()
@@ -263,7 +263,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
         End If
 
     End Sub
-    Private Sub B_Upload_Image_Click(sender As Object, e As EventArgs)
+    Private Sub B_Upload_Image_Click(sender As Object, e As EventArgs) Handles B_Upload_Image.Click
         OpenFileDialog1.ShowDialog()
         OpenFileDialog1.Filter = "Image (*.*) |*.*"
         Try
@@ -422,7 +422,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Me.Close()
     End Sub
 End Class

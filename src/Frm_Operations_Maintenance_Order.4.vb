@@ -381,7 +381,7 @@ end_line:
             e.Handled = True
         End If
     End Sub
-    Private Sub T_Supplier_Gold_18_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub T_Supplier_Gold_18_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Supplier_Gold_18.KeyPress
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Supplier_Gold_18.Text.IndexOf(".") > -1 Then
@@ -417,7 +417,7 @@ end_line:
                 ' Example: 10 in the 18 field gives 10 * 750 / 995 = 7.5376..., which is stored as
                 ' 7.538.
                 T_Supplier_Gold_24.Text = T_Supplier_Gold_18.Text * 750 / 995
-                T_Supplier_Gold_24.Text = Math.Round(T_Supplier_Gold_24.Text, 3)
+                T_Supplier_Gold_24.Text = Math.Round(CDbl(T_Supplier_Gold_24.Text), 3)
             Catch
                 T_Supplier_Gold_24.Text = "0"
             End Try
@@ -425,10 +425,10 @@ end_line:
         ' Item cost is the supplier USD plus the gold cost computed above, rounded to three
         ' decimals.
         T_Item_Cost_Price.Text = CDbl(T_Supplier_USD.Text) + CDbl(Cost_Price_18K)
-        T_Item_Cost_Price.Text = Math.Round(T_Item_Cost_Price.Text, 3)
+        T_Item_Cost_Price.Text = Math.Round(CDbl(T_Item_Cost_Price.Text), 3)
     End Sub
 
-    Private Sub T_Item_Selling_Price_LBP_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub T_Item_Selling_Price_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Item_Selling_Price_USD.KeyPress
 
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
@@ -441,7 +441,7 @@ end_line:
         End If
     End Sub
 
-    Private Sub T_Item_Selling_Price_LBP_TextChanged(sender As Object, e As EventArgs)
+    Private Sub T_Item_Selling_Price_LBP_TextChanged(sender As Object, e As EventArgs) Handles T_Item_Selling_Price_USD.TextChanged
         If T_Item_Selling_Price_USD.Text = "" Then
             T_Item_Selling_Price_USD.Text = "0"
         End If
@@ -569,11 +569,11 @@ end_line:
         Cls_Print_Control.Fn_Print_Direct_CR("select * from Z_MO where Counter='" & Frm_Main.Counter & "' ", "Z_MO", "CR_MO.rpt", Frm_Main.Printer_Cashier)
 
     End Sub
-    Private Sub T_Supplier_Gold_18_TextChanged(sender As Object, e As EventArgs)
+    Private Sub T_Supplier_Gold_18_TextChanged(sender As Object, e As EventArgs) Handles T_Supplier_Gold_18.TextChanged
         Fill_Cost_Price()
     End Sub
 
-    Private Sub T_Name_Mobile_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub T_Name_Mobile_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Name_Mobile.KeyPress
         If Asc(e.KeyChar) = 39 Then
             e.Handled = True
         Else
@@ -587,7 +587,7 @@ end_line:
     End Sub
 
 
-    Private Sub T_MO_Reference_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub T_MO_Reference_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_MO_Reference.KeyPress
         If Asc(e.KeyChar) = 39 Then
             e.Handled = True
         Else

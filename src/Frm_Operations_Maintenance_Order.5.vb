@@ -15,7 +15,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
     ''' Search order: a reference number wins over name/mobile, and with both boxes empty every
     ''' pending maintenance order is listed.
     ''' </summary>
-    Private Sub B_Search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub B_Search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Search.Click
         Try
 
             If T_Name_Mobile.Text = "" And T_MO_Reference.Text = "" Then
@@ -66,7 +66,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
         End Try
 
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Print_Maintenance_Order()
     End Sub
     Private Sub T_Weight_After_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Weight_After.TextChanged

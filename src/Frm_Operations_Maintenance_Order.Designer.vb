@@ -847,7 +847,7 @@ Partial Class Frm_Operations_Maintenance_Order
         Me.CB_Type_Of_Service.Size = New System.Drawing.Size(356, 28)
         Me.CB_Type_Of_Service.TabIndex = 101
         'DG_Product_Details
-        Me.DG_Product_Details.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG_Product_Details.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.DG_Product_Details.BackgroundColor = System.Drawing.Color.White
         Me.DG_Product_Details.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DG_Product_Details.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -1131,7 +1131,7 @@ Partial Class Frm_Operations_Maintenance_Order
         Me.Label7.TabIndex = 1863
         Me.Label7.Text = "Pending Maintenance Orders"
         'DG_Products
-        Me.DG_Products.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG_Products.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.DG_Products.BackgroundColor = System.Drawing.Color.White
         Me.DG_Products.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DG_Products.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

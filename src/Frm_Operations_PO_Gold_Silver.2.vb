@@ -1,7 +1,7 @@
 Partial Public Class Frm_Operations_PO_Gold_Silver
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_Operations_PO_Gold_Monture_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub Frm_Operations_PO_Gold_Monture_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Closing is blocked only when the order is unsaved and the grid holds more than one row.
         If Save_Flag = "1" Then
         Else
@@ -20,7 +20,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
         End Try
     End Sub
 
-    Private Sub Frm_Operations_PO_Gold_Monture_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_Operations_PO_Gold_Monture_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Connection String
         con = New SqlClient.SqlConnection
         ' The connection string is read by position, so it must stay the first appSettings entry.

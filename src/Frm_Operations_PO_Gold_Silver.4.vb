@@ -75,8 +75,9 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
         DG.Columns(4).Visible = False
         DG.Columns(12).Visible = False
         DG.Columns(1).Visible = False
-        ' Column 2 must be a DataGridViewImageColumn here, or CType throws InvalidCastException.
-        CType(DG.Columns(2), DataGridViewImageColumn).ImageLayout = DataGridViewImageCellLayout.Stretch
+        ' Column 2 is the picture when images are kept in the database, stretched to its cell; with
+        ' local images it is the file name.
+        If TypeOf DG.Columns(2) Is DataGridViewImageColumn Then CType(DG.Columns(2), DataGridViewImageColumn).ImageLayout = DataGridViewImageCellLayout.Stretch
         DG.Columns(2).Visible = True
         ' A failure anywhere in the 18K Piece or 18K Bulk block is swallowed, and the totals keep
         ' whatever was added so far. The purity groups after it have no Try, so their errors reach

@@ -66,7 +66,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
     Dim Supplier_Balance_After As String
     Dim Supplier_Balance_Before_Gold As String
     Dim Supplier_Balance_After_Gold As String
-    Dim OpenFileDialog1 As OpenFileDialog
+    Dim OpenFileDialog1 As New OpenFileDialog
     Public Existing_Barcode As String
     Public Existing_Barcode_Flag As String
     Public Directory As String

@@ -87,7 +87,7 @@ Partial Class Frm_Operations_Print_Management
         '
         'DG_Orders
         '
-        Me.DG_Orders.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG_Orders.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.DG_Orders.BackgroundColor = System.Drawing.Color.White
         Me.DG_Orders.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DG_Orders.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1})
@@ -286,7 +286,7 @@ Partial Class Frm_Operations_Print_Management
         '
         'DG_RV
         '
-        Me.DG_RV.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG_RV.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.DG_RV.BackgroundColor = System.Drawing.Color.White
         Me.DG_RV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DG_RV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewButtonColumn1})

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class Frm_Operations_Stock_Maintenance
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_Operation_Stock_Maintenance_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_Operation_Stock_Maintenance_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         con = New SqlClient.SqlConnection
         ' The connection string is read by position, so it is always the first key in appSettings.

@@ -85,7 +85,7 @@ Partial Class Frm_Reports_Periodic_Stock_Entry
         '
         'DG
         '
-        Me.DG.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.DG.BackgroundColor = System.Drawing.Color.White
         Me.DG.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.DG.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

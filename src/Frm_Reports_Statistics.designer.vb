@@ -1060,7 +1060,7 @@ Partial Class Frm_Reports_Statistics
         '
         'DG_Gold_Purchases
         '
-        Me.DG_Gold_Purchases.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG_Gold_Purchases.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.DG_Gold_Purchases.BackgroundColor = System.Drawing.Color.White
         Me.DG_Gold_Purchases.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DG_Gold_Purchases.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -1091,7 +1091,7 @@ Partial Class Frm_Reports_Statistics
         '
         'DG_Maintenance_Special_Orders
         '
-        Me.DG_Maintenance_Special_Orders.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG_Maintenance_Special_Orders.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.DG_Maintenance_Special_Orders.BackgroundColor = System.Drawing.Color.White
         Me.DG_Maintenance_Special_Orders.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DG_Maintenance_Special_Orders.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -1122,7 +1122,7 @@ Partial Class Frm_Reports_Statistics
         '
         'DG_Client_PV
         '
-        Me.DG_Client_PV.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG_Client_PV.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.DG_Client_PV.BackgroundColor = System.Drawing.Color.White
         Me.DG_Client_PV.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DG_Client_PV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -1242,7 +1242,7 @@ Partial Class Frm_Reports_Statistics
         '
         'DG_RV_Credit_Cards
         '
-        Me.DG_RV_Credit_Cards.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DG_RV_Credit_Cards.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.DG_RV_Credit_Cards.BackgroundColor = System.Drawing.Color.White
         Me.DG_RV_Credit_Cards.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DG_RV_Credit_Cards.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

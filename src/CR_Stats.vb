@@ -1,0 +1,17 @@
+Option Strict Off
+Option Explicit On
+
+Imports CrystalDecisions.CrystalReports.Engine
+
+'''<summary>The report class of CR_Stats.rpt, as the report designer generates it.</summary>
+Public Class CR_Stats
+    Inherits ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "CR_Stats.rpt"
+        End Get
+        Set
+        End Set
+    End Property
+End Class

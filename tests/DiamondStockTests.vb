@@ -1,0 +1,163 @@
+''' <summary>
+''' Stock > New Stock > Diamond &amp; Other and Stock > Add Items > Diamond &amp; Other, against the SQL
+''' Server stand-in: the new item labelled and seen in the stock reports and in Stock Maintenance,
+''' and items added to an existing one.
+''' </summary>
+Public Class DiamondStockTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Private ReadOnly Labels_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Label Output Directory")
+
+    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
+        Get
+            Return Global.SyriLix.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Sub New(Database As SqlServerFixture)
+        Forms.Frm_Login.T_USER.Text = "admin"
+        Forms.Frm_Main.Printer_Barcode = "Label Printer"
+        ' The main window is never loaded here, so its orders counter would tick against no connection.
+        Forms.Frm_Main.TIMER_Orders_Counter.Enabled = False
+    End Sub
+
+    <Fact>
+    Public Sub A_new_diamond_item_is_labelled_and_found_in_the_reports_and_stock_maintenance()
+        Execute("insert into Setup_Category (Category,Prefix,Delete_Flag,Other_Flag) values ('Diamond Rings','D','0','0')")
+        Execute("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Solitaire',ID,'0' from Setup_Category where Category='Diamond Rings'")
+        Execute("insert into Setup_Type_Stone (Type_Stone) values ('Brilliant')")
+        Execute("insert into Setup_Quality_Diamond (Quality_Diamond) values ('VS1')")
+        Execute("insert into Setup_Color (Item_Color) values ('White')")
+        Execute("insert into Setup_Size (Item_Size) values ('52')")
+        Execute("insert into Suppliers (Name,Type,Delete_Flag) values ('Diamond House','Stock','0')")
+        Dim Before = Label_Files()
+        Dim Entry = Forms.Frm_Operations_Stock_Diamond_Other_New
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Entry.Show()
+            Entry.CB_Category.SelectedItem = "Diamond Rings"
+            Entry.CB_SubCategory.SelectedItem = "Solitaire"
+            Entry.B_Proceed.PerformClick()
+            Assert.Equal("D101", Entry.T_Ref_Number.Text)
+            Entry.B_Load_Client_2.PerformClick()
+            Forms.Frm_LookUp.T_LookUp.Text = "Diamond House"
+            Forms.Frm_LookUp.B_Search.PerformClick()
+            Assert.Equal("Diamond House", Entry.T_Company_Name.Text)
+            Entry.T_Description.Text = "Solitaire ring"
+            Entry.CB_Type_Stone.SelectedItem = "Brilliant"
+            Entry.CB_Quality_Diamond.SelectedItem = "VS1"
+            Entry.CB_COLOR.SelectedItem = "White"
+            Entry.CB_SIZE.SelectedItem = "52"
+            Entry.T_Weight_Gold.Text = "3.2"
+            Entry.T_Weight_Diamonds.Text = "0.5"
+            Entry.T_QTY.Text = "1"
+            Entry.T_Cost_Price_Usd.Text = "900"
+            Entry.T_Selling_Price_USD.Text = "1500"
+            Entry.B_Save_New.PerformClick()
+            ' The form is ready for the next piece, and prints the labels of the one just saved.
+            Assert.Equal("D102", Entry.T_Ref_Number.Text)
+            Entry.T_Qty_Print.Text = "1"
+            Entry.B_Print_Barcode.PerformClick()
+            Entry.Close()
+        End Using
+        Dim Label = IO.File.ReadAllText(Label_Files().Except(Before).Single())
+        Assert.Contains("Barcode: D101" & Environment.NewLine, Label)
+        Assert.Contains("Price: # 1500 #", Label)
+
+        Dim Stock = Forms.Frm_Reports_Stock
+        Stock.Show()
+        Stock.RB_Diamond_Others.Checked = True
+        Stock.T_S_REF_NUMBER.Text = "D101"
+        Stock.B_Load_Report.PerformClick()
+        Assert.Equal({"STOCK", "D101", "Solitaire ring", "Diamond Rings", "Solitaire", "White", "52", "1", "900", "1500", "3.2", "0.5", "VS1", "Brilliant"},
+                     {2, 3, 4, 5, 6, 7, 8, 9, 11, 14, 17, 19, 20, 21}.Select(Function(Column) Stock.DG(Column, 0).Value.ToString()))
+        Stock.Close()
+
+        Dim Diamonds = Forms.Frm_Reports_Diamonds_Stock
+        Diamonds.Show()
+        Diamonds.T_S_REF_NUMBER.Text = "D101"
+        Diamonds.B_Search.PerformClick()
+        Assert.Equal({"D101", "Solitaire ring", "1", "1500", "900", "NEW"}, {2, 3, 5, 7, 8, 9}.Select(Function(Column) Diamonds.DG(Column, 0).Value.ToString()))
+        Diamonds.Close()
+
+        Dim Maintenance = Forms.Frm_Operations_Stock_Maintenance
+        Maintenance.Show()
+        Maintenance.T_S_REF_NUMBER.Text = "D101"
+        Maintenance.B_Search.PerformClick()
+        Maintenance.DG.Rows(0).Selected = True
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Maintenance.DG, {New DataGridViewCellEventArgs(0, 0)})
+        Assert.Equal({"Solitaire ring", "Diamond House", "Diamond Rings", "Brilliant", "VS1", "0.5", "1500"},
+                     {Maintenance.T_Description.Text, Maintenance.T_Supplier_Name.Text, Maintenance.CB_Category.Text, Maintenance.CB_Type_Stone.Text, Maintenance.CB_Quality_Diamond.Text, Maintenance.T_Weight_Diamonds.Text, Maintenance.T_Selling_Price_USD.Text})
+        Maintenance.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Adding_items_raises_the_quantities_and_shows_in_the_diamond_report()
+        Execute("insert into Stock (Stock_Type,Ref_Number,S_ID,Description,Category,Qty,Qty_B,Cost_Price_USD,Selling_Price_USD,Delete_Flag) values ('STOCK','D301','1','Pearl earrings','Pearls','3','0','40','95','0')")
+        Dim Form = Forms.Frm_Operations_Stock_Diamond_Add_Items
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Form.Show()
+            Form.T_Ref_Number_Search.Text = "D301"
+            Form.B_Check_By_Ref.PerformClick()
+            Assert.Equal({"Pearl earrings", "3"}, {Form.T_Description.Text, Form.T_QTY.Text})
+            Form.T_Add_Qty.Text = "2"
+            Form.T_Add_Qty_Showroom.Text = "1"
+            Form.T_Reason.Text = "New delivery"
+            Form.B_Save_New.PerformClick()
+            Assert.Equal({"Items updated successfully"}, Box.Texts)
+            Form.Close()
+        End Using
+        Assert.Equal("5|1", Execute("select cast(Qty as nvarchar) + '|' + cast(Qty_B as nvarchar) from Stock where Ref_Number='D301'"))
+
+        ' The movement view lists the addition with the totals it left.
+        Dim Diamonds = Forms.Frm_Reports_Diamonds_Stock
+        Diamonds.Show()
+        Diamonds.T_S_REF_NUMBER.Text = "D301"
+        Diamonds.Button1.PerformClick()
+        Assert.Equal({"2", "1", "5", "1", "ADD", "New delivery"}, {5, 6, 7, 8, 9, 10}.Select(Function(Column) Diamonds.DG(Column, 0).Value.ToString()))
+        Diamonds.Close()
+    End Sub
+
+    <Fact>
+    Public Sub An_item_without_supplier_and_an_addition_without_reason_are_refused()
+        Execute("insert into Setup_Category (Category,Prefix,Delete_Flag,Other_Flag) values ('Pearl Sets','P','0','1')")
+        Execute("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Strands',ID,'0' from Setup_Category where Category='Pearl Sets'")
+        Execute("insert into Stock (Stock_Type,Ref_Number,Description,Qty,Qty_B,Delete_Flag) values ('STOCK','P900','Pearl strand','4','0','0')")
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Dim Entry = Forms.Frm_Operations_Stock_Diamond_Other_New
+            Entry.Show()
+            Entry.CB_Category.SelectedItem = "Pearl Sets"
+            Entry.CB_SubCategory.SelectedItem = "Strands"
+            Entry.B_Proceed.PerformClick()
+            Entry.T_Description.Text = "Pearl strand"
+            Entry.T_QTY.Text = "1"
+            Entry.T_Cost_Price_Usd.Text = "50"
+            Entry.T_Selling_Price_USD.Text = "120"
+            Entry.B_Save_New.PerformClick()
+            Entry.Close()
+
+            Dim Form = Forms.Frm_Operations_Stock_Diamond_Add_Items
+            Form.Show()
+            Form.T_Ref_Number_Search.Text = "P900"
+            Form.B_Check_By_Ref.PerformClick()
+            Form.T_Add_Qty.Text = "2"
+            Form.B_Save_New.PerformClick()
+            Form.Close()
+            Assert.Equal({"Supplier Is Mandatory", "Reason Is Mandatory"}, Box.Texts)
+        End Using
+        Assert.Equal("1", Execute("select count(*) from Stock where Ref_Number like 'P%'"))
+        Assert.Equal("4", Execute("select Qty from Stock where Ref_Number='P900'"))
+    End Sub
+
+    Private Function Label_Files() As String()
+        If Not IO.Directory.Exists(Labels_Folder) Then Return {}
+        Return IO.Directory.GetFiles(Labels_Folder)
+    End Function
+
+    Private Shared Function Execute(sql As String) As String
+        Using con As New SqlConnection(Configuration.ConfigurationManager.AppSettings.Get(0))
+            Dim cmd As New SqlCommand(sql, con)
+            con.Open()
+            Return Convert.ToString(cmd.ExecuteScalar())
+        End Using
+    End Function
+End Class

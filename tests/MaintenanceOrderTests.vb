@@ -1,0 +1,178 @@
+''' <summary>
+''' The maintenance order, taken in and handed back through its forms against the SQL Server and
+''' SMS gateway stand-ins: the order and its service line, the supplier's costs, the charge on the
+''' client's account, the printed ticket (a file of the report engine's stand-in), the SMS, the
+''' Orders Management list and the revoke.
+''' </summary>
+Public Class MaintenanceOrderTests
+    Implements IClassFixture(Of SqlServerFixture), IClassFixture(Of SmsGatewayFixture), IDisposable
+
+    Private ReadOnly Gateway As SmsGatewayFixture
+    Private ReadOnly Prints_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Print Output Directory")
+
+    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
+        Get
+            Return Global.SyriLix.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Sub New(Database As SqlServerFixture, Gateway As SmsGatewayFixture)
+        Me.Gateway = Gateway
+        Forms.Frm_Login.T_USER.Text = "ADMIN"
+        ' What the main window's start leaves for the order forms, without its orders counter.
+        Forms.Frm_Main.TIMER_Orders_Counter.Enabled = False
+        Forms.Frm_Main.Counter = "1"
+        Forms.Frm_Main.Printer_Cashier = "PDF"
+        Forms.Frm_Main.Crystal_Report = Configuration.ConfigurationManager.AppSettings.Get("Crystal Report Directory")
+        Forms.Frm_Main.Gold_Ounce = "2000"
+        Forms.Frm_Main.LBP_RATE_SELL = "90000"
+        If Scalar("select count(*) from Setup_Type_Service") = "0" Then
+            Scalar("insert into Setup_Type_Service (Type_Service,Price) values ('Labor',25)")
+            Scalar("insert into Setup_Products (Product) values ('Ring')")
+            Scalar("insert into Suppliers (Name,Type,Account_Balance,Account_Balance_Gold,Delete_Flag) values ('Repair Workshop','Stock',0,0,'0')")
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub A_repair_is_charged_printed_texted_listed_and_revoked()
+        Dim Client_ID = New_Client("Repair Client")
+        Dim Form = New_Order("Repair Client")
+        Form.B_Create_Product.PerformClick()
+        Dim P_ID = Scalar("select ID from Product where Type='Maintenance Order' and Client_ID=@P0", Client_ID)
+        Assert.Equal("MO101", Scalar("select Ref_Number from Product where ID=@P0", P_ID))
+
+        ' A labour line on a ring, priced from its service.
+        Form.CB_Type_Of_Service.SelectedItem = "Labor"
+        Assert.Equal("25", Form.T_Item_Selling_Price_USD.Text)
+        Form.CB_Product.SelectedItem = "Ring"
+        Form.T_Weight_Before.Text = "5.5"
+        Form.T_Description.Text = "Resize"
+        Form.B_Add.PerformClick()
+
+        ' The workshop's costs: 10 USD and 2 g of 18K, worth 1.508 g of 24K.
+        Click(Form.DG_Product_Details)
+        Form.Button3.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = "Repair Workshop"
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Form.T_Weight_After.Text = "5.4"
+        Form.T_Supplier_USD.Text = "10"
+        Form.T_Supplier_Gold_18.Text = "2"
+        Assert.Equal("1.508", Form.T_Supplier_Gold_24.Text)
+        Form.B_Update.PerformClick()
+        Assert.Equal("10 1.508", Scalar("select Account_Balance from Suppliers where Name='Repair Workshop'") & " " & Scalar("select Account_Balance_Gold from Suppliers where Name='Repair Workshop'"))
+        Assert.Equal("PRODUCTION", Scalar("select Reference from Supplier_Statement where R_ID=@P0", "MO101-ID:" & P_ID))
+
+        ' Finished: the 25 charged goes on the account, the ticket prints and the client is texted.
+        Dim Before_Prints = Files(Prints_Folder)
+        Form.CB_Product_Status.SelectedItem = "Finished"
+        Form.CB_Print.Checked = True
+        Form.CB_Send_SMS.Checked = True
+        Using Box As New MessageBoxAnswerer(DialogResult.Yes)
+            Form.B_Sell_Product.PerformClick()
+        End Using
+        Assert.Equal("Finished", Scalar("select Status from Product where ID=@P0", P_ID))
+        Assert.Equal("125", Scalar("select Account_Balance from Clients where ID=@P0", Client_ID))
+        Assert.Equal("25", Scalar("select Debit from Client_Statement where Reference='Maintenance Order' and R_ID=@P0", P_ID))
+        Dim Ticket = IO.File.ReadAllText(Files(Prints_Folder).Except(Before_Prints).Single())
+        Assert.Contains("Report: CR_MO.rpt", Ticket)
+        Assert.Contains("*1000" & Client_ID & "*" & vbTab & "Repair Client" & vbTab & "*600" & P_ID & "*", Ticket)
+        Assert.Contains("Ring" & vbTab & "WT:5.5(g)-Resize" & vbTab & "38000", Ticket)
+        Dim Sms = Gateway.Messages().Single(Function(Message) Message(5) = "96170111222")
+        Assert.Contains("Dear Repair Client", Sms(6))
+        Assert.Contains("Total Charge $25", Sms(6))
+        Assert.Equal(0, Form.DG_Products.RowCount - 1)
+
+        Dim Management = Forms.Frm_Operations_Maintenance_Orders_Management
+        Management.Show()
+        Management.B_Search.PerformClick()
+        Assert.Equal({"MO101", "Repair Client", "Labor", P_ID, "Finished"}, {1, 4, 5, 17, 18}.Select(Function(Column) Management.DG(Column, 0).Value.ToString()))
+
+        ' Revoked: the charge comes off the account and the order is pending again.
+        Dim Revoke = Forms.Frm_Operations_Return_Special_Maintenance_Order
+        Revoke.Show()
+        Revoke.T_SO_Reference.Text = P_ID
+        Revoke.B_Search.PerformClick()
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Click(Revoke.DG)
+            Assert.Contains("successfully Revoked", Box.Texts.Single())
+        End Using
+        Assert.Equal("100", Scalar("select Account_Balance from Clients where ID=@P0", Client_ID))
+        Assert.Equal("25", Scalar("select Credit from Client_Statement where Reference='MO RETURN' and R_ID=@P0", P_ID))
+        Assert.Equal("Pending", Scalar("select Status from Product where ID=@P0", P_ID))
+    End Sub
+
+    <Fact>
+    Public Sub An_order_needs_its_client_and_a_line_its_supplier()
+        Dim Form = Forms.Frm_Operations_Maintenance_Order
+        Form.Show()
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Form.B_New.PerformClick()
+            Forms.Frm_LookUp.Close()
+            Form.B_Create_Product.PerformClick()
+            Assert.Contains("Client is mandatory", Box.Texts.Single())
+        End Using
+        Assert.Equal("0", Scalar("select count(*) from Product where Type='Maintenance Order' and Client_ID is null"))
+
+        Dim Client_ID = New_Client("Walk-in Client")
+        Form = New_Order("Walk-in Client")
+        Form.B_Create_Product.PerformClick()
+        Form.CB_Type_Of_Service.SelectedItem = "Labor"
+        Form.CB_Product.SelectedItem = "Ring"
+        Form.T_Weight_Before.Text = "3"
+        Form.T_Description.Text = "Polish"
+        Form.B_Add.PerformClick()
+        ' The line starts with the "0" supplier, which counts as none.
+        Click(Form.DG_Product_Details)
+        Form.T_Weight_After.Text = "3"
+        Form.T_Supplier_USD.Text = "5"
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Form.B_Update.PerformClick()
+            Assert.Contains("Supplier is mandatory", Box.Texts.Single())
+        End Using
+        Assert.Equal("0", Scalar("select Supplier_USD from Product_Details where Description='Polish'"))
+    End Sub
+
+    ''' <summary>Opens the form, starts a new order with New and picks the client in the lookup it opens.</summary>
+    Private Shared Function New_Order(Client As String) As Frm_Operations_Maintenance_Order
+        Dim Form = Forms.Frm_Operations_Maintenance_Order
+        Form.Show()
+        Form.B_New.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = Client
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Assert.Equal(Client, Form.T_Client_Name.Text)
+        Return Form
+    End Function
+
+    Private Shared Function New_Client(Name As String) As String
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr',@P0,100,'70111222','Beirut','0','0')", Name)
+        Return Scalar("select ID from Clients where Name=@P0", Name)
+    End Function
+
+    ''' <summary>Clicks the button of the grid's first row, as a user selects it.</summary>
+    Private Shared Sub Click(Grid As DataGridView)
+        Grid.CurrentCell = Grid(0, 0)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, 0)})
+    End Sub
+
+    Private Shared Function Files(Folder As String) As String()
+        IO.Directory.CreateDirectory(Folder)
+        Return IO.Directory.GetFiles(Folder)
+    End Function
+
+    Private Shared Function Scalar(sql As String, ParamArray Values As Object()) As String
+        Dim Result As New DataTable
+        Using adp As New SqlDataAdapter(sql, Configuration.ConfigurationManager.AppSettings.Get(0))
+            For i = 0 To Values.Length - 1
+                adp.SelectCommand.Parameters.AddWithValue("@P" & i, Values(i))
+            Next
+            adp.Fill(Result)
+        End Using
+        Return If(Result.Rows.Count = 0, "", Convert.ToString(Result.Rows(0)(0)))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
+            Form.Dispose()
+        Next
+    End Sub
+End Class

@@ -1,0 +1,65 @@
+''' <summary>
+''' Invoice details, previewed and printed as a slip through the report stand-in
+''' (stubs/CrystalDecisions), against the SQL Server stand-in.
+''' </summary>
+Public Class PrintTests
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
+
+    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
+        Get
+            Return Global.SyriLix.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private ReadOnly Details As Frm_Operations_Invoice_Details
+
+    Public Sub New(Database As SqlServerFixture)
+        If Scalar("select ID from Clients where Name='Invoice Client'") = "" Then
+            Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Invoice Client',0,'70333444','Beirut','0','0')")
+            Scalar("insert into order_main (I_ID,C_ID,O_date) select 41,ID,'2024-03-05 10:00:00' from Clients where Name='Invoice Client'")
+            Scalar("insert into order_Details (Ref_Number,Description,Weight_Gold,Entry_Date,Final_Price,delete_flag) values ('R-100','Ring',4.5,'2024-03-05 10:00:00',350,'0')")
+        End If
+        Forms.Frm_Main.Printer_Cashier = "PDF"
+        Forms.Frm_Main.Crystal_Report = Configuration.ConfigurationManager.AppSettings("Crystal Report Directory")
+        Details = Forms.Frm_Operations_Invoice_Details
+        Details.Show()
+        Details.T_Invoice_Number.Text = "41"
+        Details.Load_Invoice_Details()
+    End Sub
+
+    <Fact>
+    Public Sub The_preview_shows_the_invoices_items()
+        Details.Button1.PerformClick()
+
+        Dim Viewer = Forms.Frm_Print_Invoice_Details.CrystalReportViewer1
+        Assert.Equal("CR_Invoice_A5.rpt", Viewer.Controls.OfType(Of Label)().Single().Text)
+        Dim Row = Viewer.Controls.OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow)().Single()
+        Assert.Equal({"R-100", "Ring", "Invoice Client", "350"}, {"Ref_Number", "Description", "Name", "Price"}.Select(Function(Column) CStr(Row.Cells(Column).Value)))
+    End Sub
+
+    <Fact>
+    Public Sub The_slip_is_printed_on_the_cashier_printer()
+        Dim Folder = Configuration.ConfigurationManager.AppSettings("Print Output Directory")
+        Dim Before = If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder), {})
+
+        Details.B_Save_New.PerformClick()
+
+        Dim Printed = IO.File.ReadAllLines(IO.Directory.GetFiles(Folder).Except(Before).Single())
+        Assert.Equal({"Report: CR_Invoice_Details.rpt", "Printer: PDF"}, Printed.Take(2))
+        Assert.Contains(Printed.Skip(3), Function(Line) Line.StartsWith("R-100" & vbTab & "Ring" & vbTab) AndAlso Line.Contains("Invoice Client"))
+    End Sub
+
+    Private Shared Function Scalar(sql As String) As String
+        Dim Result As New DataTable
+        Using adp As New SqlDataAdapter(sql, Configuration.ConfigurationManager.AppSettings.Get(0))
+            adp.Fill(Result)
+        End Using
+        Return If(Result.Rows.Count = 0, "", Convert.ToString(Result.Rows(0)(0)))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
+            Form.Dispose()
+        Next
+    End Sub
+End Class

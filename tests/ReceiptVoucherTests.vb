@@ -1,0 +1,82 @@
+''' <summary>
+''' The client receipt voucher, opened from the client lookup as Accounts > Clients > New Receipt
+''' Voucher does, against the SQL Server stand-in; and the amounts in words printed on vouchers.
+''' </summary>
+Public Class ReceiptVoucherTests
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
+
+    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
+        Get
+            Return Global.SyriLix.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Sub New(Database As SqlServerFixture)
+    End Sub
+
+    <Fact>
+    Public Sub A_receipt_credits_the_clients_balance_statement_and_cashier()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Receipt Client',500,'70111222','Beirut','0','0')")
+        Scalar("update Exchange_Rates set LBP_Rate_Sell=90000")
+        Dim Client_ID = Scalar("select ID from Clients where Name='Receipt Client'")
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Forms.Frm_Login.Show()
+            Forms.Frm_Login.T_USER.Text = "admin"
+            Forms.Frm_Login.t_password.Text = "admin"
+            Forms.Frm_Login.B_Login.PerformClick()
+        End Using
+
+        Forms.Frm_Main.NewReceiptVoucherToolStripMenuItem.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = "Receipt Client"
+        Forms.Frm_LookUp.B_Search.PerformClick()
+
+        Dim Voucher = Forms.Frm_Accounts_Client_Receipt_Voucher
+        Assert.True(Voucher.Visible)
+        Voucher.RB_Cash.Checked = True
+        Voucher.T_AMOUNT_usd.Text = "150"
+        Voucher.T_Amount_LBP.Text = "4500000"
+        Voucher.B_Add.PerformClick()
+        Using Box As New MessageBoxAnswerer(DialogResult.Yes)
+            Voucher.B_Save_Close.PerformClick()
+            Assert.Contains("Are you Sure you want to Print?", Box.Texts.Single())
+        End Using
+
+        ' 150 USD and 4,500,000 LBP at 90,000 make 200, received as receipt 1.
+        Assert.Equal(300.0, CDbl(Scalar("select Account_Balance from Clients where ID=@ID", Client_ID)))
+        Dim Statement = Table("select Credit,Balance_Before,Balance_After,R_ID from Client_Statement where C_ID=@ID", Client_ID).Rows.Cast(Of DataRow).Single()
+        Assert.Equal({200.0, 500.0, 300.0, 1.0}, Statement.ItemArray.Select(Function(Value) CDbl(Value)))
+        Assert.Equal(200.0, CDbl(Scalar("select top 1 Cashier_Usd from Funds order by ID desc")))
+        ' The configured counter "1" prints on the manager receipt.
+        Assert.Equal("Two Hundred US Dollars", Scalar("select Invoice_txt from Z_Receipt_Manager where RV_id=1"))
+    End Sub
+
+    <Fact>
+    Public Sub Amounts_are_written_in_words_with_the_currency_names()
+        Dim USD As New Global.SyriLix.CurrencyInfo(Global.SyriLix.CurrencyInfo.Currencies.USD)
+        Assert.Equal("Zero US Dollars", New Global.SyriLix.ToWord(0D, USD).ConvertToEnglish())
+        Assert.Equal("Seventy-Five US Dollars", New Global.SyriLix.ToWord(75D, USD).ConvertToEnglish())
+        Assert.Equal("One US Dollar and Five Cents", New Global.SyriLix.ToWord(1.05D, USD).ConvertToEnglish())
+        Assert.Equal("Twelve Thousand Three Hundred Forty-Five US Dollars and Sixty-Seven Cents", New Global.SyriLix.ToWord(12345.67D, USD).ConvertToEnglish())
+        Assert.Equal("Two Million One Hundred US Dollars", New Global.SyriLix.ToWord(2000100D, USD).ConvertToEnglish())
+    End Sub
+
+    Private Shared Function Table(sql As String, Optional ID As String = "") As DataTable
+        Dim Result As New DataTable
+        Using adp As New SqlDataAdapter(sql, Configuration.ConfigurationManager.AppSettings.Get(0))
+            adp.SelectCommand.Parameters.AddWithValue("@ID", ID)
+            adp.Fill(Result)
+        End Using
+        Return Result
+    End Function
+
+    Private Shared Function Scalar(sql As String, Optional ID As String = "") As String
+        Dim Result = Table(sql, ID)
+        Return If(Result.Rows.Count = 0, "", Convert.ToString(Result.Rows(0)(0)))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
+            Form.Dispose()
+        Next
+    End Sub
+End Class

@@ -1,0 +1,19 @@
+#!/usr/bin/env bash
+# Builds the program, the stand-ins in stubs/ and the tests, then runs the tests under Mono
+# inside Xvfb and ends with the line "N passed, N failed".
+set -eu
+cd "$(dirname "$0")/.."
+dotnet build tests/SyriLix.Tests.vbproj -nologo -clp:ErrorsOnly -v:q
+for p in stubs/*/*.vbproj; do dotnet build "$p" -nologo -clp:ErrorsOnly -v:q; done
+runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+export MONO_IOMAP=all
+set +e
+xvfb-run -a mono "$runner" tests/bin/Debug/net48/SyriLix.Tests.dll -noshadow -parallel none -xml tests/bin/results.xml
+rc=$?
+set -e
+python3 - <<'PY'
+import xml.etree.ElementTree as E
+a = E.parse("tests/bin/results.xml").getroot().find("assembly")
+print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed")
+PY
+exit $rc
