@@ -6,6 +6,7 @@ set -eu
 cd "$(dirname "$0")"
 dotnet build src/SyriLix.vbproj -nologo -clp:ErrorsOnly -v:q
 for p in stubs/*/*.vbproj; do dotnet build "$p" -nologo -clp:ErrorsOnly -v:q; done
+bash stubs/printers.sh
 mkdir -p data/db data/sms
 cp -n src/Gallery/Empty.jpg 'data/C:\Backoffice\Gallery\Empty.jpg'
 pids=()

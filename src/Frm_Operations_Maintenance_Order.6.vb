@@ -27,6 +27,15 @@ Partial Public Class Frm_Operations_Maintenance_Order
     End Sub
 
     ''' <summary>
+    ''' The form swaps its two pages by adding one and removing the other. Mono's TabControl keeps
+    ''' the selected index when the first page goes, so the page that moves into that place stays
+    ''' hidden and SelectTab, finding the index unchanged, does not show it.
+    ''' </summary>
+    Private Sub TC_Production_ControlRemoved(sender As Object, e As ControlEventArgs) Handles TC_Production.ControlRemoved
+        If TC_Production.SelectedTab IsNot Nothing Then TC_Production.SelectedTab.Show()
+    End Sub
+
+    ''' <summary>
     ''' Fills the service and product lists from what Setup Type Service and Setup Products keep,
     ''' through the hidden DG_DROP grid. The service list is pick-only, so its price lookup matches.
     ''' The last grid row is the empty new-row entry and is not listed.

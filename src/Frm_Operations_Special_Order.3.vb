@@ -13,7 +13,7 @@ Partial Public Class Frm_Operations_Special_Order
     ''' (Frm_Main.Gold_Ounce + 3.5) / 1000, rounded to 3 decimals. Example: gold 10, ounce 2000, USD
     ''' 50 gives 640.91965 + 50, shown as 690.92.
     ''' </summary>
-    Public Sub Cal_Item_Cost_Price()
+    Public Sub Cal_Item_Cost_Price() Handles T_Supplier_USD.TextChanged
         ' Empty boxes are written back as "0" before the arithmetic, so this sub changes what the
         ' user sees.
         If T_Supplier_Gold.Text = "" Then

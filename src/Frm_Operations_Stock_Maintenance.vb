@@ -78,11 +78,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
     Dim Item_Exists_In_Stock As Integer
     Dim category_flag As Integer
     Dim SQM_Flag As Integer
-    ''' <summary>
-    ''' This field has no New, so it is Nothing until a dialog is assigned to it. Calling ShowDialog
-    ''' before that raises a NullReferenceException.
-    ''' </summary>
-    Dim OpenFileDialog1 As OpenFileDialog
+    Dim OpenFileDialog1 As New OpenFileDialog
     Dim Store_Directory As String
     ''' <summary>
     ''' Inside this class an unqualified Directory means this string field, not System.IO.Directory,

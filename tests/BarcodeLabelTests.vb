@@ -9,8 +9,8 @@ Public Class BarcodeLabelTests
     Private ReadOnly Labels_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Label Output Directory")
 
     Public Sub New(Database As SqlServerFixture)
-        Frm_Main.Printer_Barcode = "Label Printer"
-        Frm_Login.T_USER.Text = "admin"
+        Forms.Frm_Main.Printer_Barcode = "Label Printer"
+        Forms.Frm_Login.T_USER.Text = "SUPPORT"
     End Sub
 
     <Fact>

@@ -36,8 +36,6 @@ Public Class DataSet1Tests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Form.Dispose()
-        Next
+        Close_Forms()
     End Sub
 End Class

@@ -166,8 +166,6 @@ Public Class ExpensesTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Form.Dispose()
-        Next
+        Close_Forms()
     End Sub
 End Class

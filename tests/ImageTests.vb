@@ -6,12 +6,6 @@
 Public Class ImageTests
     Implements IClassFixture(Of SqlServerFixture)
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New(Database As SqlServerFixture)
         Forms.Frm_Login.T_USER.Text = "admin"
     End Sub
@@ -24,9 +18,9 @@ Public Class ImageTests
             Using Paint = Graphics.FromImage(Frame) : Paint.Clear(Color.FromArgb(200, 30, 40)) : End Using
             Frame.Save(Camera_Image, Imaging.ImageFormat.Jpeg)
         End Using
-        Execute("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Bracelets','B','0')")
-        Execute("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Chain',ID,'0' from Setup_Category where Category='Bracelets'")
-        Execute("insert into Suppliers (Name) values ('Gold Supplier')")
+        Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Bracelets','B','0')")
+        Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Chain',ID,'0' from Setup_Category where Category='Bracelets'")
+        Scalar("insert into Suppliers (Name) values ('Gold Supplier')")
 
         Dim Form = Forms.Frm_Operations_Stock_Gold_Item_New
         Using Box As New MessageBoxAnswerer(DialogResult.OK)
@@ -37,7 +31,7 @@ Public Class ImageTests
             Form.T_Description.Text = "Chain bracelet"
             Form.T_QTY.Text = "1"
             Form.T_Cost_Price_Usd.Text = "5"
-            Form.T_S_ID.Text = Execute("select max(ID) from Suppliers")
+            Form.T_S_ID.Text = Scalar("select max(ID) from Suppliers")
             Form.T_Weight_Gold.Text = "7"
             Form.T_Weight_Show_Room.Text = "0"
             Form.B_Capture_Image.PerformClick()
@@ -53,7 +47,7 @@ Public Class ImageTests
             Assert.InRange(Shown.GetPixel(80, 60).G, 10, 50)
             Form.Close()
         End Using
-        Dim Stored = Execute("select Image_File_Directory from Stock where Ref_Number='B101'")
+        Dim Stored = Scalar("select Image_File_Directory from Stock where Ref_Number='B101'")
         Assert.StartsWith(Configuration.ConfigurationManager.AppSettings.Get("STOCK_Directory"), Stored)
         Assert.True(IO.File.Exists(Stored))
     End Sub
@@ -84,12 +78,4 @@ Public Class ImageTests
         Assert.True(New IO.FileInfo(Folder & "saved.jpg").Length < New IO.FileInfo(Best_Jpeg).Length)
         IO.Directory.Delete(Folder, True)
     End Sub
-
-    Private Shared Function Execute(sql As String) As String
-        Using con As New SqlConnection(Configuration.ConfigurationManager.AppSettings.Get(0))
-            Dim cmd As New SqlCommand(sql, con)
-            con.Open()
-            Return Convert.ToString(cmd.ExecuteScalar())
-        End Using
-    End Function
 End Class

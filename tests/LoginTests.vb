@@ -5,18 +5,13 @@
 Public Class LoginTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New(Database As SqlServerFixture)
+        Dispose()
         Scalar("delete from Attendance_Log")
-        Scalar("delete from Users where User_Name<>'ADMIN'")
-        Scalar("update Users set Password=@Password where User_Name='ADMIN'", "admin")
-        Scalar("insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values ('CLERK',@Password,'0','77','0')", "clerk")
-        Scalar("insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values ('SUPPORT',@Password,'2','','0')", "support")
+        Scalar("delete from Users where User_Name<>'SUPPORT'")
+        Scalar("update Users set Password=@P0 where User_Name='SUPPORT'", Security1.encryptString("support"))
+        Scalar("insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values ('ADMIN',@P0,'2','','0')", Security1.encryptString("admin"))
+        Scalar("insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values ('CLERK',@P0,'0','77','0')", Security1.encryptString("clerk"))
     End Sub
 
     <Fact>
@@ -29,7 +24,7 @@ Public Class LoginTests
         Assert.Equal("2", Forms.Frm_Login.T_Access_Right.Text)
         Assert.EndsWith("Welcome -> ADMIN", Forms.Frm_Main.Text)
         Assert.Equal("61.5", Forms.Frm_Main.Gold_Selling_18K)
-        Assert.Equal("Check In", Scalar("select Status from Attendance_Log where U_ID=(select ID from Users where User_Name='ADMIN')"))
+        Assert.Equal("Check In", Attendance("ADMIN"))
     End Sub
 
     <Fact>
@@ -48,13 +43,13 @@ Public Class LoginTests
         Assert.False(Forms.Frm_Main.MI_Reports.Available)
         Assert.False(Forms.Frm_Main.MI_New_User.Available)
         Assert.False(Forms.Frm_Main.MI_Maintenance.Available)
-        Forms.Frm_Main.Dispose()
+        Forms.Frm_Main = Nothing
 
         Sign_In("admin", "admin")
         Assert.True(Forms.Frm_Main.MI_Setup.Available)
         Assert.True(Forms.Frm_Main.MI_New_User.Available)
         Assert.False(Forms.Frm_Main.MI_Maintenance.Available)
-        Forms.Frm_Main.Dispose()
+        Forms.Frm_Main = Nothing
 
         Sign_In("SUPPORT", "support")
         Assert.True(Forms.Frm_Main.MI_Maintenance.Available)
@@ -74,10 +69,9 @@ Public Class LoginTests
             Form.B_Save.PerformClick()
             Form.T_Old_Password.Text = "clerk"
             Form.B_Save.PerformClick()
-            Assert.Contains("Old Password is wrong", Box.Texts(0))
-            Assert.Contains("Password successfully Changed", Box.Texts(1))
+            Assert.Equal({"Old Password is wrong", "Password successfully Changed"}, Box.Texts)
         End Using
-        Assert.Equal(Global.SyriLix.Security1.encryptString("secret"), Scalar("select Password from Users where User_Name='CLERK'"))
+        Assert.Equal(Security1.encryptString("secret"), Scalar("select Password from Users where User_Name='CLERK'"))
     End Sub
 
     <Fact>
@@ -89,7 +83,7 @@ Public Class LoginTests
         Assert.True(Main.IsDisposed)
         Assert.True(Forms.Frm_Login.Visible)
         Assert.Equal("", Forms.Frm_Login.T_USER.Text)
-        Assert.Equal("Check Out", Scalar("select Status from Attendance_Log where U_ID=(select ID from Users where User_Name='ADMIN')"))
+        Assert.Equal("Check Out", Attendance("ADMIN"))
 
         Sign_In("clerk", "clerk")
         Assert.EndsWith("Welcome -> CLERK", Forms.Frm_Main.Text)
@@ -103,7 +97,7 @@ Public Class LoginTests
         Forms.Frm_Main.LogOutToolStripMenuItem.PerformClick()
 
         Assert.True(Logo.IsDisposed)
-        Assert.Equal("Check Out", Scalar("select Status from Attendance_Log where U_ID=(select ID from Users where User_Name='CLERK')"))
+        Assert.Equal("Check Out", Attendance("CLERK"))
     End Sub
 
     <Fact>
@@ -114,7 +108,7 @@ Public Class LoginTests
 
         Using Box As New MessageBoxAnswerer(DialogResult.No)
             Main.TB_Exit.PerformClick()
-            Assert.Contains("Are you Sure you want to exit?", Box.Texts.Single())
+            Assert.Equal({"Exit Confirmaiton Are you Sure you want to exit?"}, Box.Texts)
         End Using
         Assert.True(Main.Visible)
         Assert.False(Logo.IsDisposed)
@@ -139,32 +133,14 @@ Public Class LoginTests
         Return Logo
     End Function
 
-    ''' <summary>Signs in on the login form as a user does; gives the message boxes' texts.</summary>
-    Private Shared Function Sign_In(User As String, Password As String) As List(Of String)
-        Using Box As New MessageBoxAnswerer(DialogResult.OK)
-            Dim Login = Forms.Frm_Login
-            Login.Show()
-            Login.T_USER.Text = User
-            Login.t_password.Text = Password
-            Login.B_Login.PerformClick()
-            Return Box.Texts
-        End Using
-    End Function
-
-    Private Shared Function Scalar(sql As String, Optional Password As String = "") As String
-        Using con As New SqlConnection(Configuration.ConfigurationManager.AppSettings.Get(0))
-            Dim cmd As New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Password", Global.SyriLix.Security1.encryptString(Password))
-            con.Open()
-            Return Convert.ToString(cmd.ExecuteScalar())
-        End Using
+    Private Shared Function Attendance(User As String) As String
+        Return Scalar("select Status from Attendance_Log where U_ID=(select ID from Users where User_Name=@P0)", User)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Form.Dispose()
-        Next
-        ' Setting a default instance to Nothing disposes it, hidden ones too.
+        Close_Forms()
+        ' Setting a default instance to Nothing disposes it, hidden ones too (an unloaded Frm_Main's
+        ' order counter timer fails on its unset connection).
         Forms.Frm_Main = Nothing
         Forms.Frm_Login = Nothing
         Forms.Frm_LOGO = Nothing

@@ -52,8 +52,7 @@ Public Class MaintenanceOrderTests
         ' The workshop's costs: 10 USD and 2 g of 18K, worth 1.508 g of 24K.
         Click(Form.DG_Product_Details)
         Form.Button3.PerformClick()
-        Forms.Frm_LookUp.T_LookUp.Text = "Repair Workshop"
-        Forms.Frm_LookUp.B_Search.PerformClick()
+        Pick("Repair Workshop")
         Form.T_Weight_After.Text = "5.4"
         Form.T_Supplier_USD.Text = "10"
         Form.T_Supplier_Gold_18.Text = "2"
@@ -75,10 +74,10 @@ Public Class MaintenanceOrderTests
         Assert.Equal("25", Scalar("select Debit from Client_Statement where Reference='Maintenance Order' and R_ID=@P0", P_ID))
         Dim Ticket = IO.File.ReadAllText(Files(Prints_Folder).Except(Before_Prints).Single())
         Assert.Contains("Report: CR_MO.rpt", Ticket)
-        Assert.Contains("*1000" & Client_ID & "*" & vbTab & "Repair Client" & vbTab & "*600" & P_ID & "*", Ticket)
+        Assert.Contains("*1000" & Client_ID & "*" & vbTab & "Mr Repair Client" & vbTab & "*600" & P_ID & "*", Ticket)
         Assert.Contains("Ring" & vbTab & "WT:5.5(g)-Resize" & vbTab & "38000", Ticket)
         Dim Sms = Gateway.Messages().Single(Function(Message) Message(5) = "96170111222")
-        Assert.Contains("Dear Repair Client", Sms(6))
+        Assert.Contains("Dear Mr Repair Client", Sms(6))
         Assert.Contains("Total Charge $25", Sms(6))
         Assert.Equal(0, Form.DG_Products.RowCount - 1)
 
@@ -99,6 +98,11 @@ Public Class MaintenanceOrderTests
         Assert.Equal("100", Scalar("select Account_Balance from Clients where ID=@P0", Client_ID))
         Assert.Equal("25", Scalar("select Credit from Client_Statement where Reference='MO RETURN' and R_ID=@P0", P_ID))
         Assert.Equal("Pending", Scalar("select Status from Product where ID=@P0", P_ID))
+        ' Pending again, it is found by its number and opens with its line and charge.
+        Form.T_MO_Reference.Text = P_ID
+        Form.B_Search.PerformClick()
+        Assert.Equal({"MO101", "Pending", "25"}, {Form.T_Ref_Number.Text, Form.CB_Product_Status.Text, Form.T_Total_Selling_Price.Text})
+        Assert.Equal("Repair Workshop", Form.DG_Product_Details(2, 0).Value)
     End Sub
 
     <Fact>
@@ -111,10 +115,11 @@ Public Class MaintenanceOrderTests
             Form.B_Create_Product.PerformClick()
             Assert.Contains("Client is mandatory", Box.Texts.Single())
         End Using
-        Assert.Equal("0", Scalar("select count(*) from Product where Type='Maintenance Order' and Client_ID is null"))
+        Assert.Equal("", Scalar("select ID from Product where Ref_Number=@P0", Form.T_Ref_Number.Text))
 
-        Dim Client_ID = New_Client("Walk-in Client")
-        Form = New_Order("Walk-in Client")
+        New_Client("Walk-in Client")
+        Form.Button4.PerformClick()
+        Pick("Walk-in Client")
         Form.B_Create_Product.PerformClick()
         Form.CB_Type_Of_Service.SelectedItem = "Labor"
         Form.CB_Product.SelectedItem = "Ring"
@@ -137,11 +142,16 @@ Public Class MaintenanceOrderTests
         Dim Form = Forms.Frm_Operations_Maintenance_Order
         Form.Show()
         Form.B_New.PerformClick()
-        Forms.Frm_LookUp.T_LookUp.Text = Client
-        Forms.Frm_LookUp.B_Search.PerformClick()
-        Assert.Equal(Client, Form.T_Client_Name.Text)
+        Pick(Client)
+        Assert.Equal("Mr " & Client, Form.T_Client_Name.Text)
         Return Form
     End Function
+
+    ''' <summary>Finds the client or supplier in the open lookup, which takes a single match.</summary>
+    Private Shared Sub Pick(Name As String)
+        Forms.Frm_LookUp.T_LookUp.Text = Name
+        Forms.Frm_LookUp.B_Search.PerformClick()
+    End Sub
 
     Private Shared Function New_Client(Name As String) As String
         Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr',@P0,100,'70111222','Beirut','0','0')", Name)
@@ -151,6 +161,7 @@ Public Class MaintenanceOrderTests
     ''' <summary>Clicks the button of the grid's first row, as a user selects it.</summary>
     Private Shared Sub Click(Grid As DataGridView)
         Grid.CurrentCell = Grid(0, 0)
+        Grid.Rows(0).Selected = True
         GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, 0)})
     End Sub
 
@@ -171,8 +182,6 @@ Public Class MaintenanceOrderTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Form.Dispose()
-        Next
+        Close_Forms()
     End Sub
 End Class

@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Answers the program's message boxes while a test drives its forms: a timer on the UI thread
 ''' finds each open message box, keeps its text, and closes it with the next answer given
-''' (the last answer repeats). Texts holds what each box said, in order.
+''' (the last answer repeats). Texts holds what each box said, in order. The dialog of an error
+''' that the program leaves uncaught is closed too, so a test fails on it instead of hanging.
 ''' </summary>
 Public Class MessageBoxAnswerer
     Implements IDisposable
@@ -9,7 +10,6 @@ Public Class MessageBoxAnswerer
     Public ReadOnly Texts As New List(Of String)
     Private ReadOnly answers As Queue(Of DialogResult)
     Private last As DialogResult
-    Private lastBox As Form, lastAnswer As DialogResult
     Private WithEvents timer As New Timer With {.Interval = 20}
 
     Public Sub New(ParamArray answers As DialogResult())
@@ -21,13 +21,8 @@ Public Class MessageBoxAnswerer
     Private Sub Tick(sender As Object, e As EventArgs) Handles timer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
-                ' A box answered before its dialog loop began is still open: answer it again, once counted.
-                If f IsNot lastBox Then
-                    lastBox = f
-                    Texts.Add(String.Join(" ", AllTexts(f).Where(Function(t) t <> "")))
-                    lastAnswer = If(answers.Count > 0, answers.Dequeue(), last)
-                End If
-                f.DialogResult = lastAnswer
+                Texts.Add(String.Join(" ", AllTexts(f).Where(Function(t) t <> "")))
+                f.DialogResult = If(answers.Count > 0, answers.Dequeue(), last)
             End If
         Next
     End Sub

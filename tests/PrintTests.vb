@@ -5,18 +5,12 @@
 Public Class PrintTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
-
     Private ReadOnly Details As Frm_Operations_Invoice_Details
 
     Public Sub New(Database As SqlServerFixture)
         If Scalar("select ID from Clients where Name='Invoice Client'") = "" Then
             Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Invoice Client',0,'70333444','Beirut','0','0')")
-            Scalar("insert into order_main (I_ID,C_ID,O_date) select 41,ID,'2024-03-05 10:00:00' from Clients where Name='Invoice Client'")
+            Scalar("insert into order_main (I_ID,C_ID,O_date) values (41,@P0,'2024-03-05 10:00:00')", Scalar("select ID from Clients where Name='Invoice Client'"))
             Scalar("insert into order_Details (Ref_Number,Description,Weight_Gold,Entry_Date,Final_Price,delete_flag) values ('R-100','Ring',4.5,'2024-03-05 10:00:00',350,'0')")
         End If
         Forms.Frm_Main.Printer_Cashier = "PDF"
@@ -49,17 +43,7 @@ Public Class PrintTests
         Assert.Contains(Printed.Skip(3), Function(Line) Line.StartsWith("R-100" & vbTab & "Ring" & vbTab) AndAlso Line.Contains("Invoice Client"))
     End Sub
 
-    Private Shared Function Scalar(sql As String) As String
-        Dim Result As New DataTable
-        Using adp As New SqlDataAdapter(sql, Configuration.ConfigurationManager.AppSettings.Get(0))
-            adp.Fill(Result)
-        End Using
-        Return If(Result.Rows.Count = 0, "", Convert.ToString(Result.Rows(0)(0)))
-    End Function
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Form.Dispose()
-        Next
+        Close_Forms()
     End Sub
 End Class

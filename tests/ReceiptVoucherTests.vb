@@ -21,8 +21,8 @@ Public Class ReceiptVoucherTests
         Dim Client_ID = Scalar("select ID from Clients where Name='Receipt Client'")
         Using Box As New MessageBoxAnswerer(DialogResult.OK)
             Forms.Frm_Login.Show()
-            Forms.Frm_Login.T_USER.Text = "admin"
-            Forms.Frm_Login.t_password.Text = "admin"
+            Forms.Frm_Login.T_USER.Text = "SUPPORT"
+            Forms.Frm_Login.t_password.Text = "support"
             Forms.Frm_Login.B_Login.PerformClick()
         End Using
 
@@ -75,8 +75,6 @@ Public Class ReceiptVoucherTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Form.Dispose()
-        Next
+        Close_Forms()
     End Sub
 End Class

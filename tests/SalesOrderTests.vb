@@ -20,10 +20,10 @@ Public Class SalesOrderTests
             ' An open day and shift, this counter's printers, the day's gold price, a seller, a
             ' manager and a category of rings.
             Scalar("insert into Operation_Day (Operation_Day,Status,Order_ID) values (@P0,'0',1)", Today)
-            Scalar("insert into Operation_Shift (Operation_Day,Status,Order_ID,Shift_ID,Counter,Employee) values (@P0,'0',1,1,'1','ADMIN')", Today)
-            Scalar("insert into Setup_Printers (Counter,Cashier,Barcode) values ('1','Cashier Printer','Label Printer')")
+            Scalar("insert into Operation_Shift (Operation_Day,Status,Order_ID,Shift_ID,Counter,Employee) values (@P0,'0',1,1,'1','SUPPORT')", Today)
+            Scalar("update Setup_Printers set Cashier='Cashier Printer',Barcode='Label Printer' where Counter='1'")
             Scalar("update Exchange_Rates set Gold_Selling_18K=60")
-            Scalar("update Users set Password=@P0", Global.SyriLix.Security1.encryptString("admin"))
+            Scalar("update Users set Password=@P0", Global.SyriLix.Security1.encryptString("support"))
             Scalar("insert into Users (User_Name,Access_Right,Password,Code,Delete_Flag) values ('SELLER','3',@P0,'1111','0')", Global.SyriLix.Security1.encryptString("seller"))
             Scalar("insert into Users (User_Name,Access_Right,Password,Code,Delete_Flag) values ('MANAGER','1',@P0,'4321','0')", Global.SyriLix.Security1.encryptString("manager"))
             Scalar("insert into Setup_Category (Category,Delete_Flag) values ('Rings','0')")
@@ -33,7 +33,7 @@ Public Class SalesOrderTests
 
     <Fact>
     Public Sub A_sale_paid_in_part_closes_as_an_invoice_on_the_clients_account()
-        Sign_In("admin", "admin")
+        Sign_In("SUPPORT", "support")
         Dim Client_ID = New_Client("Sales Client")
         New_Stock("GOLD STOCK", "R100", 3)
         New_Stock("STOCK", "D200", 600, 1000)
@@ -182,8 +182,6 @@ Public Class SalesOrderTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Form.Dispose()
-        Next
+        Close_Forms()
     End Sub
 End Class

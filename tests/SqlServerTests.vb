@@ -68,6 +68,17 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
+    Public Sub A_datetime_copied_by_insert_select_is_stored_as_by_values()
+        Dim Moment = New DateTime(2024, 1, 5, 10, 30, 0)
+        Execute("insert into Stub_Test (Name, Entry_Date) values ('values', @Date)", Moment)
+        Execute("insert into Stub_Test (Name, Entry_Date) select 'parameter', @Date", Moment)
+        Execute("insert into Stub_Test (Name, Entry_Date) select 'text', @Date", CStr(Moment))
+
+        Assert.Equal(2, Execute("select count(*) from Stub_Test A, Stub_Test B where A.Name = 'values' and B.Name <> 'values' and A.Entry_Date = B.Entry_Date " &
+                                "and convert(varchar(10), A.Entry_Date, 103) = convert(varchar(10), B.Entry_Date, 103)"))
+    End Sub
+
+    <Fact>
     Public Sub Plus_joins_strings_and_adds_numbers()
         Execute("insert into Stub_Test (Name, Qty, Amount) values (@Name, @Qty, @Amount)", "Gold", 2, 1.5D)
 

@@ -5,10 +5,10 @@ set -eu
 cd "$(dirname "$0")/.."
 dotnet build tests/SyriLix.Tests.vbproj -nologo -clp:ErrorsOnly -v:q
 for p in stubs/*/*.vbproj; do dotnet build "$p" -nologo -clp:ErrorsOnly -v:q; done
+bash stubs/printers.sh
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
-export MONO_IOMAP=all
 set +e
-xvfb-run -a mono "$runner" tests/bin/Debug/net48/SyriLix.Tests.dll -noshadow -parallel none -xml tests/bin/results.xml
+timeout 2400 xvfb-run -a mono "$runner" tests/bin/Debug/net48/SyriLix.Tests.dll -noshadow -parallel none -xml tests/bin/results.xml
 rc=$?
 set -e
 python3 - <<'PY'

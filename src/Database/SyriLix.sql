@@ -496,7 +496,7 @@ CREATE TABLE [dbo].[Product] (
     [Product]                  nvarchar(255) NULL,
     [Qty]                      float NULL,
     [Description]              nvarchar(500) NULL,
-    [Image]                    varbinary(max) NULL,
+    [Image]                    nvarchar(255) NULL,
     [Status]                   nvarchar(255) NULL,
     [Delete_Flag]              nvarchar(10) NULL,
     [Estimated_Weight]         float NULL,
@@ -1346,7 +1346,9 @@ GO
 -- the start reads before anyone can enter them: one exchange-rate row (read by Frm_Main_Load and
 -- the rates screen), one opening funds row (read by the funds screen that Start Day opens), the
 -- printers of counter 1 (the program only updates this row; PDF is the CUPS queue of start.sh)
--- and the SMS sender id that the SMS screens list (nothing in the program adds one).
+-- the SMS sender id that the SMS screens list (nothing in the program adds one) and supplier 0,
+-- the "no supplier" that a new special or maintenance order line starts with (their grids join
+-- the lines to Suppliers; it is deleted, so the supplier lists leave it out).
 INSERT INTO [dbo].[Users] ([User_Name], [Access_Right], [Password], [Delete_Flag]) VALUES (N'SUPPORT', N'2', N'oYYDCG5b3534jMyfWgg/7Qk+gZl26HRWt02vy9cBERQ=', N'0')
 GO
 INSERT INTO [dbo].[Exchange_Rates] ([Ounce], [LBP_Rate_Sell], [LBP_Rate_Buy], [EUR_Rate_Sell], [EUR_Rate_Buy], [Diamond_Buying], [Diamond_Selling], [Gold_Buying_18K], [Gold_Buying_21K], [Gold_Buying_14K], [Gold_Buying_18K_Real], [Gold_Buying_21K_Real], [Gold_Buying_14K_Real], [Gold_Selling_18K], [Gold_Selling_21K], [Gold_Selling_14K]) VALUES (0, 1, 1, 1, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)
@@ -1356,4 +1358,10 @@ GO
 INSERT INTO [dbo].[Setup_Printers] ([Counter], [Barcode], [Cashier], [Orders_1], [Orders_2]) VALUES (N'1', N'PDF', N'PDF', N'PDF', N'PDF')
 GO
 INSERT INTO [dbo].[Setup_Sender_Id] ([Sender_Id]) VALUES (N'ShopSender')
+GO
+SET IDENTITY_INSERT [dbo].[Suppliers] ON
+GO
+INSERT INTO [dbo].[Suppliers] ([ID], [Name], [Account_Balance], [Account_Balance_Gold], [Delete_Flag]) VALUES (0, N'No Supplier', 0, 0, N'1')
+GO
+SET IDENTITY_INSERT [dbo].[Suppliers] OFF
 GO

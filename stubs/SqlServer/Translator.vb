@@ -1,7 +1,7 @@
 ' The T-SQL of the SQL Server stand-in (see SqlServer.vb), translated to SQLite: the statements
 ' the program sends and the schema's CREATE TABLE. Names are quoted `name`; + goes to tplus,
-' which joins text and adds numbers; values written to a datetime column go through tdate, and
-' those written to a number column through tnum.
+' which joins text and adds numbers; values written to a datetime column (by VALUES, SELECT or
+' SET) go through tdate, and those written to a number column through tnum.
 
 ''' <summary>One word (w), quoted name (q), string (s), number (n), @variable (p) or operator (o).</summary>
 Public Class Token
@@ -110,6 +110,12 @@ Public Class Translator
                             Next
                             I = Close + 1
                         Loop While I < T.Count AndAlso T(I).Up = ","
+                    ElseIf I < T.Count AndAlso T(I).Up = "SELECT" Then
+                        ' INSERT ... SELECT: the select goes in a WITH, whose columns c0, c1... go through the same functions.
+                        Dim Names = String.Join(", ", Columns.Select(Function(C, N) "c" & N))
+                        T.InsertRange(I, Tokenize("WITH Insert_Select (" & Names & ") AS ("))
+                        For N = 0 To Columns.Count - 1 : Wrap.Add(Tuple.Create(T.Count + 2 + 2 * N, T.Count + 3 + 2 * N, Store_Function(Stores, Table, Columns(N)))) : Next
+                        T.AddRange(Tokenize(") SELECT " & Names & " FROM Insert_Select"))
                     End If
                 End If
             Case "UPDATE"
