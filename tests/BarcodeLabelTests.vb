@@ -4,12 +4,13 @@
 ''' Directory" folder.
 ''' </summary>
 Public Class BarcodeLabelTests
-    Implements IClassFixture(Of SqlServerFixture)
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
 
     Private ReadOnly Labels_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Label Output Directory")
 
     Public Sub New(Database As SqlServerFixture)
         Forms.Frm_Main.Printer_Barcode = "Label Printer"
+        Forms.Frm_Main.TIMER_Orders_Counter.Enabled = False
         Forms.Frm_Login.T_USER.Text = "SUPPORT"
     End Sub
 
@@ -105,4 +106,7 @@ Public Class BarcodeLabelTests
             Return Convert.ToString(cmd.ExecuteScalar())
         End Using
     End Function
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Close_Forms()
+    End Sub
 End Class

@@ -4,7 +4,7 @@
 ''' and items added to an existing one.
 ''' </summary>
 Public Class DiamondStockTests
-    Implements IClassFixture(Of SqlServerFixture)
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
 
     Private ReadOnly Labels_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Label Output Directory")
 
@@ -160,4 +160,7 @@ Public Class DiamondStockTests
             Return Convert.ToString(cmd.ExecuteScalar())
         End Using
     End Function
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Close_Forms()
+    End Sub
 End Class

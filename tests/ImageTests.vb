@@ -4,7 +4,7 @@
 ''' purchase orders are re-encoded as smaller JPEGs.
 ''' </summary>
 Public Class ImageTests
-    Implements IClassFixture(Of SqlServerFixture)
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
 
     Public Sub New(Database As SqlServerFixture)
         Forms.Frm_Login.T_USER.Text = "admin"
@@ -77,5 +77,8 @@ Public Class ImageTests
         End Using
         Assert.True(New IO.FileInfo(Folder & "saved.jpg").Length < New IO.FileInfo(Best_Jpeg).Length)
         IO.Directory.Delete(Folder, True)
+    End Sub
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Close_Forms()
     End Sub
 End Class

@@ -14,6 +14,7 @@ Public Class PrintTests
             Scalar("insert into order_Details (Ref_Number,Description,Weight_Gold,Entry_Date,Final_Price,delete_flag) values ('R-100','Ring',4.5,'2024-03-05 10:00:00',350,'0')")
         End If
         Forms.Frm_Main.Printer_Cashier = "PDF"
+        Forms.Frm_Main.TIMER_Orders_Counter.Enabled = False
         Forms.Frm_Main.Crystal_Report = Configuration.ConfigurationManager.AppSettings("Crystal Report Directory")
         Details = Forms.Frm_Operations_Invoice_Details
         Details.Show()

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Starts the SMS gateway stand-in (stubs/SmsGateway) for a test class, on the port of the
-''' "SMS Gateway" setting and with a fresh folder; Messages reads back what it kept.
+''' Starts the SMS gateway stand-in (stubs/SmsGateway) for a test class, on a free port that the
+''' "SMS Gateway" setting is pointed at, and with a fresh folder; Messages reads back what it kept.
 ''' </summary>
 Public Class SmsGatewayFixture
     Implements IDisposable
@@ -9,12 +9,9 @@ Public Class SmsGatewayFixture
     Private ReadOnly Gateway As Diagnostics.Process
 
     Public Sub New()
-        Dim Port = New Uri(Configuration.ConfigurationManager.AppSettings.Get("SMS Gateway")).Port
-        Dim Root = IO.Directory.GetCurrentDirectory()
-        While Not IO.Directory.Exists(IO.Path.Combine(Root, "stubs")) : Root = IO.Path.GetDirectoryName(Root) : End While
-        Gateway = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", $"stubs/SmsGateway/bin/Debug/net48/SmsGateway.exe {Port} ""{Folder}""") With {
-            .WorkingDirectory = Root, .UseShellExecute = False, .RedirectStandardOutput = True})
-        If Not If(Gateway.StandardOutput.ReadLine(), "").StartsWith("listening") Then Throw New InvalidOperationException("the SMS gateway stand-in did not start")
+        Dim Port = Free_Port()
+        Gateway = Start_Stand_In("SmsGateway", $"{Port} ""{Folder}""")
+        Set_Setting("SMS Gateway", $"http://127.0.0.1:{Port}/")
     End Sub
 
     ''' <summary>Each message kept: id, time, bulk id, sender, coding, mobile, text.</summary>

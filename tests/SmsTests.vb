@@ -3,7 +3,7 @@
 ''' stand-ins.
 ''' </summary>
 Public Class SmsTests
-    Implements IClassFixture(Of SqlServerFixture), IClassFixture(Of SmsGatewayFixture)
+    Implements IClassFixture(Of SqlServerFixture), IClassFixture(Of SmsGatewayFixture), IDisposable
 
     Private ReadOnly Gateway As SmsGatewayFixture
 
@@ -80,4 +80,7 @@ Public Class SmsTests
             Return Convert.ToString(cmd.ExecuteScalar())
         End Using
     End Function
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Close_Forms()
+    End Sub
 End Class

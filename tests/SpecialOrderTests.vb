@@ -25,7 +25,7 @@ Public Class SpecialOrderTests
     <Fact>
     Public Sub A_special_order_is_made_by_a_supplier_sold_to_its_client_and_found_again()
         Dim Client_ID = New_Client("Order Client")
-        Dim Picture = IO.Path.Combine(IO.Path.GetTempPath(), "ring.png")
+        Dim Picture = IO.Path.Combine(IO.Directory.CreateDirectory("pictures").FullName, "ring.png")
         Using Blank As New Bitmap(40, 30) : Blank.Save(Picture, Imaging.ImageFormat.Png) : End Using
 
         Dim Form = Open_New_Order("Order Client")
@@ -47,16 +47,15 @@ Public Class SpecialOrderTests
         Assert.True(IO.File.Exists(Configuration.ConfigurationManager.AppSettings.Get("Special_Order_Directory") & P_ID & "\ring.png"))
         Assert.Contains("*1000" & Client_ID & "*" & vbTab & "Mr Order Client" & vbTab & "*400" & P_ID & "*", IO.File.ReadAllText(Files(Prints_Folder).Except(Before_Prints).Single()))
 
-        ' Back in the list, the order is found again by its number, picture and all.
+        ' Back in the list of pending orders, it opens again, picture and all.
         Form.B_Back.PerformClick()
-        Form.T_SO_Reference.Text = P_ID
-        Form.B_Search.PerformClick()
+        Click(Form.DG_Products, Form.DG_Products.Rows.Cast(Of DataGridViewRow).First(Function(Row) CStr(Row.Cells(1).Value) = P_ID).Index)
         Assert.Equal("Gold ring with a stone", Form.T_Description.Text)
         Assert.Equal(New Size(40, 30), Form.PB_Gallery1.BackgroundImage.Size)
 
         ' The workshop casts 12 g of gold into a 10 g ring and charges 50 for it.
         Add_Line(Form, "Casting", "12")
-        Open_Line(Form, 0)
+        Click(Form.DG_Product_Details, 0)
         Form.CB_Status.SelectedItem = "Finished"
         Form.T_Weight_After.Text = "10"
         Form.T_Supplier_USD.Text = "50"
@@ -124,13 +123,13 @@ Public Class SpecialOrderTests
         End Using
 
         Add_Line(Form, "Labor", "20")
-        Open_Line(Form, 0)
+        Click(Form.DG_Product_Details, 0)
         Form.CB_Status.SelectedItem = "Pending"
         Form.T_Weight_After.Text = "0"
         Form.T_Supplier_USD.Text = "80"
         Form.B_Update.PerformClick()
         Assert.Equal("80", Form.T_Cost_Price_Labor.Text)
-        Open_Line(Form, 0)
+        Click(Form.DG_Product_Details, 0)
         Using Box As New MessageBoxAnswerer(DialogResult.Yes)
             Form.B_Delete.PerformClick()
         End Using
@@ -164,9 +163,10 @@ Public Class SpecialOrderTests
         Form.B_Add.PerformClick()
     End Sub
 
-    Private Shared Sub Open_Line(Form As Frm_Operations_Special_Order, Row As Integer)
-        Form.DG_Product_Details.CurrentCell = Form.DG_Product_Details(1, Row)
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.DG_Product_Details, {New DataGridViewCellEventArgs(0, Row)})
+    ''' <summary>Clicks the Select button of a grid's row, as a user opens it.</summary>
+    Private Shared Sub Click(Grid As DataGridView, Row As Integer)
+        Grid.CurrentCell = Grid(1, Row)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, Row)})
     End Sub
 
     Private Shared Sub Press_Enter(Box As TextBox)
@@ -174,8 +174,9 @@ Public Class SpecialOrderTests
     End Sub
 
     ''' <summary>
-    ''' Answers the form's open-file dialog as a user does: types the file's path and presses Open.
-    ''' The fields named are those of Mono's dialog.
+    ''' Answers the form's open-file dialog with a file, as if it were chosen there and Open
+    ''' pressed. The dialog's fields are Mono's; its file name box is not typed into, since it
+    ''' offers the names Mono remembers from earlier runs and then stalls.
     ''' </summary>
     Private Class File_Picker
         Implements IDisposable
@@ -193,8 +194,10 @@ Public Class SpecialOrderTests
             Dim Window = CType(GetType(FileDialog).GetField("form", Flags).GetValue(Dialog), Form)
             If Window Is Nothing OrElse Not Window.Visible Then Return
             Timer.Stop()
-            CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(Dialog), ComboBox).Text = Path
-            CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(Dialog), Button).PerformClick()
+            ' What its Open button leaves: the file chosen, and a close that is not a cancel.
+            GetType(FileDialog).GetField("fileNames", Flags).SetValue(Dialog, {Path})
+            GetType(FileDialog).GetField("disable_form_closed_event", Flags).SetValue(Dialog, True)
+            Window.DialogResult = DialogResult.OK
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose

@@ -4,7 +4,7 @@
 ''' report engine's stand-ins), another is deleted, and an item moved to another category renumbered.
 ''' </summary>
 Public Class StockMaintenanceTests
-    Implements IClassFixture(Of SqlServerFixture)
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
 
     Private ReadOnly Prints_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Print Output Directory")
     Private ReadOnly Labels_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Label Output Directory")
@@ -127,4 +127,7 @@ Public Class StockMaintenanceTests
             Return Convert.ToString(cmd.ExecuteScalar())
         End Using
     End Function
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Close_Forms()
+    End Sub
 End Class

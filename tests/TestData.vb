@@ -10,6 +10,40 @@ Friend Module TestData
         End Get
     End Property
 
+    ''' <summary>A port on 127.0.0.1 that nothing listens on now.</summary>
+    Public Function Free_Port() As Integer
+        Dim Free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Free.Start()
+        Free_Port = CType(Free.LocalEndpoint, Net.IPEndPoint).Port
+        Free.Stop()
+    End Function
+
+    ''' <summary>The repository: the test runner works in the tests' output folder below it.</summary>
+    Public Function Root() As String
+        Root = IO.Directory.GetCurrentDirectory()
+        While Not IO.Directory.Exists(IO.Path.Combine(Root, "stubs")) : Root = IO.Path.GetDirectoryName(Root) : End While
+    End Function
+
+    ''' <summary>Starts a stand-in from stubs/ under mono and waits for its "listening" line.</summary>
+    Public Function Start_Stand_In(Name As String, Arguments As String) As Diagnostics.Process
+        Start_Stand_In = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", $"stubs/{Name}/bin/Debug/net48/{Name}.exe {Arguments}") With {
+            .WorkingDirectory = Root(), .UseShellExecute = False, .RedirectStandardOutput = True})
+        If Not If(Start_Stand_In.StandardOutput.ReadLine(), "").StartsWith("listening") Then
+            If Not Start_Stand_In.HasExited Then Start_Stand_In.Kill()
+            Throw New InvalidOperationException($"the {Name} stand-in did not start")
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Changes an appSettings entry for the program under test: Mono's ConfigurationManager hands
+    ''' out appSettings afresh from the configuration it has read, so the next read sees the value.
+    ''' </summary>
+    Public Sub Set_Setting(Key As String, Value As String)
+        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+        Dim Config_System = GetType(Configuration.ConfigurationManager).GetField("configSystem", Flags).GetValue(Nothing)
+        CType(Config_System.GetType().GetProperty("Configuration", Flags).GetValue(Config_System), Configuration.Configuration).AppSettings.Settings(Key).Value = Value
+    End Sub
+
     Public Function Table(sql As String, ParamArray Values As Object()) As DataTable
         Dim Result As New DataTable
         Using adp As New SqlDataAdapter(sql, Configuration.ConfigurationManager.AppSettings.Get(0))
