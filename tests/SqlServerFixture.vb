@@ -16,7 +16,7 @@ Public Class SqlServerFixture
         Server = Start_Stand_In("SqlServer", $"{Port} ""{Folder}"" {String.Join(" ", Schemas)}")
         ' The placeholder picture that the program loads from the literal path C:\Backoffice\Gallery\Empty.jpg.
         IO.File.Copy(IO.Path.Combine(Root(), "src/Gallery/Empty.jpg"), "C:\Backoffice\Gallery\Empty.jpg", True)
-        Connection_String = $"Data Source=127.0.0.1,{Port};Initial Catalog=SyriLix;User ID=sa;Password=sa;Encrypt=False"
+        Connection_String = $"Data Source=127.0.0.1,{Port};Initial Catalog=SyriLix;User ID=sa;Password=sa;Encrypt=False;Connect Timeout=3"
         Set_Setting(Configuration.ConfigurationManager.AppSettings.GetKey(0), Connection_String)
         Set_Setting("Cloud Connectionstring", Connection_String.Replace("SyriLix", "CloudDatabase"))
     End Sub

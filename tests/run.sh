@@ -8,7 +8,7 @@ for p in stubs/*/*.vbproj; do dotnet build "$p" -nologo -clp:ErrorsOnly -v:q; do
 bash stubs/printers.sh
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 set +e
-timeout 2400 xvfb-run -a mono "$runner" tests/bin/Debug/net48/SyriLix.Tests.dll -noshadow -parallel none -xml tests/bin/results.xml
+timeout 2400 xvfb-run -a mono "$runner" tests/bin/Debug/net48/SyriLix.Tests.dll -noshadow -parallel none -verbose -xml tests/bin/results.xml
 rc=$?
 set -e
 python3 - <<'PY'
