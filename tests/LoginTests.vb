@@ -139,10 +139,5 @@ Public Class LoginTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Close_Forms()
-        ' Setting a default instance to Nothing disposes it, hidden ones too (an unloaded Frm_Main's
-        ' order counter timer fails on its unset connection).
-        Forms.Frm_Main = Nothing
-        Forms.Frm_Login = Nothing
-        Forms.Frm_LOGO = Nothing
     End Sub
 End Class
