@@ -8,11 +8,6 @@ Public Class DiamondStockTests
 
     Private ReadOnly Labels_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Label Output Directory")
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
 
     Public Sub New(Database As SqlServerFixture)
         Forms.Frm_Login.T_USER.Text = "admin"
@@ -23,13 +18,13 @@ Public Class DiamondStockTests
 
     <Fact>
     Public Sub A_new_diamond_item_is_labelled_and_found_in_the_reports_and_stock_maintenance()
-        Execute("insert into Setup_Category (Category,Prefix,Delete_Flag,Other_Flag) values ('Diamond Rings','D','0','0')")
-        Execute("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Solitaire',ID,'0' from Setup_Category where Category='Diamond Rings'")
-        Execute("insert into Setup_Type_Stone (Type_Stone) values ('Brilliant')")
-        Execute("insert into Setup_Quality_Diamond (Quality_Diamond) values ('VS1')")
-        Execute("insert into Setup_Color (Item_Color) values ('White')")
-        Execute("insert into Setup_Size (Item_Size) values ('52')")
-        Execute("insert into Suppliers (Name,Type,Delete_Flag) values ('Diamond House','Stock','0')")
+        Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag,Other_Flag) values ('Diamond Rings','D','0','0')")
+        Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Solitaire',ID,'0' from Setup_Category where Category='Diamond Rings'")
+        Scalar("insert into Setup_Type_Stone (Type_Stone) values ('Brilliant')")
+        Scalar("insert into Setup_Quality_Diamond (Quality_Diamond) values ('VS1')")
+        Scalar("insert into Setup_Color (Item_Color) values ('White')")
+        Scalar("insert into Setup_Size (Item_Size) values ('52')")
+        Scalar("insert into Suppliers (Name,Type,Delete_Flag) values ('Diamond House','Stock','0')")
         Dim Before = Label_Files()
         Dim Entry = Forms.Frm_Operations_Stock_Diamond_Other_New
         Using Box As New MessageBoxAnswerer(DialogResult.OK)
@@ -92,7 +87,7 @@ Public Class DiamondStockTests
 
     <Fact>
     Public Sub Adding_items_raises_the_quantities_and_shows_in_the_diamond_report()
-        Execute("insert into Stock (Stock_Type,Ref_Number,S_ID,Description,Category,Qty,Qty_B,Cost_Price_USD,Selling_Price_USD,Delete_Flag) values ('STOCK','D301','1','Pearl earrings','Pearls','3','0','40','95','0')")
+        Scalar("insert into Stock (Stock_Type,Ref_Number,S_ID,Description,Category,Qty,Qty_B,Cost_Price_USD,Selling_Price_USD,Delete_Flag) values ('STOCK','D301','1','Pearl earrings','Pearls','3','0','40','95','0')")
         Dim Form = Forms.Frm_Operations_Stock_Diamond_Add_Items
         Using Box As New MessageBoxAnswerer(DialogResult.OK)
             Form.Show()
@@ -106,7 +101,7 @@ Public Class DiamondStockTests
             Assert.Equal({"Items updated successfully"}, Box.Texts)
             Form.Close()
         End Using
-        Assert.Equal("5|1", Execute("select cast(Qty as nvarchar) + '|' + cast(Qty_B as nvarchar) from Stock where Ref_Number='D301'"))
+        Assert.Equal("5|1", Scalar("select cast(Qty as nvarchar) + '|' + cast(Qty_B as nvarchar) from Stock where Ref_Number='D301'"))
 
         ' The movement view lists the addition with the totals it left.
         Dim Diamonds = Forms.Frm_Reports_Diamonds_Stock
@@ -119,9 +114,9 @@ Public Class DiamondStockTests
 
     <Fact>
     Public Sub An_item_without_supplier_and_an_addition_without_reason_are_refused()
-        Execute("insert into Setup_Category (Category,Prefix,Delete_Flag,Other_Flag) values ('Pearl Sets','P','0','1')")
-        Execute("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Strands',ID,'0' from Setup_Category where Category='Pearl Sets'")
-        Execute("insert into Stock (Stock_Type,Ref_Number,Description,Qty,Qty_B,Delete_Flag) values ('STOCK','P900','Pearl strand','4','0','0')")
+        Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag,Other_Flag) values ('Pearl Sets','P','0','1')")
+        Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Strands',ID,'0' from Setup_Category where Category='Pearl Sets'")
+        Scalar("insert into Stock (Stock_Type,Ref_Number,Description,Qty,Qty_B,Delete_Flag) values ('STOCK','P900','Pearl strand','4','0','0')")
         Using Box As New MessageBoxAnswerer(DialogResult.OK)
             Dim Entry = Forms.Frm_Operations_Stock_Diamond_Other_New
             Entry.Show()
@@ -144,8 +139,8 @@ Public Class DiamondStockTests
             Form.Close()
             Assert.Equal({"Supplier Is Mandatory", "Reason Is Mandatory"}, Box.Texts)
         End Using
-        Assert.Equal("1", Execute("select count(*) from Stock where Ref_Number like 'P%'"))
-        Assert.Equal("4", Execute("select Qty from Stock where Ref_Number='P900'"))
+        Assert.Equal("1", Scalar("select count(*) from Stock where Ref_Number like 'P%'"))
+        Assert.Equal("4", Scalar("select Qty from Stock where Ref_Number='P900'"))
     End Sub
 
     Private Function Label_Files() As String()
@@ -153,13 +148,6 @@ Public Class DiamondStockTests
         Return IO.Directory.GetFiles(Labels_Folder)
     End Function
 
-    Private Shared Function Execute(sql As String) As String
-        Using con As New SqlConnection(Configuration.ConfigurationManager.AppSettings.Get(0))
-            Dim cmd As New SqlCommand(sql, con)
-            con.Open()
-            Return Convert.ToString(cmd.ExecuteScalar())
-        End Using
-    End Function
     Public Sub Dispose() Implements IDisposable.Dispose
         Close_Forms()
     End Sub

@@ -6,11 +6,6 @@
 Public Class ExpensesTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
 
     Public Sub New(Database As SqlServerFixture)
         Forms.Frm_Login.T_USER.Text = "ADMIN"

@@ -10,11 +10,6 @@ Public Class MaintenanceOrderTests
     Private ReadOnly Gateway As SmsGatewayFixture
     Private ReadOnly Prints_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Print Output Directory")
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
 
     Public Sub New(Database As SqlServerFixture, Gateway As SmsGatewayFixture)
         Me.Gateway = Gateway
@@ -168,17 +163,6 @@ Public Class MaintenanceOrderTests
     Private Shared Function Files(Folder As String) As String()
         IO.Directory.CreateDirectory(Folder)
         Return IO.Directory.GetFiles(Folder)
-    End Function
-
-    Private Shared Function Scalar(sql As String, ParamArray Values As Object()) As String
-        Dim Result As New DataTable
-        Using adp As New SqlDataAdapter(sql, Configuration.ConfigurationManager.AppSettings.Get(0))
-            For i = 0 To Values.Length - 1
-                adp.SelectCommand.Parameters.AddWithValue("@P" & i, Values(i))
-            Next
-            adp.Fill(Result)
-        End Using
-        Return If(Result.Rows.Count = 0, "", Convert.ToString(Result.Rows(0)(0)))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -5,11 +5,6 @@
 Public Class PurchaseOrderTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
 
     Private ReadOnly Labels_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Label Output Directory")
 
@@ -23,8 +18,8 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub Two_gold_pieces_are_labelled_stocked_and_credited_to_the_supplier()
-        Execute("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Rings','R','0')")
-        Execute("insert into Suppliers (Name,Type,Account_Balance,Account_Balance_Gold,Delete_Flag) values ('Gold House','Stock',1000,50,'0')")
+        Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Rings','R','0')")
+        Scalar("insert into Suppliers (Name,Type,Account_Balance,Account_Balance_Gold,Delete_Flag) values ('Gold House','Stock',1000,50,'0')")
         Dim Camera_Image = Configuration.ConfigurationManager.AppSettings.Get("Camera Image")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Camera_Image))
         Using Frame As New Bitmap(160, 120)
@@ -64,12 +59,12 @@ Public Class PurchaseOrderTests
         Assert.Contains("Barcode: R102" & Environment.NewLine, Printed(1))
         Assert.Contains("Loss: 10%", Printed(1))
 
-        Dim S_ID = Execute("select ID from Suppliers where Name='Gold House'")
+        Dim S_ID = Scalar("select ID from Suppliers where Name='Gold House'")
         Assert.Equal({"R101 1 5", "R102 1 4"}, Rows("select Ref_Number,Qty,Weight_Gold from Stock where S_ID=" & S_ID & " order by ID"))
-        Dim Picture = Execute("select Image_File_Directory from Stock where Ref_Number='R101'")
+        Dim Picture = Scalar("select Image_File_Directory from Stock where Ref_Number='R101'")
         Assert.StartsWith(Configuration.ConfigurationManager.AppSettings.Get("Monture_Directory"), Picture)
         Assert.True(IO.File.Exists(Picture))
-        Assert.True(IO.File.Exists(Execute("select Image_File_Directory from Purchase_Order_Details where Ref_Number='R101'")))
+        Assert.True(IO.File.Exists(Scalar("select Image_File_Directory from Purchase_Order_Details where Ref_Number='R101'")))
 
         ' The supplier's statement, opened as its menu does, shows the order's credit.
         Forms.Frm_LookUp.Receiver = "Supplier Statement"
@@ -95,8 +90,8 @@ Public Class PurchaseOrderTests
             Assert.Equal({"Supplier is mandatory", "Add at least one item before saving"}, Box.Texts)
         End Using
         Assert.False(PO.Visible)
-        Assert.Equal("0", Execute("select count(*) from Purchase_Order_Details where PO_ID=" & PO.T_PO_ID.Text))
-        Assert.Equal("0", Execute("select count(*) from Supplier_Statement where R_ID=" & PO.T_PO_ID.Text))
+        Assert.Equal("0", Scalar("select count(*) from Purchase_Order_Details where PO_ID=" & PO.T_PO_ID.Text))
+        Assert.Equal("0", Scalar("select count(*) from Supplier_Statement where R_ID=" & PO.T_PO_ID.Text))
     End Sub
 
     ''' <summary>Fills in one piece of the category Rings, takes its picture when asked, and adds it.</summary>
@@ -126,14 +121,6 @@ Public Class PurchaseOrderTests
             Dim Result As New DataTable
             adp.Fill(Result)
             Return Result.Rows.Cast(Of DataRow).Select(Function(Row) String.Join(" ", Row.ItemArray)).ToArray()
-        End Using
-    End Function
-
-    Private Shared Function Execute(sql As String) As String
-        Using con As New SqlConnection(Configuration.ConfigurationManager.AppSettings.Get(0))
-            Dim cmd As New SqlCommand(sql, con)
-            con.Open()
-            Return Convert.ToString(cmd.ExecuteScalar())
         End Using
     End Function
 

@@ -5,11 +5,6 @@
 Public Class ReceiptVoucherTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
 
     Public Sub New(Database As SqlServerFixture)
     End Sub

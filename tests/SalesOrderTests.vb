@@ -9,11 +9,6 @@ Public Class SalesOrderTests
     Private ReadOnly Prints_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Print Output Directory")
     Private ReadOnly Labels_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Label Output Directory")
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
 
     Public Sub New(Database As SqlServerFixture)
         If Scalar("select count(*) from Setup_Category") = "0" Then
@@ -116,15 +111,6 @@ Public Class SalesOrderTests
         Assert.Equal("1", Scalar("select O_Status from Order_Main where C_ID=@P0", Client_ID))
     End Sub
 
-    Private Shared Sub Sign_In(User As String, Password As String)
-        Using Box As New MessageBoxAnswerer(DialogResult.OK)
-            Forms.Frm_Login.Show()
-            Forms.Frm_Login.T_USER.Text = User
-            Forms.Frm_Login.t_password.Text = Password
-            Forms.Frm_Login.B_Login.PerformClick()
-        End Using
-    End Sub
-
     Private Shared Function Open_Order(Client_ID As String, Name As String) As Frm_Operations_Sales_Order
         ' As the gold purchase hands a client to a new order.
         Dim Form = Forms.Frm_Operations_Sales_Order
@@ -163,22 +149,6 @@ Public Class SalesOrderTests
     Private Shared Function Files(Folder As String) As String()
         IO.Directory.CreateDirectory(Folder)
         Return IO.Directory.GetFiles(Folder)
-    End Function
-
-    Private Shared Function Table(sql As String, ParamArray Values As Object()) As DataTable
-        Dim Result As New DataTable
-        Using adp As New SqlDataAdapter(sql, Configuration.ConfigurationManager.AppSettings.Get(0))
-            For i = 0 To Values.Length - 1
-                adp.SelectCommand.Parameters.AddWithValue("@P" & i, Values(i))
-            Next
-            adp.Fill(Result)
-        End Using
-        Return Result
-    End Function
-
-    Private Shared Function Scalar(sql As String, ParamArray Values As Object()) As String
-        Dim Result = Table(sql, Values)
-        Return If(Result.Rows.Count = 0, "", Convert.ToString(Result.Rows(0)(0)))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

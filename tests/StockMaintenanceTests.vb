@@ -9,11 +9,6 @@ Public Class StockMaintenanceTests
     Private ReadOnly Prints_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Print Output Directory")
     Private ReadOnly Labels_Folder As String = Configuration.ConfigurationManager.AppSettings.Get("Label Output Directory")
 
-    Private Shared ReadOnly Property Forms As Global.SyriLix.My.MyProject.MyForms
-        Get
-            Return Global.SyriLix.My.MyProject.Forms
-        End Get
-    End Property
 
     Public Sub New(Database As SqlServerFixture)
         Forms.Frm_Login.T_USER.Text = "admin"
@@ -21,10 +16,10 @@ Public Class StockMaintenanceTests
         Forms.Frm_Main.Printer_Barcode = "Label Printer"
         Forms.Frm_Main.Crystal_Report = "data/reports/"
         Forms.Frm_Main.TIMER_Orders_Counter.Enabled = False
-        If Execute("select count(*) from Setup_Category where Category='Rings'") = "0" Then
-            Execute("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Rings','R','0')")
-            Execute("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Sets','S','0')")
-            Execute("insert into Suppliers (Name,Type,Delete_Flag) values ('Stone House','Stock','0')")
+        If Scalar("select count(*) from Setup_Category where Category='Rings'") = "0" Then
+            Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Rings','R','0')")
+            Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Sets','S','0')")
+            Scalar("insert into Suppliers (Name,Type,Delete_Flag) values ('Stone House','Stock','0')")
         End If
     End Sub
 
@@ -46,9 +41,9 @@ Public Class StockMaintenanceTests
             Form.B_Update.PerformClick()
             Assert.Equal("Entry Successfully updated.", Box.Texts(1))
         End Using
-        Assert.Equal("2100|4.5|0.3|0|1", Execute("select cast(Selling_Price_USD as nvarchar)+'|'+cast(Weight_Gold as nvarchar)+'|'+cast(Weight_Diamond_A as nvarchar)+'|'+cast(Qty as nvarchar)+'|'+cast(Qty_B as nvarchar) from Stock where Ref_Number='R501'"))
+        Assert.Equal("2100|4.5|0.3|0|1", Scalar("select cast(Selling_Price_USD as nvarchar)+'|'+cast(Weight_Gold as nvarchar)+'|'+cast(Weight_Diamond_A as nvarchar)+'|'+cast(Qty as nvarchar)+'|'+cast(Qty_B as nvarchar) from Stock where Ref_Number='R501'"))
         ' The trace keeps the move out of the safe and into the showroom, and the totals it left.
-        Assert.Equal("-1|1|0|1|ADMIN:Reset stones", Execute("select cast(Qty as nvarchar)+'|'+cast(Qty_B as nvarchar)+'|'+cast(Qty_Stock as nvarchar)+'|'+cast(Qty_B_Stock as nvarchar)+'|'+Reason from Stock_Trace where Ref_Number='R501' and Source='UPDATE'"))
+        Assert.Equal("-1|1|0|1|ADMIN:Reset stones", Scalar("select cast(Qty as nvarchar)+'|'+cast(Qty_B as nvarchar)+'|'+cast(Qty_Stock as nvarchar)+'|'+cast(Qty_B_Stock as nvarchar)+'|'+Reason from Stock_Trace where Ref_Number='R501' and Source='UPDATE'"))
 
         ' The labels and the two-diamond certificate, with its price in the shop's letter code.
         Load_Item(Form, "R501")
@@ -71,7 +66,7 @@ Public Class StockMaintenanceTests
         Using Box As New MessageBoxAnswerer(DialogResult.Yes)
             Form.B_Delete.PerformClick()
         End Using
-        Assert.Equal("1", Execute("select Delete_Flag from Stock where Ref_Number='R502'"))
+        Assert.Equal("1", Scalar("select Delete_Flag from Stock where Ref_Number='R502'"))
         ' The search runs again and finds nothing: only the grid's new-row placeholder is left.
         Assert.Equal(1, Form.DG.RowCount)
         Form.Close()
@@ -96,7 +91,7 @@ Public Class StockMaintenanceTests
             Form.B_Update.PerformClick()
             Assert.Equal({"Reason is mandatory", "Ref Number already exists in the Stock", "Entry Successfully updated."}, Box.Texts.Where(Function(Text) Not Text.Contains("Confirm")))
         End Using
-        Assert.Equal("Sets|S|102", Execute("select Category+'|'+Prefix+'|'+cast(Ref as nvarchar) from Stock where Ref_Number='S102' and C_ID=(select ID from Setup_Category where Category='Sets')"))
+        Assert.Equal("Sets|S|102", Scalar("select Category+'|'+Prefix+'|'+cast(Ref as nvarchar) from Stock where Ref_Number='S102' and C_ID=(select ID from Setup_Category where Category='Sets')"))
         Form.Close()
     End Sub
 
@@ -111,7 +106,7 @@ Public Class StockMaintenanceTests
     End Sub
 
     Private Shared Sub New_Item(Ref As String, Description As String, Qty As Integer)
-        Execute($"insert into Stock (Stock_Type,Prefix,Ref,Ref_Number,S_ID,Description,C_ID,Category,Qty,Qty_B,Cost_Price_USD,Cost_Price_LBP,Cost_Price_EUR,Selling_Price_USD,Selling_Price_LBP,Selling_Price_EUR,Weight_Gold,Weight_Gold_B,Weight_Diamond,Quality_Diamond,Number_Stone,Color,Delete_Flag,Image_File_Name,Image_File_Directory) " &
+        Scalar($"insert into Stock (Stock_Type,Prefix,Ref,Ref_Number,S_ID,Description,C_ID,Category,Qty,Qty_B,Cost_Price_USD,Cost_Price_LBP,Cost_Price_EUR,Selling_Price_USD,Selling_Price_LBP,Selling_Price_EUR,Weight_Gold,Weight_Gold_B,Weight_Diamond,Quality_Diamond,Number_Stone,Color,Delete_Flag,Image_File_Name,Image_File_Directory) " &
                 $"select 'STOCK',Prefix,{Ref.Substring(1)},'{Ref}',(select ID from Suppliers where Name='Stone House'),'{Description}',ID,Category,{Qty},0,700,0,0,1200,0,0,4,0,0.5,'VS1',1,'White','0','Empty.jpg','C:\Backoffice\Gallery\Empty.jpg' from Setup_Category where Prefix='{Ref(0)}'")
     End Sub
 
@@ -120,13 +115,6 @@ Public Class StockMaintenanceTests
         Return IO.Directory.GetFiles(Folder)
     End Function
 
-    Private Shared Function Execute(sql As String) As String
-        Using con As New SqlConnection(Configuration.ConfigurationManager.AppSettings.Get(0))
-            Dim cmd As New SqlCommand(sql, con)
-            con.Open()
-            Return Convert.ToString(cmd.ExecuteScalar())
-        End Using
-    End Function
     Public Sub Dispose() Implements IDisposable.Dispose
         Close_Forms()
     End Sub
