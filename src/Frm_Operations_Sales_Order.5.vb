@@ -134,7 +134,7 @@ Partial Public Class Frm_Operations_Sales_Order
         cmd.ExecuteNonQuery()
         con.Close()
 
-        Cls_Print_Control.Fn_Print_Direct_CR("select * from Z_Client_PV Where Counter='" & Frm_Main.Counter & "' ", "Z_Client_PV", "CR.Client_PV_Order.rpt", Frm_Main.Printer_Cashier)
+        Cls_Print_Control.Fn_Print_Direct_CR("select * from Z_Client_PV Where Counter=@P0", "Z_Client_PV", "CR.Client_PV_Order.rpt", Frm_Main.Printer_Cashier, Sql_Value(Frm_Main.Counter))
     End Sub
 
 #Region "Manager Clearance"
