@@ -7,13 +7,12 @@ dotnet build tests/SyriLix.Tests.vbproj -nologo -clp:ErrorsOnly -v:q
 for p in stubs/*/*.vbproj; do dotnet build "$p" -nologo -clp:ErrorsOnly -v:q; done
 bash stubs/printers.sh
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+rm -f tests/bin/results.xml
 set +e
 timeout 2400 xvfb-run -a mono "$runner" tests/bin/Debug/net48/SyriLix.Tests.dll -noshadow -parallel none -verbose -xml tests/bin/results.xml
 rc=$?
 set -e
-python3 - <<'PY'
-import xml.etree.ElementTree as E
-a = E.parse("tests/bin/results.xml").getroot().find("assembly")
-print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed")
-PY
+a=$(grep -o '<assembly [^>]*' tests/bin/results.xml)
+count() { echo "$a" | sed -E "s/.* $1=\"([0-9]+)\".*/\1/"; }
+echo "$(count passed) passed, $(( $(count failed) + $(count errors) )) failed"
 exit $rc
