@@ -44,6 +44,15 @@ Public Class Frm_Setup_Funds
         TC_Funds.SelectTab(TP_Summary)
     End Sub
 
+    ''' <summary>
+    ''' The form swaps its pages by adding one and removing the selected one. Mono's TabControl keeps
+    ''' the selected index when that page goes, so the page that moves into its place stays hidden
+    ''' and SelectTab, finding the index unchanged, does not show it.
+    ''' </summary>
+    Private Sub TC_Funds_ControlRemoved(sender As Object, e As ControlEventArgs) Handles TC_Funds.ControlRemoved
+        If TC_Funds.SelectedTab IsNot Nothing Then TC_Funds.SelectedTab.Show()
+    End Sub
+
     Private Sub Frm_Setup_Funds_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' con is shared by every handler and is opened and closed around each single statement. It
