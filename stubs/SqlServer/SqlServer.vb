@@ -170,8 +170,12 @@ Class Session
         Buffer.SetLength(0)
         Do
             Dim N = Math.Min(Packet_Size - 8, Data.Length - Position)
-            Net.Write(New Byte() {4, CByte(If(Position + N = Data.Length, 1, 0)), CByte((N + 8) >> 8), CByte((N + 8) And 255), 0, 0, CByte(Id And 255), 0}, 0, 8)
-            Net.Write(Data, Position, N)
+            ' Header and body go in one write: a second small write would wait for the client's
+            ' delayed acknowledgement.
+            Dim Packet(N + 7) As Byte
+            Array.Copy(New Byte() {4, CByte(If(Position + N = Data.Length, 1, 0)), CByte((N + 8) >> 8), CByte((N + 8) And 255), 0, 0, CByte(Id And 255), 0}, Packet, 8)
+            Array.Copy(Data, Position, Packet, 8, N)
+            Net.Write(Packet, 0, N + 8)
             Position += N : Id += 1
         Loop While Position < Data.Length
     End Sub
