@@ -4,6 +4,8 @@
 # PDF printer), then the program under Mono on the current DISPLAY, working in the folder data/.
 set -eu
 cd "$(dirname "$0")"
+# Tools > Calculator and NotePad start "calc" and "Notepad" by name: the stand-ins in stubs/HostPrograms.
+export PATH="$PWD/stubs/HostPrograms:$PATH"
 dotnet build src/SyriLix.vbproj -nologo -clp:ErrorsOnly -v:q
 for p in stubs/*/*.vbproj; do dotnet build "$p" -nologo -clp:ErrorsOnly -v:q; done
 bash stubs/printers.sh
