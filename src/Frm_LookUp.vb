@@ -567,7 +567,7 @@ Public Class Frm_LookUp
 
         ' Only the receivers listed here hide the code box. Other supplier receivers still show
         ' it, though only the client query reads it.
-        If Receiver = "SUPPLIER PROFILE" Or Receiver = "Gold PO" Or Receiver = "SUPPLIER PMT" Or Receiver = "SUPPLIER EXPENSE" Or Receiver = "SUPPLIER STATEMENT" Or Receiver = "SUPPLIER EXPENSE LOOKUP" Or Receiver = "SUPPLIER EXPENSE REPORT" Or Receiver = "SUPPLIER PO" Or Receiver = "SUPPLIER ST" Or Receiver = "SUPPLIER PO U" Or Receiver = "Supplier Adjustment" Or Receiver = "Supplier Expense" Then
+        If Receiver = "Supplier Profile" Or Receiver = "Gold PO" Or Receiver = "SUPPLIER PMT" Or Receiver = "SUPPLIER EXPENSE" Or Receiver = "Supplier Statement" Or Receiver = "SUPPLIER EXPENSE LOOKUP" Or Receiver = "SUPPLIER EXPENSE REPORT" Or Receiver = "SUPPLIER PO" Or Receiver = "SUPPLIER ST" Or Receiver = "SUPPLIER PO U" Or Receiver = "Supplier Adjustment" Or Receiver = "Supplier Expense" Then
             T_Code.Visible = False
             L_Code.Visible = False
         Else
@@ -623,7 +623,7 @@ Public Class Frm_LookUp
                 Frm_Accounts_Client_New.B_Delete.Enabled = False
                 Frm_Accounts_Client_New.B_Save.Enabled = True
                 Frm_Accounts_Client_New.Show()
-            ElseIf Receiver = "SUPPLIER PROFILE" Or Receiver = "Supplier Stock Other" Or Receiver = "Supplier Maintenance" Or Receiver = "Supplier Production" Or Receiver = "SUPPLIER ST" Or Receiver = "SUPPLIER PO" Or Receiver = "SUPPLIER PMT" Or Receiver = "SUPPLIER EXPENSE" Or Receiver = "SUPPLIER STATEMENT" Or Receiver = "Supplier Stock Gold" Or Receiver = "Supplier Expense" Then
+            ElseIf Receiver = "Supplier Profile" Or Receiver = "Supplier Stock Other" Or Receiver = "Supplier Maintenance" Or Receiver = "Supplier Production" Or Receiver = "SUPPLIER ST" Or Receiver = "SUPPLIER PO" Or Receiver = "SUPPLIER PMT" Or Receiver = "SUPPLIER EXPENSE" Or Receiver = "Supplier Statement" Or Receiver = "Supplier Stock Gold" Or Receiver = "Supplier Expense" Then
                 Frm_Accounts_Supplier_New.Text = "Accounts -> Supplier -> New"
                 Frm_Accounts_Supplier_New.Receiver = Receiver
                 Frm_Accounts_Supplier_New.L_Supplier_ID.Visible = False

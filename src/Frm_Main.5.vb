@@ -149,7 +149,7 @@ Partial Public Class Frm_Main
             Exit Sub
         Else
             ' "300"/"350" numbers update Order_Main by I_ID. Every other number updates Product,
-            ' with the first four characters removed.
+            ' without its prefix: the three digits of "400"/"600", the four characters of "Ref#".
             If (Temp_ID.StartsWith("300") Or Temp_ID.StartsWith("350")) And Len(Temp_ID) > 3 Then
                 sql = "Update order_main set Delivery_Status='Finished',Delivered_To=@Delivered_To,Delivered_By=@Delivered_By,Delivered_Time=@Delivered_Time,Delivery_Notes=@Delivery_Notes  where I_ID =@ID  "
                 cmd = New SqlCommand(sql, con)
@@ -174,7 +174,7 @@ Partial Public Class Frm_Main
                 cmd.Parameters.AddWithValue("@Delivered_By", Frm_Login.T_USER.Text.ToUpper)
                 cmd.Parameters.AddWithValue("@Delivered_Time", CStr(Now))
                 cmd.Parameters.AddWithValue("@Delivery_Notes", T_O_D_Notes.Text)
-                cmd.Parameters.AddWithValue("@ID", Temp_ID.Substring(4).ToString)
+                cmd.Parameters.AddWithValue("@ID", Temp_ID.Substring(If(Temp_ID.StartsWith("400") Or Temp_ID.StartsWith("600"), 3, 4)).ToString)
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()

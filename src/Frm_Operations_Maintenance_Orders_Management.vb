@@ -3,7 +3,7 @@ Imports System.Configuration
 ''' <summary>
 ''' Lists supplier orders for the chosen date range, order type, status and supplier. The grid's
 ''' first column is the Select button, so bound field N of the query sits at grid column N+1. For
-''' example, Supp_Status is field 2 and P_ID is field 17.
+''' example, Supp_Status is field 2, P_ID is field 17 and the line's own ID is field 19.
 ''' </summary>
 Public Class Frm_Operations_Maintenance_Orders_Management
     Dim sql As String
@@ -20,7 +20,7 @@ Public Class Frm_Operations_Maintenance_Orders_Management
 
     Private Sub B_Search_Click(sender As Object, e As EventArgs) Handles B_Search.Click
         If RB_Maintenance.Checked Then
-            sql = " select D.Ref_Number,p.Supp_Status,p.Type,C.Name, Type_Service, Start_Date, Weight_Before,  p.Status, Weight_After, Supplier_USD,Supplier_Gold,Item_Cost_Price, Finish_Date,Item_Selling_Price as [Charge],  p.Product,p.Description,p.P_ID,D.Status from Product_Details P, Suppliers S, Product D, clients C   where C.ID=D.Client_ID  and D.ID=P.P_ID and s.id=p.S_ID and d.Delete_Flag='0'  and p.start_date between  @From and @To   and p.Type ='Maintenance Order' and  p.delete_Flag='0' "
+            sql = " select D.Ref_Number,p.Supp_Status,p.Type,C.Name, Type_Service, Start_Date, Weight_Before,  p.Status, Weight_After, Supplier_USD,Supplier_Gold,Item_Cost_Price, Finish_Date,Item_Selling_Price as [Charge],  p.Product,p.Description,p.P_ID,D.Status,p.ID from Product_Details P, Suppliers S, Product D, clients C   where C.ID=D.Client_ID  and D.ID=P.P_ID and s.id=p.S_ID and d.Delete_Flag='0'  and p.start_date between  @From and @To   and p.Type ='Maintenance Order' and  p.delete_Flag='0' "
 
             ' Maintenance orders are filtered on an exact status only when one is chosen.
             If CB_Status_Filter.Text <> "" Then
@@ -38,10 +38,10 @@ Public Class Frm_Operations_Maintenance_Orders_Management
         Else
             If S_ID <> "" Then
                 sql = " select D.Ref_Number as [ITEM ID],p.Supp_Status,p.Type,C.Name, Type_Service, Start_Date, Weight_Before, p.Status,
-            Weight_After, Supplier_USD,Supplier_Gold,Item_Cost_Price, Finish_Date,Item_Selling_Price as [Charge],p.Product,p.Description,p.P_ID,D.Status
+            Weight_After, Supplier_USD,Supplier_Gold,Item_Cost_Price, Finish_Date,Item_Selling_Price as [Charge],p.Product,p.Description,p.P_ID,D.Status,p.ID
                 from Product_Details P, Suppliers S, Product D, clients C where C.ID=D.Client_ID  and D.Status Like '%' + @Status + '%' and D.Delete_Flag='0' and D.ID=P.P_ID and s.id=p.S_ID and p.start_date between  @From and @To and p.Type='Special Order' and S_ID=@S_ID and p.delete_Flag='0' order by p.id asc"
             Else
-                sql = " select D.Ref_Number as [ITEM ID],p.Supp_Status,p.Type,C.Name, Type_Service, Start_Date, Weight_Before, p.Status, Weight_After, Supplier_USD,Supplier_Gold,Item_Cost_Price, Finish_Date,Item_Selling_Price as [Charge],p.Product,p.Description,p.P_ID,D.Status from Product_Details P, Suppliers S, Product D, clients C where  C.ID=D.Client_ID  and D.Status Like '%' + @Status + '%'  and D.Delete_Flag='0' and D.ID=P.P_ID and s.id=p.S_ID and p.start_date between  @From and @To and p.Type='Special Order' and p.delete_Flag='0' order by p.id asc"
+                sql = " select D.Ref_Number as [ITEM ID],p.Supp_Status,p.Type,C.Name, Type_Service, Start_Date, Weight_Before, p.Status, Weight_After, Supplier_USD,Supplier_Gold,Item_Cost_Price, Finish_Date,Item_Selling_Price as [Charge],p.Product,p.Description,p.P_ID,D.Status,p.ID from Product_Details P, Suppliers S, Product D, clients C where  C.ID=D.Client_ID  and D.Status Like '%' + @Status + '%'  and D.Delete_Flag='0' and D.ID=P.P_ID and s.id=p.S_ID and p.start_date between  @From and @To and p.Type='Special Order' and p.delete_Flag='0' order by p.id asc"
             End If
 
 
@@ -131,7 +131,7 @@ Public Class Frm_Operations_Maintenance_Orders_Management
 
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Supp_Status", CB_Status.Text)
-            cmd.Parameters.AddWithValue("@ID", DG.Item(1, DG.SelectedRows(0).Index).Value.ToString)
+            cmd.Parameters.AddWithValue("@ID", DG.Item(19, DG.SelectedRows(0).Index).Value.ToString)
             con.Open()
             cmd.ExecuteNonQuery()
             con.Close()
@@ -175,7 +175,7 @@ Public Class Frm_Operations_Maintenance_Orders_Management
                 cmd.Parameters.AddWithValue("@Start_Date", DG.Item(6, i).Value.ToString)
                 cmd.Parameters.AddWithValue("@Weight", DG.Item(7, i).Value.ToString)
                 cmd.Parameters.AddWithValue("@Product", DG.Item(15, i).Value.ToString)
-                cmd.Parameters.AddWithValue("@Status", DG.Item(16, i).Value.ToString)
+                cmd.Parameters.AddWithValue("@Status", DG.Item(2, i).Value.ToString)
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()

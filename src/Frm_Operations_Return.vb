@@ -371,7 +371,7 @@ Public Class Frm_Operations_Return
                 Qty_Stock = DG_Buffer(5, DG_Buffer.SelectedRows(0).Index).Value.ToString
                 ' The request is checked against the quantity not yet returned (grid column 5),
                 ' not the original sold quantity. With 3 remaining, a request of 2 leaves 1 and
-                ' passes; a request of 4 gives -1, and the stock block below is skipped.
+                ' passes; a request of 4 gives -1 and is refused: nothing is written.
                 Qty_Stock = Qty_Stock - Qty
 
                 If Qty_Stock >= 0 Then
@@ -503,7 +503,6 @@ Public Class Frm_Operations_Return
                     End If
 
 
-                End If
 
                 Total_Price = DG_Buffer(4, DG_Buffer.SelectedRows(0).Index).Value.ToString * Qty
                 Item_Discount = DG_Buffer(8, DG_Buffer.SelectedRows(0).Index).Value.ToString
@@ -548,8 +547,9 @@ Public Class Frm_Operations_Return
                 cmd.ExecuteNonQuery()
                 con.Close()
 
-            Else
-                MsgBox("Requested Qty can't be refunded, check if the Qty is greater than the qty sold", MsgBoxStyle.Information, "")
+                Else
+                    MsgBox("Requested Qty can't be refunded, check if the Qty is greater than the qty sold", MsgBoxStyle.Information, "")
+                End If
             End If
 
             'Clear the quantity field
@@ -708,7 +708,6 @@ Public Class Frm_Operations_Return
                     End If
 
 
-                End If
 
                 Total_Price = DG_Buffer(4, DG_Buffer.SelectedRows(0).Index).Value.ToString * Qty
                 Item_Discount = DG_Buffer(8, DG_Buffer.SelectedRows(0).Index).Value.ToString
@@ -747,8 +746,9 @@ Public Class Frm_Operations_Return
                 cmd.ExecuteNonQuery()
                 con.Close()
 
-            Else
-                MsgBox("Requested Qty can't be refunded, check if the Qty is greater than the qty sold", MsgBoxStyle.Information, "")
+                Else
+                    MsgBox("Requested Qty can't be refunded, check if the Qty is greater than the qty sold", MsgBoxStyle.Information, "")
+                End If
             End If
 
             'Clear the quantity field

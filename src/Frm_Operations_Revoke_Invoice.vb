@@ -46,7 +46,7 @@ Public Class Frm_Operations_Revoke_Invoice
 
             ' The barcode search also applies the date range, so a barcode sold outside From/To is
             ' not found. Details link to orders by Entry_Date = O_Date.
-            sql = " select I_ID as [INVOICE#],OD.Entry_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email from Clients c, Order_Main O, Order_Details OD, Stock S where S.id=od.Stock_ID and od.ref_number =@Ref_Number  and C.ID = o.C_ID and od.Entry_Date=o.O_Date and  o.O_Date between @From_Date and @To_Date    order by  I_ID Desc"
+            sql = " select I_ID as [INVOICE#],OD.Entry_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email from Clients c, Order_Main O, Order_Details OD, Stock S where S.id=od.Stock_ID and od.ref_number =@Ref_Number  and C.ID = o.C_ID and od.Entry_Date=o.O_Date and  o.O_Date between @From_Date + ' 00:00:00 AM' and @To_Date + ' 11:59:59 PM'    order by  I_ID Desc"
 
 
         ElseIf T_Invoice_Number.Text <> "" Then

@@ -29,7 +29,7 @@ Public Class Frm_lookUp_Invoice
         If Not T_Barcode.Text = "" Then
             ' Only the text before the first dash is kept, so "12345-2" searches "12345".
             If T_Barcode.Text.Contains("-") Then T_Barcode.Text = T_Barcode.Text.Substring(0, Barcode)
-            sql = " select I_ID as [INVOICE#],OD.Entry_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email,o.O_ID from Clients c, Order_Main O, Order_Details OD, Stock S where S.id=od.Stock_ID and od.ref_number =@RefNumber  and C.ID = o.C_ID and od.Entry_Date=o.O_Date and  o.O_Date between '" & DTP_From.Text & "' and '" & DTP_To.Text & "'    order by  I_ID Desc"
+            sql = " select I_ID as [INVOICE#],OD.Entry_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email,o.O_ID from Clients c, Order_Main O, Order_Details OD, Stock S where S.id=od.Stock_ID and od.ref_number =@RefNumber  and C.ID = o.C_ID and od.Entry_Date=o.O_Date and  o.O_Date between '" & DTP_From.Text & " 00:00:00 AM' and '" & DTP_To.Text & " 11:59:59 PM'    order by  I_ID Desc"
         ElseIf Not T_Invoice_Number.Text = "" Then
             sql = " select I_ID as [INVOICE#],O_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email,S.O_ID from Clients c, Order_Main S where  C.ID = S.C_ID and I_ID=@InvoiceNumber and S.Delete_Flag='0' "
         Else
