@@ -109,8 +109,8 @@ Public Class Frm_Reports_Gold_Stock_Movement
         ' A ref number takes priority over any category choice. C_ID and SC_ID are Nothing until a
         ' lookup succeeds, and Nothing <> "" is False in Visual Basic, so with no lookup the
         ' report covers all categories.
+        Temp = "ALL"
         If T_S_REF_NUMBER.Text <> "" Then
-            Temp = "ALL"
             ' The five parts are joined with UNION ALL, so the column names come from the first
             ' SELECT and every part must keep the same thirteen columns in the same order. The
             ' signs carry the movement. A sale adds -Qty and -Weight to the showroom and a return
@@ -300,17 +300,17 @@ Public Class Frm_Reports_Gold_Stock_Movement
                 con.Close()
             Catch
             End Try
-            ' Temp is set only by the loads: "ALL" after a report by ref number, and "" after a
-            ' showroom or safe load. A report by category leaves it unchanged. Before any load it
-            ' is Nothing, which compares equal to "" here.
+            ' Temp is set by the loads: "ALL" after the full report, and "" after a showroom or
+            ' safe load. Before any load it is Nothing, which compares equal to "" here.
             If Temp = "" Then
 
                 Dim j As Int16 = 0
                 Do
 
-                    ' Each @V name carries a grid column index, so @V8 is column 8 of row j. The
-                    ' seven filter and total values are repeated on every row.
-                    sql = "insert into Z_Stock ( From_Date, To_Date, Category, Total_Qty_Main, Total_Weight_Main, Total_Qty_Show, Total_Weight_Show, Ref_Number, Description, Sub_Category,Source, Qty, Weight_Gold, Entry_Date,Employee,Qty_B, Weight_Gold_B) values (@From_Date,@To_Date,@Category,@Total_Qty_Main,@Total_Weight_Main,@Total_Qty_Show,@Total_Weight_Show, @V0,@V1,@V3, @V4,@V6,@V7,@V8,@V9,@V10,@V11)"
+                    ' Each @V name carries a grid column index, so @V8 is column 8 of row j: the
+                    ' image column and Image_File_Directory come first, so Ref_Number is column 2.
+                    ' The seven filter and total values are repeated on every row.
+                    sql = "insert into Z_Stock ( From_Date, To_Date, Category, Total_Qty_Main, Total_Weight_Main, Total_Qty_Show, Total_Weight_Show, Ref_Number, Description, Sub_Category,Source, Qty, Weight_Gold, Entry_Date,Employee,Qty_B, Weight_Gold_B) values (@From_Date,@To_Date,@Category,@Total_Qty_Main,@Total_Weight_Main,@Total_Qty_Show,@Total_Weight_Show, @V2,@V3,@V5, @V6,@V8,@V9,@V10,@V11,@V12,@V13)"
                     cmd = New SqlClient.SqlCommand(sql, con)
                     cmd.Parameters.AddWithValue("@From_Date", DTP_From.Text)
                     cmd.Parameters.AddWithValue("@To_Date", DTP_TO.Text)
@@ -319,7 +319,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
                     cmd.Parameters.AddWithValue("@Total_Weight_Main", T_Weight_Gold.Text)
                     cmd.Parameters.AddWithValue("@Total_Qty_Show", T_Qty_B.Text)
                     cmd.Parameters.AddWithValue("@Total_Weight_Show", T_Weight_Gold_B.Text)
-                    For Each col As Integer In {0, 1, 3, 4, 6, 7, 8, 9, 10, 11}
+                    For Each col As Integer In {2, 3, 5, 6, 8, 9, 10, 11, 12, 13}
                         cmd.Parameters.AddWithValue("@V" & col, DG.Item(col, j).Value.ToString)
                     Next
                     con.Open()
@@ -333,10 +333,10 @@ Public Class Frm_Reports_Gold_Stock_Movement
                 Dim j As Int16 = 0
                 Do
 
-                    ' This branch binds the same values as the other one, but Qty_B and
-                    ' Weight_Gold_B come before Entry_Date and Employee in the column list. As a
-                    ' result @V8 to @V11 land in different Z_Stock columns.
-                    sql = "insert into Z_Stock ( From_Date, To_Date, Category, Total_Qty_Main, Total_Weight_Main, Total_Qty_Show, Total_Weight_Show, Ref_Number, Description, Sub_Category,Source, Qty, Weight_Gold, Qty_B, Weight_Gold_B,Entry_Date,Employee) values (@From_Date,@To_Date,@Category,@Total_Qty_Main,@Total_Weight_Main,@Total_Qty_Show,@Total_Weight_Show, @V0,@V1,@V3, @V4,@V6,@V7,@V8,@V9,@V10,@V11)"
+                    ' This branch binds the same grid columns as the other one, but Qty_B and
+                    ' Weight_Gold_B come before Entry_Date and Employee in the column list, as the
+                    ' full report's grid has the showroom pair before the date and user.
+                    sql = "insert into Z_Stock ( From_Date, To_Date, Category, Total_Qty_Main, Total_Weight_Main, Total_Qty_Show, Total_Weight_Show, Ref_Number, Description, Sub_Category,Source, Qty, Weight_Gold, Qty_B, Weight_Gold_B,Entry_Date,Employee) values (@From_Date,@To_Date,@Category,@Total_Qty_Main,@Total_Weight_Main,@Total_Qty_Show,@Total_Weight_Show, @V2,@V3,@V5, @V6,@V8,@V9,@V10,@V11,@V12,@V13)"
                     cmd = New SqlClient.SqlCommand(sql, con)
                     cmd.Parameters.AddWithValue("@From_Date", DTP_From.Text)
                     cmd.Parameters.AddWithValue("@To_Date", DTP_TO.Text)
@@ -345,7 +345,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
                     cmd.Parameters.AddWithValue("@Total_Weight_Main", T_Weight_Gold.Text)
                     cmd.Parameters.AddWithValue("@Total_Qty_Show", T_Qty_B.Text)
                     cmd.Parameters.AddWithValue("@Total_Weight_Show", T_Weight_Gold_B.Text)
-                    For Each col As Integer In {0, 1, 3, 4, 6, 7, 8, 9, 10, 11}
+                    For Each col As Integer In {2, 3, 5, 6, 8, 9, 10, 11, 12, 13}
                         cmd.Parameters.AddWithValue("@V" & col, DG.Item(col, j).Value.ToString)
                     Next
                     con.Open()

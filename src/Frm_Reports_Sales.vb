@@ -539,7 +539,7 @@ and Orr.Entry_Date between @From and @To   "
             T_Total_Costs.Text = "0"
             Dim i As Short = 0
             Do
-                T_Total_Sales.Text = CDbl(T_Total_Sales.Text) + CDbl(DG.Item(3, i).Value.ToString)
+                T_Total_Sales.Text = CDbl(T_Total_Sales.Text) + CDbl(DG.Item(4, i).Value.ToString)
                 i = i + 1
             Loop Until i = DG.Rows.Count
         Catch

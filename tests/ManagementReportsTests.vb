@@ -1,0 +1,80 @@
+''' <summary>
+''' The Adjustments Report, Gold Stock Movement's two prints and the Sales Summary, opened from
+''' Frm_Main's menus against the SQL Server stand-in.
+''' </summary>
+Public Class ManagementReportsTests
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
+
+    Public Sub New(Database As SqlServerFixture)
+        Sign_In()
+    End Sub
+
+    <Fact>
+    Public Sub The_adjustments_report_shows_who_made_each_adjustment()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Adjusted Client',100,'70777888','Beirut','0','0')")
+        Forms.Frm_Main.AdjustmentNewToolStripMenuItem.PerformClick()
+        Dim Adjustment = Forms.Frm_Operations_Adjustments_New
+        Adjustment.CB_Type.SelectedItem = "Client - USD"
+        Adjustment.B_Load.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = "Adjusted Client"
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Adjustment.RB_DR.Checked = True
+        Adjustment.T_Amount.Text = "25"
+        Adjustment.T_Reason.Text = "Rounding"
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Adjustment.B_Save_Close.PerformClick()
+            Assert.Contains("Adjustment Saved Successfully", Box.Texts.Single())
+        End Using
+
+        Forms.Frm_Main.MI_Reports_Adjustments.PerformClick()
+        Forms.Frm_Reports_Adjustments.B_Search.PerformClick()
+        Dim Row = Forms.Frm_Reports_Adjustments.DG.Rows(0)
+        Assert.Equal({"Adjusted Client", "Rounding", "SUPPORT"}, {"Name", "Adjustment Reason", "Adjusted by"}.Select(Function(Column) Row.Cells(Column).Value.ToString()))
+    End Sub
+
+    <Fact>
+    Public Sub Gold_stock_movements_prints_hold_each_movements_fields()
+        Scalar("insert into Setup_Category (Category,Delete_Flag) values ('Chains','0')")
+        Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Gold Chain',ID,'0' from Setup_Category where Category='Chains'")
+        ' Two chains of 20 g in all enter the safe; one of 10 g goes on to the showroom.
+        Scalar("insert into Stock_Trace (Image_File_Directory,Ref_Number,Description,Category,Sub_Category,Source,Cost_Price_USD,Qty,Weight_Gold,Qty_B,Weight_Gold_B,Last_Modified,Last_Modified_By,Qty_B_Stock,Weight_Gold_B_Stock) values " &
+               "('','GC1','Chain GC1','Chains','Gold Chain','NEW',100,2,20,0,0,@P0,'SUPPORT',0,0), ('','GC1','Chain GC1','Chains','Gold Chain','TRANSFER',100,0,0,1,10,@P1,'MANAGER',1,10)", Date.Now.AddMinutes(-2), Date.Now.AddMinutes(-1))
+        Forms.Frm_Main.GoldStockMovementToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Reports_Gold_Stock_Movement
+        Form.CB_S_Category.Text = "Chains"
+        Form.CB_S_SubCategory.Text = "Gold Chain"
+        Form.B_Load_Report.PerformClick()
+        Form.Button1.PerformClick()
+        Assert.True(Forms.Frm_Print_Gold_Stock_Movement.Visible)
+        Assert.Equal({"GC1 Chain GC1 Gold Chain NEW 2 20 0 0 SUPPORT", "GC1 Chain GC1 Gold Chain TRANSFER 0 0 1 10 MANAGER"}, Printed())
+
+        ' The showroom's movements, with the showroom's stock after each.
+        Form.T_S_REF_NUMBER.Text = "GC1"
+        Form.Button3.PerformClick()
+        Form.Button1.PerformClick()
+        Assert.True(Forms.Frm_Print_Stock_Gold_Movement_Showroom.Visible)
+        Assert.Equal({"GC1 Chain GC1 Gold Chain TRANSFER 1 10 1 10 MANAGER"}, Printed())
+    End Sub
+
+    <Fact>
+    Public Sub The_sales_summarys_total_is_the_sum_of_the_orders_totals()
+        ' Orders 1, 2 and 3 of 500, 700 and 800.
+        For Each Order In {1, 2, 3}
+            Scalar("insert into Order_Main (O_ID,I_ID,O_Date,Total,Delete_Flag) values (@P0,@P0,@P1,@P2,'0')", Order, Date.Now, {500, 700, 800}(Order - 1))
+        Next
+        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
+        Forms.Frm_Reports_Sales.B_Load_Sales_Summary.PerformClick()
+        Assert.Equal(Format(2000, "Standard"), Forms.Frm_Reports_Sales.T_Total_Sales.Text)
+    End Sub
+
+    ''' <summary>Z_Stock's rows as the prints read them: ref, description, sub-category, source, quantities, weights and user, each dated today.</summary>
+    Private Shared Function Printed() As IEnumerable(Of String)
+        Dim Rows = Table("select * from Z_Stock").Rows.Cast(Of DataRow).ToList()
+        Assert.All(Rows, Sub(Row) Assert.Equal(Today, CDate(Row("Entry_Date")).Date))
+        Return Rows.Select(Function(Row) String.Join(" ", {"Ref_Number", "Description", "Sub_Category", "Source", "Qty", "Weight_Gold", "Qty_B", "Weight_Gold_B", "Employee"}.Select(Function(Column) Row(Column)))).ToList()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Close_Forms()
+    End Sub
+End Class
