@@ -12,6 +12,12 @@ Public Class Frm_Accounts_Client_New
     Dim Block_Client As String
     Public Receiver As String
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono's picker has no text in the Custom format without a CustomFormat.
+        DTP_DOB.CustomFormat = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
+    End Sub
+
     ''' <summary>
     ''' Marks every key as handled, so T_ID can't be typed into. Its value has to be set by code.
     ''' </summary>

@@ -64,6 +64,16 @@ Public Class Frm_Accounts_Client_Payment_Voucher
     ''' Every value is sent as a string, and Nothing becomes an empty string rather than DBNull.
     ''' Each call adds to the current cmd, so it must follow the New SqlCommand it belongs to.
     ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        ' Frm_LookUp_Client_PV sets DTP_Entry_Date.Text to a date as DateTime.ToString writes it, and
+        ' Mono's picker reads a text back only in its own format, so the two are made the same.
+        With Globalization.CultureInfo.CurrentCulture.DateTimeFormat
+            DTP_Entry_Date.CustomFormat = .ShortDatePattern & " " & .LongTimePattern
+            DTP_Cash_Date.CustomFormat = .ShortDatePattern
+        End With
+    End Sub
+
     Private Sub Add_Parameter(ByVal name As String, ByVal value As String)
         cmd.Parameters.AddWithValue(name, If(value, ""))
     End Sub

@@ -14,6 +14,16 @@ Public Class Frm_Accounts_Supplier_New
 
     Dim inventory As String
 
+    Public Sub New()
+        InitializeComponent()
+        ' Frm_LookUp sets DTP_Active_Date.Text to a date as DateTime.ToString writes it, and
+        ' Mono's picker reads a text back only in its own format, so the two are made the same.
+        DTP_Active_Date.Format = DateTimePickerFormat.Custom
+        With Globalization.CultureInfo.CurrentCulture.DateTimeFormat
+            DTP_Active_Date.CustomFormat = .ShortDatePattern & " " & .LongTimePattern
+        End With
+    End Sub
+
     ''' <summary>
     ''' Set by the opening screen. Only the exact value "Supplier Expense" makes a save send the new
     ''' supplier back to Frm_Operations_Expenses_New.

@@ -51,6 +51,16 @@ Public Class Frm_Accounts_Supplier_Payment
     Dim currencies As New List(Of CurrencyInfo)
 #End Region
 
+    Public Sub New()
+        InitializeComponent()
+        ' Frm_Lookup_PV sets DTP_Entry_Date.Text to a date as DateTime.ToString writes it, and
+        ' Mono's picker reads a text back only in its own format, so the two are made the same.
+        With Globalization.CultureInfo.CurrentCulture.DateTimeFormat
+            DTP_Entry_Date.CustomFormat = .ShortDatePattern & " " & .LongTimePattern
+            DTP_Cash_Date.CustomFormat = .ShortDatePattern
+        End With
+    End Sub
+
     ''' <summary>
     ''' Nothing becomes an empty string. The server converts the text to each column's type, so the
     ''' text forms of dates and numbers matter.

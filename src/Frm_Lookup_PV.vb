@@ -20,8 +20,7 @@ Public Class Frm_Lookup_PV
 
     Private Sub B_Search_Click(sender As Object, e As EventArgs) Handles B_Search.Click
         ' Type picks the supplier category. Supplier uses Stock and Expense uses Non-Stock. Any
-        ' other value searches Non-Stock by number but applies no category filter when searching
-        ' by date.
+        ' other value applies no category filter.
         If Type = "Supplier" Then
             ' A typed payment number takes precedence, and the date pickers are then ignored.
             If T_Payment_Number.Text <> "" Then
@@ -39,7 +38,7 @@ Public Class Frm_Lookup_PV
             End If
         Else
             If T_Payment_Number.Text <> "" Then
-                sql = "select distinct(Receipt_number) as [PAYMENT#],Value_date as [DATE], C.NAME,C.ID, c.mobile,c.address,c.MOF,c.Account_Balance,c.Account_Balance_Gold  from Supplier_payment_Details p, Suppliers C where  c.type='Non-Stock' and P.S_iD=C.ID AND Receipt_Number = @Receipt_Number"
+                sql = "select distinct(Receipt_number) as [PAYMENT#],Value_date as [DATE], C.NAME,C.ID, c.mobile,c.address,c.MOF,c.Account_Balance,c.Account_Balance_Gold  from Supplier_payment_Details p, Suppliers C where  P.S_iD=C.ID AND Receipt_Number = @Receipt_Number"
             Else
                 sql = "select distinct(Receipt_number) as [PAYMENT#],Value_date as [DATE], C.NAME,C.ID, c.mobile,c.address,c.MOF,c.Account_Balance,c.Account_Balance_Gold from Supplier_payment_Details p, Suppliers C where  P.S_iD=C.ID AND value_date between @From_Date and @To_Date"
             End If
@@ -49,8 +48,8 @@ Public Class Frm_Lookup_PV
         ' All three parameters are always added, so whichever query text was chosen finds the ones
         ' it names.
         cmd.Parameters.AddWithValue("@Receipt_Number", T_Payment_Number.Text)
-        cmd.Parameters.AddWithValue("@From_Date", DTP_From.Text)
-        cmd.Parameters.AddWithValue("@To_Date", DTP_To.Text)
+        cmd.Parameters.AddWithValue("@From_Date", DTP_From.Text & " 00:00:00 AM")
+        cmd.Parameters.AddWithValue("@To_Date", DTP_To.Text & " 11:59:59 PM")
         adp = New SqlDataAdapter(cmd)
         Dim dta As New DataTable
         con.Open()

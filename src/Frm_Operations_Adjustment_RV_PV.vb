@@ -752,8 +752,8 @@ Public Class Frm_Operations_Adjustment_RV_PV
     ''' <summary>
     ''' Reverses a client payment voucher. Payment_Type must be 'Cash' or 'Cheque' in this mixed
     ''' case, unlike the upper-case values the receipts use. Cash lowers the client balance and
-    ''' returns the money to cashier or safe USD according to Payment_Source. Cheque raises the
-    ''' client balance; an A_ID of "0" returns the cheque to the cashier or safe cheque funds, and
+    ''' returns the money to cashier or safe USD according to Payment_Source. Cheque lowers the
+    ''' client balance too; an A_ID of "0" returns the cheque to the cashier or safe cheque funds, and
     ''' any other A_ID goes to a bank account. Any other type only sets Cancel_Flag.
     ''' </summary>
     Sub Revoke_C_PV()
@@ -934,9 +934,7 @@ Public Class Frm_Operations_Adjustment_RV_PV
             con.Close()
             DG_Drop.DataSource = temp5
             Balance_Before = DG_Drop.Item(0, 0).Value.ToString
-            ' For cheques the amount is added to the client balance, where the cash branch above
-            ' subtracts it.
-            Balance_After = CDbl(Balance_Before) + CDbl(Value_Credit)
+            Balance_After = CDbl(Balance_Before) - CDbl(Value_Credit)
 
             sql = " Insert Into Client_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Reference,C_ID,R_ID,Priority) values (@Entry_Date,'0',@Credit,@Balance_Before,@Balance_After,'Return RV',@C_ID,@R_ID,'3')"
             cmd = New SqlCommand(sql, con)
@@ -1056,39 +1054,6 @@ Public Class Frm_Operations_Adjustment_RV_PV
                     con.Close()
                 End If
             Else
-                ' Update Client Balance
-                sql = "Select account_balance from clients where id=@ID"
-                cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@ID", C_ID)
-                adp = New SqlDataAdapter(cmd)
-                Dim temp4 = New DataTable
-                con.Open()
-                adp.SelectCommand.ExecuteNonQuery()
-                adp.Fill(temp4)
-                con.Close()
-                DG_Drop.DataSource = temp4
-                Balance_Before = DG_Drop.Item(0, 0).Value.ToString
-                Balance_After = CDbl(Balance_Before) + CDbl(Value_Credit)
-
-                sql = " Insert Into Client_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Reference,C_ID,R_ID,Priority) values (@Entry_Date,'0',@Credit,@Balance_Before,@Balance_After,'Return RV',@C_ID,@R_ID,'3')"
-                cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@Entry_Date", CStr(Now))
-                cmd.Parameters.AddWithValue("@Credit", Value_Credit)
-                cmd.Parameters.AddWithValue("@Balance_Before", Balance_Before)
-                cmd.Parameters.AddWithValue("@Balance_After", Balance_After)
-                cmd.Parameters.AddWithValue("@C_ID", C_ID)
-                cmd.Parameters.AddWithValue("@R_ID", Old_Value_ID)
-                con.Open()
-                cmd.ExecuteNonQuery()
-                con.Close()
-                sql = "Update Clients Set Last_Transaction =@Now ,  account_balance = @Balance  where id= @ID"
-                cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@Now", CStr(Now))
-                cmd.Parameters.AddWithValue("@Balance", Balance_After)
-                cmd.Parameters.AddWithValue("@ID", C_ID)
-                con.Open()
-                cmd.ExecuteNonQuery()
-                con.Close()
                 ''Update A_Amount
 
                 ' Get A_Id

@@ -37,6 +37,14 @@ Public Class Frm_Operations_Buy_Gold
     Dim Cashier_Balance_USD As String
     Dim Save_Flag As Integer
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono's picker has no text in the Custom format without a CustomFormat.
+        With Globalization.CultureInfo.CurrentCulture.DateTimeFormat
+            DTP_Entry_Date.CustomFormat = .ShortDatePattern & " " & .LongTimePattern
+        End With
+    End Sub
+
     Private Sub Frm_Operations_Buy_Gold_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' RowCount includes the grid's empty new-row line, so 1 means no items. Unless a save
         ' finished, every listed detail row is soft-deleted on close so it is not left behind with

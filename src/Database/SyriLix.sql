@@ -118,7 +118,7 @@ CREATE TABLE [dbo].[Client_Payment_Details] (
     [Operator]                nvarchar(255) NULL,
     [Counter]                 nvarchar(50) NULL,
     [Delete_Flag]             nvarchar(10) NULL,
-    [Cancel_Flag]             nvarchar(10) NULL DEFAULT ('0'),
+    [Cancel_Flag]             nvarchar(10) NULL,
     [Delete_Date]             datetime NULL,
     [Delete_User]             nvarchar(255) NULL,
     [I_ID]                    int NULL,
@@ -149,7 +149,7 @@ CREATE TABLE [dbo].[Client_PV_Details] (
     [Operator]                nvarchar(255) NULL,
     [Counter]                 nvarchar(50) NULL,
     [Delete_Flag]             nvarchar(10) NULL,
-    [Cancel_Flag]             nvarchar(10) NULL DEFAULT ('0'),
+    [Cancel_Flag]             nvarchar(10) NULL,
     [Delete_Date]             datetime NULL,
     [Delete_User]             nvarchar(255) NULL,
     [I_ID]                    int NULL,
@@ -852,7 +852,7 @@ CREATE TABLE [dbo].[Supplier_Payment_Details] (
     [Operator]                nvarchar(255) NULL,
     [Counter]                 nvarchar(50) NULL,
     [Delete_Flag]             nvarchar(10) NULL,
-    [Cancel_Flag]             nvarchar(10) NULL DEFAULT ('0'),
+    [Cancel_Flag]             nvarchar(10) NULL,
     [Delete_Date]             datetime NULL,
     [Delete_User]             nvarchar(255) NULL,
     [Modified_By]             nvarchar(255) NULL
@@ -1348,7 +1348,9 @@ GO
 -- printers of counter 1 (the program only updates this row; PDF is the CUPS queue of start.sh)
 -- the SMS sender id that the SMS screens list (nothing in the program adds one) and supplier 0,
 -- the "no supplier" that a new special or maintenance order line starts with (their grids join
--- the lines to Suppliers; it is deleted, so the supplier lists leave it out).
+-- the lines to Suppliers; it is deleted, so the supplier lists leave it out), and bank account 0,
+-- the "no account" of cash, cashier and safe payment voucher lines (the voucher's grid joins its
+-- lines to Setup_Accounts; it is deleted, so the account lists leave it out).
 INSERT INTO [dbo].[Users] ([User_Name], [Access_Right], [Password], [Delete_Flag]) VALUES (N'SUPPORT', N'2', N'oYYDCG5b3534jMyfWgg/7Qk+gZl26HRWt02vy9cBERQ=', N'0')
 GO
 INSERT INTO [dbo].[Exchange_Rates] ([Ounce], [LBP_Rate_Sell], [LBP_Rate_Buy], [EUR_Rate_Sell], [EUR_Rate_Buy], [Diamond_Buying], [Diamond_Selling], [Gold_Buying_18K], [Gold_Buying_21K], [Gold_Buying_14K], [Gold_Buying_18K_Real], [Gold_Buying_21K_Real], [Gold_Buying_14K_Real], [Gold_Selling_18K], [Gold_Selling_21K], [Gold_Selling_14K]) VALUES (0, 1, 1, 1, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)
@@ -1364,4 +1366,10 @@ GO
 INSERT INTO [dbo].[Suppliers] ([ID], [Name], [Account_Balance], [Account_Balance_Gold], [Delete_Flag]) VALUES (0, N'No Supplier', 0, 0, N'1')
 GO
 SET IDENTITY_INSERT [dbo].[Suppliers] OFF
+GO
+SET IDENTITY_INSERT [dbo].[Setup_Accounts] ON
+GO
+INSERT INTO [dbo].[Setup_Accounts] ([ID], [Account], [Balance], [Delete_Flag]) VALUES (0, N'No Account', 0, N'1')
+GO
+SET IDENTITY_INSERT [dbo].[Setup_Accounts] OFF
 GO
