@@ -144,6 +144,7 @@ Public Class PaymentVoucherTests
     ''' a cheque from the bank account given. Returns its lines.
     ''' </summary>
     Friend Shared Function Client_PV(Client As String, Optional Account As String = Nothing) As Integer
+        Next_Second()
         Forms.Frm_Main.NewPaymentVoucherToolStripMenuItem1.PerformClick()
         Forms.Frm_LookUp.T_LookUp.Text = Client
         Forms.Frm_LookUp.B_Search.PerformClick()
@@ -171,6 +172,7 @@ Public Class PaymentVoucherTests
 
     ''' <summary>Suppliers > New Payment Voucher in cash from the cashier; returns its number.</summary>
     Friend Shared Function Supplier_PV(Supplier As String, Amount As Double) As String
+        Next_Second()
         Forms.Frm_Main.NewPaymentVoucherToolStripMenuItem.PerformClick()
         Forms.Frm_LookUp.T_LookUp.Text = Supplier
         Forms.Frm_LookUp.B_Search.PerformClick()
@@ -187,6 +189,7 @@ Public Class PaymentVoucherTests
 
     ''' <summary>The Buy toolbar button: 10 g of 18K for 600, printed.</summary>
     Friend Shared Sub Gold_Purchase(Client As String)
+        Next_Second()
         Forms.Frm_Main.TB_Buy.PerformClick()
         Dim Purchase = Forms.Frm_Operations_Buy_Gold
         Purchase.Button1.PerformClick()
@@ -204,6 +207,7 @@ Public Class PaymentVoucherTests
 
     ''' <summary>Accounts > Clients > New Receipt Voucher of 100, in cash or by card.</summary>
     Friend Shared Sub Receipt_Voucher(Client As String, Card As Boolean)
+        Next_Second()
         Forms.Frm_Main.NewReceiptVoucherToolStripMenuItem.PerformClick()
         Forms.Frm_LookUp.T_LookUp.Text = Client
         Forms.Frm_LookUp.B_Search.PerformClick()
@@ -230,6 +234,14 @@ Public Class PaymentVoucherTests
                 Return Screen.DG.RowCount - 1
             End Function).ToArray()
     End Function
+
+    ''' <summary>
+    ''' A voucher's form finds its lines by the second it opened in, so a person's next voucher
+    ''' opens a second later at the least; so do the tests'.
+    ''' </summary>
+    Private Shared Sub Next_Second()
+        Threading.Thread.Sleep(1000)
+    End Sub
 
     ''' <summary>Clicks the first row of a grid, or the row whose voucher number (column 1) is given.</summary>
     Friend Shared Sub Click(Grid As DataGridView, Optional Number As String = Nothing)
