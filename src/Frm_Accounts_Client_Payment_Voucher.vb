@@ -60,10 +60,6 @@ Public Class Frm_Accounts_Client_Payment_Voucher
     'Currencies List
     Dim currencies As New List(Of CurrencyInfo)()
 
-    ''' <summary>
-    ''' Every value is sent as a string, and Nothing becomes an empty string rather than DBNull.
-    ''' Each call adds to the current cmd, so it must follow the New SqlCommand it belongs to.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
         ' Frm_LookUp_Client_PV sets DTP_Entry_Date.Text to a date as DateTime.ToString writes it, and
@@ -74,6 +70,10 @@ Public Class Frm_Accounts_Client_Payment_Voucher
         End With
     End Sub
 
+    ''' <summary>
+    ''' Every value is sent as a string, and Nothing becomes an empty string rather than DBNull.
+    ''' Each call adds to the current cmd, so it must follow the New SqlCommand it belongs to.
+    ''' </summary>
     Private Sub Add_Parameter(ByVal name As String, ByVal value As String)
         cmd.Parameters.AddWithValue(name, If(value, ""))
     End Sub
