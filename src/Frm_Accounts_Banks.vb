@@ -67,7 +67,11 @@ Public Class Frm_Accounts_Banks
 
             End If
 
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            con.Close()
+        End Try
 
         ' Runs whether the user answered Yes or No, clearing the fields and hiding Update and
         ' Delete until a row is picked again.
@@ -101,7 +105,11 @@ Public Class Frm_Accounts_Banks
 
             End If
 
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            con.Close()
+        End Try
 
         load_grid()
         B_Delete.Visible = False
@@ -142,7 +150,11 @@ Public Class Frm_Accounts_Banks
                 load_grid()
 
             End If
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            con.Close()
+        End Try
     End Sub
 
 End Class
