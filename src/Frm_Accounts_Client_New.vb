@@ -125,6 +125,21 @@ Public Class Frm_Accounts_Client_New
 
         End Try
 
+        ' A client opened from the lookup for update has T_ID set before Load. The pickers then
+        ' show the stored dates, which B_Update writes back.
+        If T_ID.Text <> "" Then
+            sql = " select Active_Date,DOB from Clients where id=@ID"
+            cmd = New SqlCommand(sql, con)
+            cmd.Parameters.AddWithValue("@ID", T_ID.Text)
+            adp = New SqlDataAdapter(cmd)
+            Dim dt2 As New DataTable
+            con.Open()
+            adp.Fill(dt2)
+            con.Close()
+            If Not IsDBNull(dt2.Rows(0)(0)) Then DTP_Active_Date.Value = dt2.Rows(0)(0)
+            If Not IsDBNull(dt2.Rows(0)(1)) Then DTP_DOB.Value = dt2.Rows(0)(1)
+        End If
+
     End Sub
 
     ''' <summary>
@@ -204,6 +219,7 @@ Public Class Frm_Accounts_Client_New
             T_Discount.Text = DG.Item(0, 0).Value.ToString
             CB_Fidelity.Checked = True
         Catch
+            con.Close()
             T_Discount.Clear()
 
         End Try
@@ -262,7 +278,7 @@ Public Class Frm_Accounts_Client_New
             Dim Client_Count As Integer = CInt(DG.Item(0, 0).Value)
 
 
-            If Client_Count = 1 Then
+            If Client_Count >= 1 Then
                 MsgBox("Client Already Exists", vbInformation, "")
 
             Else
@@ -311,8 +327,11 @@ Public Class Frm_Accounts_Client_New
                     cmd.Parameters.AddWithValue("@Code", T_Code.Text)
                     cmd.Parameters.AddWithValue("@Groups", CB_Group.Text)
                     con.Open()
-                    cmd.ExecuteNonQuery()
-                    con.Close()
+                    Try
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        con.Close()
+                    End Try
 
                     ' Shown before the id is looked up and the caller is updated.
                     MsgBox("Client successfully Saved", vbInformation, "")
@@ -414,9 +433,9 @@ Public Class Frm_Accounts_Client_New
                         Block_Client = "0"
                     End If
 
-                    ' Active_Date and DOB are not in this SET list, so edits to those pickers are
-                    ' not stored on update.
-                    sql = " Update Clients Set Last_Transaction =@Last_Transaction ,  Block_Client=@Block_Client,Title=@Title, Name =  @Name,Code =  @Code,Groups =  @Groups,Fidelity_Discount =@Discount,mobile =  @Mobile,mobile2 =  @Mobile2,email = @Email,address = @Address,remarks=@Remarks where id= @ID"
+                    ' Active_Date and DOB are in this SET list, so edits to those pickers are
+                    ' stored on update.
+                    sql = " Update Clients Set Last_Transaction =@Last_Transaction ,  Block_Client=@Block_Client,Title=@Title, Name =  @Name,Code =  @Code,Groups =  @Groups,Fidelity_Discount =@Discount,mobile =  @Mobile,mobile2 =  @Mobile2,email = @Email,address = @Address,remarks=@Remarks,Active_Date=@Active_Date,DOB=@DOB where id= @ID"
                     cmd = New SqlCommand(sql, con)
                     ' CStr(Now()) formats the time with the current culture. The stored text
                     ' follows the machine's regional settings.
@@ -432,6 +451,8 @@ Public Class Frm_Accounts_Client_New
                     cmd.Parameters.AddWithValue("@Email", T_EMAIL.Text.ToString())
                     cmd.Parameters.AddWithValue("@Address", T_Address.Text.ToString())
                     cmd.Parameters.AddWithValue("@Remarks", T_Remarks.Text)
+                    cmd.Parameters.AddWithValue("@Active_Date", DTP_Active_Date.Text)
+                    cmd.Parameters.AddWithValue("@DOB", DTP_DOB.Text)
                     cmd.Parameters.AddWithValue("@ID", T_ID.Text.ToString())
                     con.Open()
                     cmd.ExecuteNonQuery()
