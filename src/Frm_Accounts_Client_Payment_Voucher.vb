@@ -78,6 +78,48 @@ Public Class Frm_Accounts_Client_Payment_Voucher
         cmd.Parameters.AddWithValue(name, If(value, ""))
     End Sub
 
+    ''' <summary>
+    ''' Gives back to its bank account the amount of a listed line drawn from one, with a matching
+    ''' Bank_History entry. Lines with A_ID "0" are left alone.
+    ''' </summary>
+    Private Sub Reverse_Bank_Line(ByVal row As Integer)
+        Dim line_A_ID As String = DG_PMT.Item(11, row).Value.ToString
+        If line_A_ID = "0" Then Exit Sub
+        Dim line_Amount As String = DG_PMT.Item(5, row).Value.ToString
+
+        sql = " Select Balance from Setup_accounts where ID =@A_ID"
+        cmd = New SqlCommand(sql, con)
+        Add_Parameter("@A_ID", line_A_ID)
+        adp = New SqlDataAdapter(cmd)
+        Dim dt2 As New DataTable
+        con.Open()
+        adp.Fill(dt2)
+        con.Close()
+        Dim bal_before As String = dt2.Rows(0)(0).ToString
+        Dim bal_after As String = CStr(CDbl(bal_before) + CDbl(line_Amount))
+
+        sql = " Insert Into Bank_History ( Entry_date,Debit,Credit,balance_before,balance_after,Reference,S_ID,R_ID,A_ID) values (@Entry_Date,@Debit,'0',@Balance_Before,@Balance_After,'Client PV',@S_ID,@R_ID,@A_ID)"
+        cmd = New SqlCommand(sql, con)
+        Add_Parameter("@Entry_Date", DTP_Entry_Date.Text)
+        Add_Parameter("@Debit", line_Amount)
+        Add_Parameter("@Balance_Before", bal_before)
+        Add_Parameter("@Balance_After", bal_after)
+        Add_Parameter("@S_ID", T_C_ID.Text)
+        Add_Parameter("@R_ID", T_Receipt_Number.Text)
+        Add_Parameter("@A_ID", line_A_ID)
+        con.Open()
+        cmd.ExecuteNonQuery()
+        con.Close()
+
+        sql = " Update Setup_accounts set Balance = @Balance where ID =@A_ID"
+        cmd = New SqlCommand(sql, con)
+        Add_Parameter("@Balance", bal_after)
+        Add_Parameter("@A_ID", line_A_ID)
+        con.Open()
+        cmd.ExecuteNonQuery()
+        con.Close()
+    End Sub
+
     Private Sub Frm_Account_Client_Payment_Voucher_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Closing an unsaved voucher soft-deletes every listed line, because B_Add already
         ' inserted them. RowCount 1 means only the empty new row is present, and then nothing is
@@ -100,6 +142,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()
+                Reverse_Bank_Line(a)
 
                 a = a + 1
             Loop Until a = DG_PMT.RowCount - 1
@@ -411,9 +454,9 @@ Public Class Frm_Accounts_Client_Payment_Voucher
     End Sub
     Sub Print_Receipt()
 
-        ' The amount in words is taken from the cash-only total, before the cheque total is added
-        ' in below.
-        Dim TW_Invoice As New ToWord(Convert.ToDecimal(T_Total_USD.Text), currencies(0))
+        ' The amount in words is taken from the cash plus cheque total, the same sum the header
+        ' shows below.
+        Dim TW_Invoice As New ToWord(Convert.ToDecimal(CDbl(T_Total_USD.Text) + CDbl(T_Total_Cheques.Text)), currencies(0))
         Invoice_txt = TW_Invoice.ConvertToEnglish
 
 
@@ -751,9 +794,9 @@ Public Class Frm_Accounts_Client_Payment_Voucher
         ' found by the shared Entry_Date text, in PRINT mode by receipt number.
         If RECEIVER = "NEW" Then
 
-            sql = " select SP.Id,Amount_USD,Amount_LBP,Rate,Total_Amount,Payment_Type,Bank,Cheque_Number,CASH_DATE,SA.Account,SP.A_ID from Client_PV_Details SP, Setup_Accounts SA where Sp.Entry_Date =@Entry_Date and SP.A_ID=SA.ID "
+            sql = " select SP.Id,Amount_USD,Amount_LBP,Rate,Total_Amount,Payment_Type,Bank,Cheque_Number,CASH_DATE,SA.Account,SP.A_ID from Client_PV_Details SP, Setup_Accounts SA where Sp.Entry_Date =@Entry_Date and SP.A_ID=SA.ID and SP.Delete_Flag='0' "
         ElseIf RECEIVER = "PRINT" Then
-            sql = " select SP.Id,Amount_USD,Amount_LBP,Rate,Total_Amount,Payment_Type,Bank,Cheque_Number,CASH_DATE,SA.Account,SP.A_ID from Client_PV_Details SP, Setup_Accounts SA where Sp.Receipt_Number =@Receipt_Number and SP.A_ID=SA.ID "
+            sql = " select SP.Id,Amount_USD,Amount_LBP,Rate,Total_Amount,Payment_Type,Bank,Cheque_Number,CASH_DATE,SA.Account,SP.A_ID from Client_PV_Details SP, Setup_Accounts SA where Sp.Receipt_Number =@Receipt_Number and SP.A_ID=SA.ID and SP.Delete_Flag='0' "
         End If
 
 
@@ -860,6 +903,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()
+                Reverse_Bank_Line(DG_PMT.SelectedRows(0).Index)
 
                 load_grid()
 
