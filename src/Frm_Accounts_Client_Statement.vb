@@ -41,9 +41,12 @@ Public Class Frm_Accounts_Client_Statement
         adp = New SqlDataAdapter(cmd)
         Dim dt As DataTable = New DataTable()
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
         With DG
             .EditMode = DataGridViewEditMode.EditOnEnter
@@ -156,7 +159,10 @@ Public Class Frm_Accounts_Client_Statement
             ' Z_Statement holds exactly one row here, so this join yields one row per detail, each
             ' carrying the header fields.
             Fn_Print_Direct_CR("select * from Z_Statement,Z_Statement_DETAILS ", "Account_Statement", "CR_Client_Mini_Statement.rpt", Frm_Main.Printer_Cashier)
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            con.Close()
         End Try
 
     End Sub
