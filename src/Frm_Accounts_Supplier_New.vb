@@ -113,17 +113,20 @@ Public Class Frm_Accounts_Supplier_New
             Dim dt As New DataTable
             ' Fill leaves the connection in the state it found it, so the explicit Open needs the
             ' matching Close.
-            con.Open()
-            adp.SelectCommand.ExecuteNonQuery()
-            adp.Fill(dt)
-            con.Close()
+            Try
+                con.Open()
+                adp.SelectCommand.ExecuteNonQuery()
+                adp.Fill(dt)
+            Finally
+                con.Close()
+            End Try
             DG.DataSource = dt
             Dim ct As Integer
             ' count(name) always returns exactly one row, so cell (0, 0) holds the number of
             ' non-deleted rows with this name and mobile.
             ct = (DG.Item(0, 0).Value)
 
-            If ct = 1 Then
+            If ct >= 1 Then
 
                 MsgBox("Account Already Exists", MsgBoxStyle.Information, "")
 
@@ -144,9 +147,12 @@ Public Class Frm_Accounts_Supplier_New
                 cmd.Parameters.AddWithValue("@ActiveDate", DTP_Active_Date.Text.ToString)
                 cmd.Parameters.AddWithValue("@Remarks", T_Remarks.Text.ToString)
                 cmd.Parameters.AddWithValue("@MOF", T_MOF.Text)
-                con.Open()
-                cmd.ExecuteNonQuery()
-                con.Close()
+                Try
+                    con.Open()
+                    cmd.ExecuteNonQuery()
+                Finally
+                    con.Close()
+                End Try
 
                 MsgBox("Account successfully Saved", MsgBoxStyle.Information, "")
 
@@ -161,10 +167,13 @@ Public Class Frm_Accounts_Supplier_New
                     adp = New SqlDataAdapter(cmd)
                     Dim newdataset As New DataTable
 
-                    con.Open()
-                    adp.SelectCommand.ExecuteNonQuery()
-                    adp.Fill(newdataset)
-                    con.Close()
+                    Try
+                        con.Open()
+                        adp.SelectCommand.ExecuteNonQuery()
+                        adp.Fill(newdataset)
+                    Finally
+                        con.Close()
+                    End Try
 
                     DG.DataSource = newdataset
 
@@ -233,9 +242,12 @@ Public Class Frm_Accounts_Supplier_New
                 ' becomes a parameter value.
                 cmd.Parameters.AddWithValue("@Inventory", inventory & "")
                 cmd.Parameters.AddWithValue("@ID", T_S_ID.Text.ToString)
-                con.Open()
-                cmd.ExecuteNonQuery()
-                con.Close()
+                Try
+                    con.Open()
+                    cmd.ExecuteNonQuery()
+                Finally
+                    con.Close()
+                End Try
 
                 MsgBox("Account Successfully Updated", MsgBoxStyle.Information, "")
                 Me.Close()
@@ -340,7 +352,7 @@ Public Class Frm_Accounts_Supplier_New
             Dim ct As Integer
             ct = (DG.Item(0, 0).Value)
 
-            If ct = 1 Then
+            If ct >= 1 Then
 
                 MsgBox("Account Already Exists", MsgBoxStyle.Information, "")
 
