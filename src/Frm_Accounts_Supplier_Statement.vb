@@ -48,6 +48,12 @@ Public Class Frm_Accounts_Supplier_Statement
         e.Handled = True
     End Sub
 
+    Private Function Cell_Amount(v As Object) As Double
+        ' An empty amount counts as 0. The blank new row still throws.
+        If IsDBNull(v) OrElse v.ToString = "" Then Return 0
+        Return CDbl(v.ToString)
+    End Function
+
     Private Sub B_Search_Click(sender As Object, e As EventArgs) Handles B_Search.Click
         If Type = "Non-Stock" Then
             ' The ORDER BY covers the whole UNION ALL, so rows come out in id order, not grouped
@@ -71,10 +77,13 @@ Public Class Frm_Accounts_Supplier_Statement
             cmd.Parameters.AddWithValue("@DateTo", DTP_TO.Text & " 11:59:59 PM")
             adp = New SqlDataAdapter(cmd)
             Dim dt As New DataTable
-            con.Open()
-            adp.SelectCommand.ExecuteNonQuery()
-            adp.Fill(dt)
-            con.Close()
+            Try
+                con.Open()
+                adp.SelectCommand.ExecuteNonQuery()
+                adp.Fill(dt)
+            Finally
+                con.Close()
+            End Try
             DG.DataSource = dt
 
 
@@ -88,13 +97,13 @@ Public Class Frm_Accounts_Supplier_Statement
 
             ' The loop stops one short of Rows.Count, so it skips the grid's blank new row. With
             ' no matches it throws on that blank row, and the Catch leaves the totals at 0. An
-            ' empty cell also ends the sum at that row and keeps the partial total.
+            ' empty cell counts as 0.
             Dim i As Int16
             Try
                 i = 0
                 Do
-                    T_Total_Debit.Text = CDbl(T_Total_Debit.Text) + CDbl(DG.Item(3, i).Value.ToString)
-                    T_Total_Credit.Text = CDbl(T_Total_Credit.Text) + CDbl(DG.Item(4, i).Value.ToString)
+                    T_Total_Debit.Text = CDbl(T_Total_Debit.Text) + Cell_Amount(DG.Item(3, i).Value)
+                    T_Total_Credit.Text = CDbl(T_Total_Credit.Text) + Cell_Amount(DG.Item(4, i).Value)
                     i += 1
                 Loop Until i = DG.Rows.Count - 1
             Catch
@@ -145,12 +154,12 @@ Public Class Frm_Accounts_Supplier_Statement
             Try
                 i = 0
                 Do
-                    T_Total_Debit.Text = CDbl(T_Total_Debit.Text) + CDbl(DG.Item(3, i).Value.ToString)
-                    T_Total_Credit.Text = CDbl(T_Total_Credit.Text) + CDbl(DG.Item(4, i).Value.ToString)
+                    T_Total_Debit.Text = CDbl(T_Total_Debit.Text) + Cell_Amount(DG.Item(3, i).Value)
+                    T_Total_Credit.Text = CDbl(T_Total_Credit.Text) + Cell_Amount(DG.Item(4, i).Value)
 
                     ' Gram totals read columns 7 and 8, which exist only in the stock query.
-                    T_Total_Debit_g.Text = CDbl(T_Total_Debit_g.Text) + CDbl(DG.Item(7, i).Value.ToString)
-                    T_Total_Credit_g.Text = CDbl(T_Total_Credit_g.Text) + CDbl(DG.Item(8, i).Value.ToString)
+                    T_Total_Debit_g.Text = CDbl(T_Total_Debit_g.Text) + Cell_Amount(DG.Item(7, i).Value)
+                    T_Total_Credit_g.Text = CDbl(T_Total_Credit_g.Text) + Cell_Amount(DG.Item(8, i).Value)
                     i += 1
                 Loop Until i = DG.Rows.Count - 1
             Catch
@@ -232,10 +241,14 @@ Public Class Frm_Accounts_Supplier_Statement
                     con.Close()
                     i += 1
                 Loop Until i = DG.Rows.Count - 1
+            Catch ex As SqlException
+                con.Close()
+                MsgBox(ex.Message)
+                Exit Sub
             Catch
             End Try
-            ' The print form opens even if staging stopped early, because the Catch above is
-            ' empty. It may show a partial statement.
+            ' The print form opens once every row is staged. A failed insert stops before this
+            ' point; any other error is still dropped by the bare Catch.
             Frm_Print_Supplier_Statement_Other_Accounts.Show()
         Else
             sql = " Truncate table Z_Statement "
@@ -289,10 +302,14 @@ Public Class Frm_Accounts_Supplier_Statement
                     con.Close()
                     i += 1
                 Loop Until i = DG.Rows.Count - 1
+            Catch ex As SqlException
+                con.Close()
+                MsgBox(ex.Message)
+                Exit Sub
             Catch
             End Try
 
-            ' As in the non-stock branch, this opens whether or not every detail row was staged.
+            ' As in the non-stock branch, a failed insert stops before this opens.
             Frm_Print_Supplier_Statement.Show()
 
         End If
