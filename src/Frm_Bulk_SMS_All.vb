@@ -47,7 +47,9 @@ Public Class Frm_Bulk_SMS_All
         End Try
 
         ' The first sender ID is selected by default.
-        CB_Sender_ID.Text = CB_Sender_ID.Items.Item(0)
+        If CB_Sender_ID.Items.Count > 0 Then
+            CB_Sender_ID.Text = CB_Sender_ID.Items.Item(0)
+        End If
 
 
     End Sub
@@ -131,7 +133,7 @@ Public Class Frm_Bulk_SMS_All
         If DG_TEMP.RowCount - 1 = 0 Then
             Exit Sub
         End If
-        Dim I As Int16 = 0
+        Dim I As Integer = 0
         Do
             Mob = DG_TEMP(0, I).Value.ToString.Trim
             ' An 8-digit number starting with "03" loses its leading zero before the 961 prefix,
