@@ -93,9 +93,9 @@ Public Class Frm_Bulk_SMS_Reprocess_Pending
 
             End If
 
-        Catch
-
-
+        Catch ex As Exception
+            If con.State <> ConnectionState.Closed Then con.Close()
+            MsgBox("The SMS could not be cancelled: " & ex.Message, vbCritical)
         End Try
     End Sub
 
@@ -117,7 +117,7 @@ Public Class Frm_Bulk_SMS_Reprocess_Pending
                 Dim DDD As String = Now
                 ' RowCount includes the grid's blank new-entry row, so the loop stops at RowCount
                 ' - 1 to leave it out.
-                Do
+                Do While c < DG.RowCount - 1
 
                     sql = " update Bulk_SMS_Failure set status ='2',Reprocess_By=@User,Reprocess_Date=@Date where Id= @Id"
                     cmd = New SqlCommand(sql, con)
@@ -129,7 +129,7 @@ Public Class Frm_Bulk_SMS_Reprocess_Pending
                     cmd.ExecuteNonQuery()
                     con.Close()
                     c = c + 1
-                Loop Until c = DG.RowCount - 1
+                Loop
 
                 B_Load_Details_Click(Nothing, Nothing)
 
@@ -138,9 +138,9 @@ Public Class Frm_Bulk_SMS_Reprocess_Pending
 
             End If
 
-        Catch
-
-
+        Catch ex As Exception
+            If con.State <> ConnectionState.Closed Then con.Close()
+            MsgBox("Cancellation stopped before all the SMS were cancelled: " & ex.Message, vbCritical)
         End Try
     End Sub
 
@@ -171,7 +171,7 @@ Public Class Frm_Bulk_SMS_Reprocess_Pending
             Dim c As Integer = 0
             Entry_Date = Now
 
-            Do
+            Do While c < DG.RowCount - 1
 
                 Mobile = DG.Item(4, c).Value.ToString
                 message_Body = DG.Item(5, c).Value.ToString
@@ -194,13 +194,13 @@ Public Class Frm_Bulk_SMS_Reprocess_Pending
                 cmd.ExecuteNonQuery()
                 con.Close()
                 c = c + 1
-            Loop Until c = DG.RowCount - 1
+            Loop
 
             B_Load_Details_Click(Nothing, Nothing)
 
-        Catch
-
-
+        Catch ex As Exception
+            If con.State <> ConnectionState.Closed Then con.Close()
+            MsgBox("Sending stopped before all the SMS were processed: " & ex.Message, vbCritical)
         End Try
     End Sub
 
