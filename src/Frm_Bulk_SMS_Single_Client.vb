@@ -69,9 +69,12 @@ Public Class Frm_Bulk_SMS_Single_Client
         Dim DT As New DataTable
 
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(DT)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(DT)
+        Finally
+            con.Close()
+        End Try
         Me.DG_Temp.DataSource = DT
 
         Bulk_ID = DG_Temp.Item(0, 0).Value.ToString
@@ -115,6 +118,8 @@ Public Class Frm_Bulk_SMS_Single_Client
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()
+                MsgBox("SMS Not Sent", MsgBoxStyle.Information, "")
+                Exit Sub
             End Try
         Else
             Z = Cls_Send_SMS_Broadnet.FnSendSMSType3(Bulk_ID, Mob, T_SMS_Body.Text, CB_Sender_ID.Text)
