@@ -53,19 +53,22 @@ Public Class Frm_Charts
                 group by DATENAME(m,Value_Date)+  DATENAME(Year,Value_Date) "
 
             cmd = New SqlCommand(sql, con)
-            ' The picker's short-date text plus a time of day forms a whole-day range. BETWEEN is
-            ' inclusive, so both end dates count. The server must be able to parse this combined
-            ' string under its date settings.
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+            ' The picker's date from the start of the first day to the last second of the end day
+            ' forms a whole-day range. BETWEEN is inclusive, so both end dates count. The values
+            ' are passed as dates, so no date string is parsed by the server.
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
             adp = New SqlDataAdapter(cmd)
             Dim dataTable As DataTable = New DataTable()
             ' The connection is opened explicitly, and Fill leaves an already-open connection
             ' open, so the Close after it is required.
-            con.Open()
-            adp.SelectCommand.ExecuteNonQuery()
-            adp.Fill(dataTable)
-            con.Close()
+            Try
+                con.Open()
+                adp.SelectCommand.ExecuteNonQuery()
+                adp.Fill(dataTable)
+            Finally
+                con.Close()
+            End Try
             ' Two series share the Month axis, so weight and revenue appear side by side for each
             ' month.
             Chart1.Series.Add("Gold 995")
@@ -87,11 +90,9 @@ Public Class Frm_Charts
             Chart1.DataSource = dataTable
             Chart1.DataBind()
         ElseIf CB_Charts1.Text = "Gold Turnover 995" Then
-            ' The second part negates returned weight. UNION ALL keeps both parts as separate rows
-            ' without re-summing, so a month with both orders and returns can produce two points
-            ' with the same label. Returns are filtered by return date but labelled by the
-            ' original order month.
-            sql = "select  DATENAME(m,od.Entry_Date)+  DATENAME(Year,od.Entry_Date) 'Month' ,
+            ' The second part negates returned weight and labels it by return month. The outer
+            ' query sums both parts per month, so returns are netted against orders.
+            sql = "select T.Month 'Month', sum(T.Total) 'Total' from (select  DATENAME(m,od.Entry_Date)+  DATENAME(Year,od.Entry_Date) 'Month' ,
         sum(case od.Stock_Type when '18K' then (od.Weight_Gold*750/995) 
             when '14K' then (od.Weight_Gold*585/995) 
             when '21K' then (od.Weight_Gold*875/995) 
@@ -100,10 +101,10 @@ Public Class Frm_Charts
             Else '0' End ) 'Total'  from Order_Main O, Order_Details OD,Clients C , Stock I 
         where  I.ID= od.Stock_ID And   C.ID=O.C_ID And  OD.Entry_Date=O.O_Date 
         and Od.Entry_Date between @From and @To 
-        and od.delete_Flag='0'
+        and od.delete_Flag='0' and od.O_ID=o.O_ID
         group by DATENAME(m,od.Entry_Date)+  DATENAME(Year,od.Entry_Date) 
         Union ALL
-        select  DATENAME(m,od.Entry_Date)+  DATENAME(Year,od.Entry_Date) 'Month' ,
+        select  DATENAME(m,Orr.Entry_Date)+  DATENAME(Year,Orr.Entry_Date) 'Month' ,
         sum(case od.Stock_Type when '18K' then (od.Weight_Gold*750/995 *(-1) ) 
             when '14K' then (od.Weight_Gold*585/995 *(-1)  ) 
             when '21K' then (od.Weight_Gold*875/995 *(-1)  ) 
@@ -114,11 +115,11 @@ where ord.delete_flag='0' and orr.return_number=ord.return_number and orr.return
 and ord.OD_ID=od.id and C.ID=O.C_ID and  OD.Entry_Date=O.O_Date and od.O_ID=o.O_ID 
 and od.delete_flag='0' and Orr.Entry_Date between @From and @To 
 and o.delete_flag='0' and ord.delete_Flag='0' and (ord.branch = '' or ord.branch is null) 
-        group by DATENAME(m,od.Entry_Date)+  DATENAME(Year,od.Entry_Date) "
+        group by DATENAME(m,Orr.Entry_Date)+  DATENAME(Year,Orr.Entry_Date) ) T group by T.Month "
 
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
             adp = New SqlDataAdapter(cmd)
             Dim dataTable As DataTable = New DataTable()
             con.Open()
@@ -143,8 +144,8 @@ and o.delete_flag='0' and ord.delete_Flag='0' and (ord.branch = '' or ord.branch
             group by DATENAME(m,Entry_Date)+  DATENAME(Year,Entry_Date) "
 
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
             adp = New SqlDataAdapter(cmd)
             Dim dataTable As DataTable = New DataTable()
             con.Open()
@@ -166,13 +167,13 @@ and o.delete_flag='0' and ord.delete_Flag='0' and (ord.branch = '' or ord.branch
             C.Name,C.Mobile  
             from Order_Main SC, Clients C where sc.C_ID=C.ID 
                 and  sc.O_Date between @From and @To
-                group by C.Name,C.Mobile Union All  select  top 5 round(sum(Total),2)*(-1),  C.Name ,C.Mobile 
+                group by C.Name,C.Mobile Union All  select  round(sum(Total),2)*(-1),  C.Name ,C.Mobile 
             from Order_Return orr , Clients C where  orr.C_ID=C.ID 
             and  orr.Entry_Date between @From and @To
             group by C.Name,c.mobile ) as Temp Group by Name order by total desc "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
             adp = New SqlDataAdapter(cmd)
             Dim dataTable As DataTable = New DataTable()
             con.Open()
@@ -196,8 +197,8 @@ and o.delete_flag='0' and ord.delete_Flag='0' and (ord.branch = '' or ord.branch
                 and status ='Finished' and  delete_flag='0'  and type='Special Order'
             group by DATENAME(m,Entry_Date)+  DATENAME(Year,Entry_Date) "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
             adp = New SqlDataAdapter(cmd)
             Dim dataTable As DataTable = New DataTable()
             con.Open()
@@ -224,8 +225,8 @@ and o.delete_flag='0' and ord.delete_Flag='0' and (ord.branch = '' or ord.branch
             ' The rate is converted with CDbl, so a value that isn't numeric raises an error
             ' before the query runs.
             cmd.Parameters.AddWithValue("@Rate", CDbl(Frm_Main.LBP_RATE_Buy))
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
             adp = New SqlDataAdapter(cmd)
             Dim dataTable As DataTable = New DataTable()
             con.Open()
@@ -242,14 +243,14 @@ and o.delete_flag='0' and ord.delete_Flag='0' and (ord.branch = '' or ord.branch
             Chart1.DataBind()
 
         ElseIf CB_Charts1.Text = "Top 5 Selling Items" Then
-            ' Returns subtract Final_Price from the item's total but add their Qty. The ranking is
+            ' Returns subtract both Final_Price and Qty from the item's totals. The ranking is
             ' by net Total_Sales, grouped on Description alone across months.
             sql = " Select top 5 Sum(temp.Qty) 'Qty',Sum(temp.Total_Sales) 'Total_Sales', Description 
             From (select DATENAME(m,od.Entry_Date)+  DATENAME(Year,od.Entry_Date) 'Month' ,od.Description,Sum(od.Qty) as[QTY],Sum(od.Final_Price) as [Total_Sales]   
           from Order_Main O, Order_Details OD,Clients C where  C.ID=O.C_ID  and od.O_ID=o.O_ID and  OD.Entry_Date=O.O_Date 
         and Od.Entry_Date between @From and @To 
         and od.delete_flag='0' and o.delete_flag='0' 
-            Group by Description,DATENAME(m,od.Entry_Date)+  DATENAME(Year,od.Entry_Date) UNION ALL select  DATENAME(month, Orr.Entry_Date) 'Month' ,od.Description,Sum(ord.Qty), 
+            Group by Description,DATENAME(m,od.Entry_Date)+  DATENAME(Year,od.Entry_Date) UNION ALL select  DATENAME(month, Orr.Entry_Date) 'Month' ,od.Description,Sum(ord.Qty)*(-1), 
           Sum(ord.Final_Price)*(-1)   
         from Order_Return_Details ord, Clients C,Order_Return Orr , Order_Details OD where ord.delete_flag='0' 
 and Ord.OD_ID=od.ID and orr.return_number=ord.return_number and orr.return_number <>0  and C.ID=Orr.C_ID  
@@ -258,8 +259,8 @@ and ord.delete_Flag='0'
 Group by  od.Description , DATENAME(month, Orr.Entry_Date) ) as Temp 
         Group by  Description order by total_sales desc "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
             adp = New SqlDataAdapter(cmd)
             Dim dataTable As DataTable = New DataTable()
             con.Open()
@@ -306,8 +307,8 @@ and ord.delete_Flag='0'
 Group by temp.Month
 "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
             adp = New SqlDataAdapter(cmd)
             Dim dataTable As DataTable = New DataTable()
             con.Open()
