@@ -20,8 +20,11 @@ Public Class Frm_Clients_Reset_Account_Balance
     End Sub
 
     Private Sub B_Add_Click(sender As Object, e As EventArgs) Handles B_Add.Click
+        Dim amountFrom, amountTo As Decimal
         If T_AMOUNT_FROM.Text = "" Or T_AMOUNT_TO.Text = "" Then
             MsgBox("Amounts are mandatory")
+        ElseIf Not Decimal.TryParse(T_AMOUNT_FROM.Text, amountFrom) Or Not Decimal.TryParse(T_AMOUNT_TO.Text, amountTo) Then
+            MsgBox("Amounts must be numeric")
         Else
 
             ' BETWEEN includes both bounds, so balances equal to either amount are also reset; if
@@ -29,11 +32,14 @@ Public Class Frm_Clients_Reset_Account_Balance
             sql = "update Clients Set Account_Balance=0  where Account_Balance between @AmountFrom and @AmountTo "
 
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@AmountFrom", T_AMOUNT_FROM.Text)
-            cmd.Parameters.AddWithValue("@AmountTo", T_AMOUNT_TO.Text)
+            cmd.Parameters.AddWithValue("@AmountFrom", amountFrom)
+            cmd.Parameters.AddWithValue("@AmountTo", amountTo)
             con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
 
             MsgBox("Amounts are reset to 0")
 
