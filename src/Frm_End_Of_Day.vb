@@ -11,6 +11,7 @@ Public Class Frm_End_Of_Day
     Dim con As SqlConnection
     Dim cmd As SqlCommand
     Dim adp As SqlDataAdapter
+    Dim tr As SqlTransaction
     Private Sub B_Close_Click(sender As Object, e As EventArgs) Handles B_Close.Click
         Me.Close()
     End Sub
@@ -23,9 +24,19 @@ Public Class Frm_End_Of_Day
         cmd.Parameters.AddWithValue("@Operation_Day", T_Entry_D.Text.ToString.ToUpper)
         cmd.Parameters.AddWithValue("@Order_ID", T_Operation_Day_Order_ID.Text.ToString.ToUpper)
         con.Open()
-        cmd.ExecuteNonQuery()
-        Call con.Close()
-        Call Move_Funds_To_Safe()
+        tr = con.BeginTransaction()
+        Try
+            cmd.Transaction = tr
+            cmd.ExecuteNonQuery()
+            Call Move_Funds_To_Safe()
+            tr.Commit()
+        Catch
+            tr.Rollback()
+            B_END_DAY.Visible = True
+            Throw
+        Finally
+            Call con.Close()
+        End Try
         Frm_Reports_Statistics.DTP_From.Text = Today
         Frm_Reports_Statistics.DTP_TO.Text = Today
         Frm_Reports_Statistics.Receiver = "EndDay"
@@ -55,10 +66,9 @@ Public Class Frm_End_Of_Day
         cmd = New SqlCommand(sql, con)
         adp = New SqlDataAdapter(cmd)
         Dim Dt As New DataTable
-        con.Open()
+        cmd.Transaction = tr
         adp.SelectCommand.ExecuteNonQuery()
         adp.Fill(Dt)
-        Call con.Close()
         ' Columns are read by position, so the select list above must keep this order. Assumes
         ' funds already has at least one row.
         DG_Temp.DataSource = Dt
@@ -73,31 +83,26 @@ Public Class Frm_End_Of_Day
         Safe_Gold_995 = DG_Temp.Item(8, 0).Value.ToString
         sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (N'" & Da & "','0','" & Cashier_USD & "','" & Cashier_USD & "','0','Cashier','Transfer Cashier to Safe',N'USD','End OF Day','1')"
         cmd = New SqlCommand(sql, con)
-        con.Open()
+        cmd.Transaction = tr
         cmd.ExecuteNonQuery()
-        Call con.Close()
         sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (N'" & Da & "','" & Cashier_USD & "','0','" & Safe_USD & "','" & CDbl(Safe_USD) + CDbl(Cashier_USD) & "','Safe','Transfer Cashier to Safe',N'USD','End OF Day','2')"
         cmd = New SqlCommand(sql, con)
-        con.Open()
+        cmd.Transaction = tr
         cmd.ExecuteNonQuery()
-        Call con.Close()
         sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (N'" & Da & "','0','" & Cashier_Cheques & "','" & Cashier_Cheques & "','0','Cashier','Transfer Cashier to Safe',N'CHEQUES','End OF Day','1')"
         cmd = New SqlCommand(sql, con)
-        con.Open()
+        cmd.Transaction = tr
         cmd.ExecuteNonQuery()
-        Call con.Close()
         sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (N'" & Da & "','" & Cashier_Cheques & "','0','" & Safe_Cheques & "','" & CDbl(Safe_Cheques) + CDbl(Cashier_Cheques) & "','Safe','Transfer Cashier to Safe',N'CHEQUES','End OF Day','2')"
         cmd = New SqlCommand(sql, con)
-        con.Open()
+        cmd.Transaction = tr
         cmd.ExecuteNonQuery()
-        Call con.Close()
         ' Gold balances are copied unchanged; only cash and cheques move.
         sql = "Insert into funds(Safe_Usd,  Safe_Gold_18K, Safe_Gold_21K, Safe_Gold_14K,Safe_Gold_24K,Safe_Gold_995, Cashier_Usd,Safe_Cheques,Cashier_Cheques,Last_modified,Modified_By) values ('" & CDbl(Safe_USD) + CDbl(Cashier_USD) & "','" & Safe_Gold_18K & "','" & Safe_Gold_21K & "','" & Safe_Gold_14K & "','" & Safe_Gold_24K & "','" & Safe_Gold_995 & "','0','" & CDbl(Safe_Cheques) + CDbl(Cashier_Cheques) & "','0','" & Da & "',@Modified_By)"
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@Modified_By", Frm_Login.T_USER.Text.ToUpper)
-        con.Open()
+        cmd.Transaction = tr
         cmd.ExecuteNonQuery()
-        Call con.Close()
     End Sub
 
     Private Sub Frm_End_Of_Day_Load(sender As Object, e As EventArgs) Handles MyBase.Load
