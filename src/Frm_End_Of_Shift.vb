@@ -22,8 +22,11 @@ Public Class Frm_End_Of_Shift
             cmd.Parameters.AddWithValue("@Order_ID", Frm_Main.Operation_Day_Order_ID & "")
             cmd.Parameters.AddWithValue("@Shift_ID", Frm_Main.Shift_Id & "")
             con.Open()
-            cmd.ExecuteNonQuery()
-            Call con.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                Call con.Close()
+            End Try
             MsgBox("END OF Shift Successfully Done!", MsgBoxStyle.Exclamation, "")
             ' Shift menu items and order entry are turned off once the shift is closed.
             Frm_Main.MI_Start_Shift.Text = "Start Shift"
@@ -49,10 +52,14 @@ Public Class Frm_End_Of_Shift
         con.ConnectionString = ConfigurationManager.AppSettings.Get(0)
         ' Runs on every opening, even if the shift is then not ended: orders with no customer,
         ' still open and totalling zero are soft-deleted under SYSADMIN.
-        sql = "update Order_Main  set O_Status ='1',delete_flag ='1', delete_date='" & Now & "', delete_by= 'SYSADMIN' where C_ID is null and O_Status ='0' and total ='0' "
+        sql = "update Order_Main  set O_Status ='1',delete_flag ='1', delete_date=@Delete_Date, delete_by= 'SYSADMIN' where C_ID is null and O_Status ='0' and total ='0' "
         cmd = New SqlCommand(sql, con)
+        cmd.Parameters.AddWithValue("@Delete_Date", Now)
         con.Open()
-        cmd.ExecuteNonQuery()
-        Call con.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            Call con.Close()
+        End Try
     End Sub
 End Class
