@@ -121,7 +121,7 @@ Public Class Frm_LookUp
                             Frm_Operations_Sales_Order.Mobile = DG(4, DG.SelectedRows(0).Index).Value.ToString
                             Frm_Operations_Sales_Order.Email = DG(5, DG.SelectedRows(0).Index).Value.ToString
                             Frm_Operations_Sales_Order.Address = DG(6, DG.SelectedRows(0).Index).Value.ToString
-                            Frm_Operations_Sales_Order.Client_Discount = DG(7, DG.SelectedRows(0).Index).Value.ToString
+                            Frm_Operations_Sales_Order.Client_Discount = DG(8, DG.SelectedRows(0).Index).Value.ToString
                             Frm_Operations_Sales_Order.T_S_REF_NUMBER.Focus()
                         End If
                         Me.Close()
@@ -537,6 +537,8 @@ Public Class Frm_LookUp
                 End If
             End If
         Catch
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
 
     End Sub
