@@ -23,10 +23,13 @@ Public Class Frm_Lookup_Bank_Account
         adp = New SqlDataAdapter(cmd)
         Dim ds As DataTable = New DataTable()
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
 
-        adp.Fill(ds)
-        con.Close()
+            adp.Fill(ds)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = ds
 
     End Sub
