@@ -19,15 +19,18 @@ Public Class Frm_Lookup_RV
         Else
             ' The time bounds make both picked days inclusive. For example, 01/03 to 05/03 covers
             ' 01/03 00:00:00 through 05/03 23:59:59.
-            cmd.Parameters.AddWithValue("@From_Date", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To_Date", DTP_To.Text & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From_Date", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To_Date", DTP_To.Value.Date.Add(New TimeSpan(23, 59, 59)))
         End If
         adp = New SqlDataAdapter(cmd)
         Dim dt As DataTable = New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
         ' The designer's SELECT button column sits at index 0, so bound columns start at 1. Here
         ' 4, 5 and 6 are ID, mobile and address.
