@@ -47,6 +47,7 @@ Partial Public Class Frm_Main
 
         ' Targets the POS instance on the machine named POS. This matches the PC name check that
         ' guards the call to Backup.
+        Try
         service = New ServiceController("MSSQL$POS", "POS")
         ' Stop Services
         If service.Status = ServiceProcess.ServiceControllerStatus.Running Then
@@ -75,6 +76,10 @@ Partial Public Class Frm_Main
             End If
 
         End While
+        Catch ex As Exception
+            MsgBox("Database Backup Failed" + vbCrLf + ex.Message, vbInformation, "")
+            Exit Sub
+        End Try
 
         Try
             Dim path As String = Today.DayOfWeek
@@ -116,8 +121,7 @@ Partial Public Class Frm_Main
             IO.File.Copy(Source + MDF, USB_Drive_Directory + MDF, True)
 
             service.Refresh()
-            ' If any copy throws, control jumps to the Catch and the service is not started again
-            ' here.
+            ' If any copy throws, control jumps to the Catch, which starts the service again.
             If service.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
 
                 service.Start()
@@ -135,12 +139,22 @@ Partial Public Class Frm_Main
                 End If
 
                 service.Refresh()
+                If service.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
+                    Throw New InvalidOperationException("The database service did not start.")
+                End If
 
             End While
             MsgBox("Database Backup succeeded", vbInformation, "")
         Catch ex As Exception
+            Try
+                service.Refresh()
+                If service.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
+                    service.Start()
+                End If
+            Catch
+            End Try
 
-            MsgBox("Database Backup Failed", vbInformation, "")
+            MsgBox("Database Backup Failed" + vbCrLf + ex.Message, vbInformation, "")
         End Try
 
 
