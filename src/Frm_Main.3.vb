@@ -479,9 +479,12 @@ Partial Public Class Frm_Main
 
         ' This executes the select once and discards the result, then Fill runs it a second time.
         ' Any side effect in the query therefore happens twice.
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(DT)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(DT)
+        Finally
+            con.Close()
+        End Try
         DG_Temp.DataSource = DT
         ' One grid row is treated as an empty result. This relies on DG_Temp showing its blank
         ' new-entry row.
@@ -684,8 +687,11 @@ Partial Public Class Frm_Main
             cmd.Parameters.AddWithValue("@Operation_Day", Operation_Day)
             cmd.Parameters.AddWithValue("@Order_ID", Operation_Day_Order_ID)
             con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
             MsgBox("Start DAY Successfully Done!", MsgBoxStyle.Exclamation, " ")
             MI_Start_Day.Text = "End Of Day"
 
