@@ -117,10 +117,13 @@ Public Class Frm_New_User
         Dim dt As New DataTable
         Dim resualt As Integer
 
-        con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            con.Open()
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
 
         DG1.DataSource = dt
         ' The hidden grid holds the one-cell count result.
@@ -167,9 +170,12 @@ Public Class Frm_New_User
             cmd.Parameters.Add("@Password", SqlDbType.VarChar).Value = T_Password.Text.ToString
             cmd.Parameters.Add("@Access_Right", SqlDbType.NVarChar).Value = T_Access_Right.Text.ToString
             cmd.Parameters.Add("@Code", SqlDbType.VarChar).Value = T_Code.Text
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                con.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
 
             MsgBox("Entry succeffuly Saved", vbInformation, "")
             Me.Close()
