@@ -51,15 +51,18 @@ Public Class Frm_Operation_Delete_Expense
         adp = New SqlDataAdapter(cmd)
         Dim DT As New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(DT)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(DT)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = DT
     End Sub
 
     Private Sub DG_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG.CellContentClick
         ' Skips the grid's last row, which is the blank new-row placeholder.
-        If DG.SelectedRows(0).Index <> DG.RowCount - 1 Then
+        If e.ColumnIndex = 0 AndAlso DG.SelectedRows(0).Index <> DG.RowCount - 1 Then
             ' 276 is YesNo (4) + Critical (16) + DefaultButton2 (256), so No is the default. A
             ' result of 6 means Yes.
             Dim a = MsgBox("Are you sure you want to Delete the Expense Entry ?", 276, "Confirm Delete !")
@@ -83,8 +86,10 @@ Public Class Frm_Operation_Delete_Expense
                 ' EXPENSE#, 6 = Total, 7 = Gold_Amount, 10/11 = balances, 12 = Supplier ID.
                 cmd.Parameters.AddWithValue("@E_ID", DG.Item(1, DG.SelectedRows(0).Index).Value.ToString)
                 con.Open()
+                Dim tr As SqlTransaction = con.BeginTransaction()
+                Try
+                cmd.Transaction = tr
                 cmd.ExecuteNonQuery()
-                con.Close()
 
 
                 Prev_Balance_Dollar = DG.Item(10, DG.SelectedRows(0).Index).Value.ToString
@@ -115,9 +120,8 @@ Public Class Frm_Operation_Delete_Expense
                 cmd.Parameters.AddWithValue("@Balance_After_Gold", Balance_after_Gold)
                 cmd.Parameters.AddWithValue("@S_ID", C_ID)
                 cmd.Parameters.AddWithValue("@R_ID", EXPENSE)
-                con.Open()
+                cmd.Transaction = tr
                 cmd.ExecuteNonQuery()
-                con.Close()
 
                 ' Subtracts from the balance stored now, not from the grid snapshot written to the
                 ' statement.
@@ -126,9 +130,15 @@ Public Class Frm_Operation_Delete_Expense
                 cmd.Parameters.AddWithValue("@Debit_Dollar", CDbl(Debit_Dollar))
                 cmd.Parameters.AddWithValue("@Debit_Gold", CDbl(Debit_Gold))
                 cmd.Parameters.AddWithValue("@S_ID", C_ID)
-                con.Open()
+                cmd.Transaction = tr
                 cmd.ExecuteNonQuery()
+                tr.Commit()
+                Catch
+                tr.Rollback()
+                Throw
+                Finally
                 con.Close()
+                End Try
 
                 ' Re-runs the search so the voided entry leaves the grid.
                 B_Search_Expense_Click(Nothing, Nothing)
