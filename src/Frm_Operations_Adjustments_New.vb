@@ -114,6 +114,7 @@ Public Class Frm_Operations_Adjustments_New
     ''' Shows the picker panel and resets its caption to match the chosen type.
     ''' </summary>
     Private Sub CB_Type_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CB_Type.SelectedIndexChanged
+        Ref_ID = ""
         If CB_Type.Text = "Client - USD" Then
             T_Name.Text = "Select Client"
             Panel1.Visible = True
@@ -133,7 +134,7 @@ Public Class Frm_Operations_Adjustments_New
             MsgBox("Debit Or Credit Type should be selected", MsgBoxStyle.Information, "")
         ElseIf CB_Type.Text = "" Then
             MsgBox("Adjustment Type should be selected", MsgBoxStyle.Information, "")
-        ElseIf T_Amount.Text = "" Then
+        ElseIf T_Amount.Text = "" Or T_Amount.Text = "." Then
             MsgBox("Amount is mandatory", MsgBoxStyle.Information, "")
         ElseIf Ref_ID = "" And CB_Type.Text = "Client - USD" Then
             MsgBox("Client is mandatory", MsgBoxStyle.Information, "")
