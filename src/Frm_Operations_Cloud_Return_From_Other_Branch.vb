@@ -208,7 +208,12 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
             ElseIf T_New_Price.Text = "" Then
                 MsgBox("Price is Mandatory")
             Else
-                Return_Submit()
+                Try
+                    Return_Submit()
+                Catch ex As Exception
+                    MsgBox("Return could not be completed")
+                    Exit Sub
+                End Try
                 MsgBox("Return Successfully Completed")
                 Me.Close()
             End If
@@ -219,20 +224,23 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
         ' This one captured timestamp identifies the new header and detail rows. The later updates
         ' match on Entry_Date, so every statement must use this same value.
         Dim Entry_Date As String = Now()
+        con.Open()
+        Dim tran As SqlTransaction = Nothing
+        Try
+        tran = con.BeginTransaction()
         ' The rows are inserted with return number 0 and renumbered below once the next number is
-        ' known.
-        sql = " Insert Into Order_Return ( Return_number,Invoice_number,Entry_Date,Employee,Branch) values ('0',@I_ID,@Entry_Date ,@Employee,@Branch)"
+        ' known. The table lock taken by this insert is held until the commit, so other terminals
+        ' wait here and then take the next number.
+        sql = " Insert Into Order_Return WITH (TABLOCKX) ( Return_number,Invoice_number,Entry_Date,Employee,Branch) values ('0',@I_ID,@Entry_Date ,@Employee,@Branch)"
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@I_ID", If(I_ID, ""))
         cmd.Parameters.AddWithValue("@Entry_Date", Entry_Date)
         cmd.Parameters.AddWithValue("@Employee", Frm_Login.T_USER.Text)
         cmd.Parameters.AddWithValue("@Branch", T_Branch.Text)
-        ' Each statement opens and closes the connection on its own, with no surrounding
-        ' transaction. An exception stops the sequence, leaves the earlier writes in place and
-        ' propagates to the caller.
-        con.Open()
+        ' All statements run in one transaction on one open connection. An exception stops the
+        ' sequence, rolls back the earlier writes and propagates to the caller.
+        cmd.Transaction = tran
         cmd.ExecuteNonQuery()
-        con.Close()
         sql = " Insert Into Order_Return_Details ( Weight_Gold,Delete_Flag,Return_Number,Invoice_number,Entry_Date,Description,Price,Qty,Total_Price,Item_Discount,Final_Price,Total_Cost,Stock_ID,Employee,od_id) values (@Weight_Gold,'0','0',@I_ID,@Entry_Date,@Description,@Price, N'1',@Price,@Item_Discount,@Final_Price,@Total_Cost,N'0', @Employee,'0')"
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@Weight_Gold", If(Weight_Gold, ""))
@@ -244,18 +252,16 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
         cmd.Parameters.AddWithValue("@Final_Price", T_New_Price.Text)
         cmd.Parameters.AddWithValue("@Total_Cost", If(Cost_Price, ""))
         cmd.Parameters.AddWithValue("@Employee", Frm_Login.T_USER.Text)
-        con.Open()
+        cmd.Transaction = tran
         cmd.ExecuteNonQuery()
-        con.Close()
         '==================get
         sql = " select max(Return_number)  from Order_Return "
         cmd = New SqlCommand(sql, con)
         adp = New SqlDataAdapter(cmd)
         Dim table As DataTable = New DataTable()
-        con.Open()
+        cmd.Transaction = tran
         adp.SelectCommand.ExecuteNonQuery()
         adp.Fill(table)
-        con.Close()
         DG_TEMP.DataSource = table
         ' This takes the next number after the highest existing one, e.g. 41 gives 42. An empty
         ' table gives 1 + 1 = 2.
@@ -265,7 +271,7 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
         End If
         Return_Number = CInt(Return_Number) + 1
         '=============update_return_head
-        sql = "Update Order_Return set Return_number=@Return_Number,Modified_By=@Modified_By,Total=@Total,C_ID=@C_ID where Entry_Date=@Entry_Date"
+        sql = "Update Order_Return set Return_number=@Return_Number,Modified_By=@Modified_By,Total=@Total,C_ID=@C_ID where Entry_Date=@Entry_Date and Return_number='0'"
 
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@Return_Number", Return_Number)
@@ -273,30 +279,27 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
         cmd.Parameters.AddWithValue("@Total", T_New_Price.Text)
         cmd.Parameters.AddWithValue("@C_ID", If(Client_ID, ""))
         cmd.Parameters.AddWithValue("@Entry_Date", Entry_Date)
-        con.Open()
+        cmd.Transaction = tran
         cmd.ExecuteNonQuery()
-        con.Close()
         '=============update_return_Detail
-        sql = "Update Order_Return_Details set  Stock_Type=@Stock_Type, ref_Number=@Ref_Number, Return_number=@Return_Number where Entry_Date=@Entry_Date"
+        sql = "Update Order_Return_Details set  Stock_Type=@Stock_Type, ref_Number=@Ref_Number, Return_number=@Return_Number where Entry_Date=@Entry_Date and Return_number='0'"
 
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@Stock_Type", If(Stock_Type, ""))
         cmd.Parameters.AddWithValue("@Ref_Number", T_Barcode_Sold.Text)
         cmd.Parameters.AddWithValue("@Return_Number", Return_Number)
         cmd.Parameters.AddWithValue("@Entry_Date", Entry_Date)
-        con.Open()
+        cmd.Transaction = tran
         cmd.ExecuteNonQuery()
-        con.Close()
         '================================Get_Balance
         sql = "Select account_balance from clients where id=@C_ID"
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@C_ID", If(Client_ID, ""))
         adp = New SqlDataAdapter(cmd)
         Dim table1 As DataTable = New DataTable()
-        con.Open()
+        cmd.Transaction = tran
         adp.SelectCommand.ExecuteNonQuery()
         adp.Fill(table1)
-        con.Close()
         DG_TEMP.DataSource = table1
         Balance_Before = DG_TEMP.Item(0, 0).Value.ToString()
         ' The return credits the client, so the balance goes down. For example, 500 - 120 = 380.
@@ -311,18 +314,25 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
         cmd.Parameters.AddWithValue("@Reference", "INV RETURN BRANCH " & T_Branch.Text)
         cmd.Parameters.AddWithValue("@C_ID", If(Client_ID, ""))
         cmd.Parameters.AddWithValue("@R_ID", Return_Number)
-        con.Open()
+        cmd.Transaction = tran
         cmd.ExecuteNonQuery()
-        con.Close()
         sql = " Update Clients Set Last_Transaction =@Last_Transaction ,  Account_Balance = Account_Balance - @Amount where ID=@C_ID"
 
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@Last_Transaction", CStr(Now()))
         cmd.Parameters.AddWithValue("@Amount", T_New_Price.Text)
         cmd.Parameters.AddWithValue("@C_ID", If(Client_ID, ""))
-        con.Open()
+        cmd.Transaction = tran
         cmd.ExecuteNonQuery()
-        con.Close()
+        tran.Commit()
+        Catch ex As Exception
+            If tran IsNot Nothing Then
+                tran.Rollback()
+            End If
+            Throw
+        Finally
+            con.Close()
+        End Try
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -342,7 +352,12 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
             ElseIf T_New_Price.Text = "" Then
                 MsgBox("Price is Mandatory")
             Else
-                Return_Submit()
+                Try
+                    Return_Submit()
+                Catch ex As Exception
+                    MsgBox("Return could not be completed")
+                    Exit Sub
+                End Try
                 ' These settings must be assigned before Show so that the sales order screen opens
                 ' in new-order mode with this client.
                 Frm_Operations_Sales_Order.Skip = "999"
