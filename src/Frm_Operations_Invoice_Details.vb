@@ -30,9 +30,12 @@ Public Class Frm_Operations_Invoice_Details
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
 
     End Sub
@@ -90,7 +93,8 @@ Public Class Frm_Operations_Invoice_Details
 
 
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -130,7 +134,8 @@ Public Class Frm_Operations_Invoice_Details
 
 
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
