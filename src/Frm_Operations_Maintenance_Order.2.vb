@@ -181,7 +181,11 @@ Partial Public Class Frm_Operations_Maintenance_Order
             ' one. For example, "X:\Orders\" with P_ID 15 and "ring.jpg" gives
             ' X:\Orders\15\ring.jpg.
             Store_Directory = ConfigurationManager.AppSettings.Get("Maintenance_Order_Directory")
-            PB_Gallery1.BackgroundImage = Image.FromFile(Store_Directory & P_ID & "\" & File_Name)
+            Dim Old_Image As Image = PB_Gallery1.BackgroundImage
+            Using Img As Image = Image.FromFile(Store_Directory & P_ID & "\" & File_Name)
+                PB_Gallery1.BackgroundImage = New Bitmap(Img)
+            End Using
+            If Old_Image IsNot Nothing Then Old_Image.Dispose()
             ' The full path is kept in Directory, as it is after an upload.
             Directory = Store_Directory & P_ID & "\" & File_Name
         Else
@@ -220,6 +224,8 @@ Partial Public Class Frm_Operations_Maintenance_Order
         T_Weight_Diamonds.Clear()
         Prefix = ""
         PB_Gallery1.Image = Nothing
+        PB_Gallery1.BackgroundImage = Nothing
+        File_Name = ""
         T_Client_Name.Clear()
         C_ID = ""
         ' This placeholder text stands in for the client name until a client is chosen.
@@ -370,8 +376,8 @@ Partial Public Class Frm_Operations_Maintenance_Order
         adp.Fill(DT)
         con.Close()
         DG_Product_Details.DataSource = DT
-        ' Columns are hidden by position: 1 Name, 12 Charge, 8 Supplier_Gold, 9 Item_Cost_Price,
-        ' 10 Finish_Date. Changing the SELECT shifts them.
+        ' Columns are hidden by position, after the designer's button column: 1 ID, 12 S_ID,
+        ' 8 Supplier_USD, 9 Supplier_Gold, 10 Item_Cost_Price. Changing the SELECT shifts them.
         DG_Product_Details.Columns(1).Visible = False
         DG_Product_Details.Columns(12).Visible = False
         DG_Product_Details.Columns(8).Visible = False
