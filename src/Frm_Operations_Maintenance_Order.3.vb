@@ -66,11 +66,14 @@ Partial Public Class Frm_Operations_Maintenance_Order
             ' A missing PD_ID is sent as an empty string so the parameter always carries a value.
             cmd.Parameters.AddWithValue("@PD_ID", If(PD_ID, ""))
             con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
             '------------------------------------------------------------------------------------------------------------------------------------------------------------
             'Suppliers Record
-            If T_Supplier_Gold_24.Text <> Supplier_Gold_Before Or T_Supplier_USD.Text <> Supplier_USD_Before And S_ID = S_ID_OLD Then
+            If (T_Supplier_Gold_24.Text <> Supplier_Gold_Before Or T_Supplier_USD.Text <> Supplier_USD_Before) And S_ID = S_ID_OLD Then
                 Dim Suppplier_Balance_USD_Change_Before_After As String
                 Dim Suppplier_Balance_Gold_Change_Before_After As String
                 ' The change is the current amount minus the amount the entry was loaded with. For
@@ -132,8 +135,8 @@ Partial Public Class Frm_Operations_Maintenance_Order
             ElseIf T_Supplier_Gold_24.Text <> Supplier_Gold_Before Or T_Supplier_USD.Text <> Supplier_USD_Before And S_ID <> S_ID_OLD Then
                 Dim Balance_Change_Before_After_New_Supplier As String
                 Dim Gold_Balance_Change_Before_After_New_Supplier As String
-                Gold_Balance_Change_Before_After_New_Supplier = CDbl(T_Supplier_Gold_24.Text) - CDbl(Supplier_Gold_Before)
-                Balance_Change_Before_After_New_Supplier = CDbl(T_Supplier_USD.Text) - CDbl(Supplier_USD_Before)
+                Gold_Balance_Change_Before_After_New_Supplier = CDbl(Supplier_Gold_Before)
+                Balance_Change_Before_After_New_Supplier = CDbl(Supplier_USD_Before)
                 '-----------------------------------------------------------------------
                 '  Retriving Old Balance From Suppliers Table
                 sql = " select account_balance,Account_Balance_Gold from Suppliers where ID=@S_ID"
@@ -372,8 +375,8 @@ Partial Public Class Frm_Operations_Maintenance_Order
 
                 '-----------------------------------------------------------------------
             End If
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
 
