@@ -225,6 +225,7 @@ end_line:
                     i += 1
                 Loop Until i = DG_Product_Details.RowCount - 1
             Catch
+                If con.State = ConnectionState.Open Then con.Close()
             End Try
             B_Back_Click(Nothing, Nothing)
         End If
@@ -561,7 +562,10 @@ end_line:
                 con.Close()
                 i += 1
             Loop Until i = DG_Product_Details.RowCount - 1
-        Catch
+        Catch ex As Exception
+            If con.State = ConnectionState.Open Then con.Close()
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         ' The report query is built from Frm_Main.Counter, so it must name the same counter used
