@@ -62,7 +62,9 @@ Partial Public Class Frm_Operations_Maintenance_Order
                 Call DG_Products_CellContentClick(Nothing, Nothing)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+        Finally
+            If con.State = System.Data.ConnectionState.Open Then con.Close()
         End Try
 
     End Sub
