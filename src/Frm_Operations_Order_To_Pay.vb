@@ -39,24 +39,27 @@ Public Class Frm_Operations_Order_To_Pay
             Exit Sub
         End If
         ' Now becomes a string in the current culture's date format. The same string is written by
-        ' the insert and matched by the lookup below, so both must use this one value.
+        ' the insert and later printed on the voucher.
         Entry_Date = Now
-        sql = "insert into Order_To_Pay (Account_Type, A_ID, Amount, Entry_Date, Modified_By) values ( 'Supplier',@A_ID,@Amount,@Entry_Date,@Modified_By )"
+        sql = "insert into Order_To_Pay (Account_Type, A_ID, Amount, Entry_Date, Modified_By) values ( 'Supplier',@A_ID,@Amount,@Entry_Date,@Modified_By ); SELECT SCOPE_IDENTITY()"
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@A_ID", A_ID)
         cmd.Parameters.AddWithValue("@Amount", T_AMOUNT_USD.Text)
         cmd.Parameters.AddWithValue("@Entry_Date", Entry_Date)
         cmd.Parameters.AddWithValue("@Modified_By", Frm_Login.T_USER.Text.ToUpper)
-        con.Open()
-        cmd.ExecuteNonQuery()
-        con.Close()
+        Try
+            con.Open()
+            R_ID = cmd.ExecuteScalar().ToString
+        Finally
+            con.Close()
+        End Try
 
 
-        ' The new row is found only by its Entry_Date. If no row matches, DG_TEMP(0, 0) below
-        ' throws.
-        sql = "Select id from order_to_pay where entry_date=@Entry_Date"
+        ' The new row is found by the identity returned from the insert. If no row matches,
+        ' DG_TEMP(0, 0) below throws.
+        sql = "Select id from order_to_pay where id=@ID"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.AddWithValue("@Entry_Date", Entry_Date)
+        cmd.Parameters.AddWithValue("@ID", R_ID)
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable()
         con.Open()
