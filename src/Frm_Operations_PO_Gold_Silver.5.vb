@@ -26,6 +26,8 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             ' Resized to a fixed 500×400 whatever the aspect ratio, then stored as JPEG.
             Dim bmp_min As Bitmap = New Bitmap(CType(bmp, System.Drawing.Image), 500, 400)
             bmp_min.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+            bmp_min.Dispose()
+            bmp.Dispose()
 
 
             ' con must be closed here, or Open throws.
@@ -33,6 +35,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.Add("@ID", SqlDbType.NVarChar).Value = Inventory_ID
             cmd.Parameters.Add("@Image_DB", SqlDbType.Image).Value = ms.ToArray()
+            ms.Dispose()
             cmd.ExecuteNonQuery()
             con.Close()
         End If
@@ -50,12 +53,15 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             Dim bmp As New Bitmap(PB_Gallery1.BackgroundImage)
             Dim bmp_min As Bitmap = New Bitmap(CType(bmp, System.Drawing.Image), 500, 400)
             bmp_min.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+            bmp_min.Dispose()
+            bmp.Dispose()
 
 
             con.Open()
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.Add("@ID", SqlDbType.NVarChar).Value = POD_ID
             cmd.Parameters.Add("@Image_DB", SqlDbType.Image).Value = ms.ToArray()
+            ms.Dispose()
             cmd.ExecuteNonQuery()
             con.Close()
         End If
@@ -193,15 +199,15 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             sql = "Insert into inventory_Audit_log (Cost_Price,Selling_Price,G_Weight_Gold,Warehouse,Employee,Barcode, Description, Qty, Entry_Date, Source,Weight_Gold,Stock_Qty) values (  @Cost_Price,@Selling_Price,@G_Weight_Gold,'',@Employee,@Barcode,@Description,@Qty,@Entry_Date,
              'Purchase Order Delete' ,@Weight_Gold,@Stock_Qty)"
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Cost_Price", T_Labor_Cost_Price_Usd.Text & "/g - " & T_Labor_Cost_Price_Fixed.Text & " Fixed")
-            cmd.Parameters.AddWithValue("@Selling_Price", T_Labor_Selling_Price_USD.Text & "/g - " & T_Labor_Selling_Price_Fixed.Text & " Fixed")
+            cmd.Parameters.AddWithValue("@Cost_Price", DG_Temp.Item(6, 0).Value.ToString & "/g - " & DG_Temp.Item(5, 0).Value.ToString & " Fixed")
+            cmd.Parameters.AddWithValue("@Selling_Price", DG_Temp.Item(8, 0).Value.ToString & "/g - " & DG_Temp.Item(7, 0).Value.ToString & " Fixed")
             cmd.Parameters.AddWithValue("@G_Weight_Gold", wEIGHT_gOLD)
             cmd.Parameters.AddWithValue("@Employee", Frm_Login.T_USER.Text)
             cmd.Parameters.AddWithValue("@Barcode", Barcode)
             cmd.Parameters.AddWithValue("@Description", Description)
             cmd.Parameters.AddWithValue("@Qty", Qty)
             cmd.Parameters.AddWithValue("@Entry_Date", CStr(Now))
-            cmd.Parameters.AddWithValue("@Weight_Gold", T_Weight.Text)
+            cmd.Parameters.AddWithValue("@Weight_Gold", CDbl(Qty) * CDbl(wEIGHT_gOLD))
             cmd.Parameters.AddWithValue("@Stock_Qty", Qty)
             con.Open()
             cmd.ExecuteNonQuery()
@@ -345,7 +351,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             ElseIf CB_Stock_Type.Text.Contains("K") Then
                 Dim Stock_Type_Temp As String = CB_Stock_Type.Text.Replace("K", "")
                 Price = CDbl(T_Labor_Selling_Price_USD.Text) + (CDbl(Frm_Main.Gold_Selling_18K) * CInt(Stock_Type_Temp)) / 18
-                Selling_Price_Gram = Frm_Main.Gold_Selling_18K
+                Selling_Price_Gram = (CDbl(Frm_Main.Gold_Selling_18K) * CInt(Stock_Type_Temp)) / 18
             End If
 
             If Price = "" Then Price = "0"
@@ -515,9 +521,9 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
 
         ' Example: qty 3 × weight 4.2 = 12.6 g.
         Total_Gold = CDbl(T_Qty.Text) * CDbl(T_Weight.Text)
-        ' Labour total is quantity times the per-gram cost, not times the weight. Example: 3 × 2.5
-        ' = 7.5.
-        Total_Labor = CDbl(T_Qty.Text) * CDbl(T_Labor_Cost_Price_Usd.Text)
+        ' Labour total is quantity times weight times the per-gram cost. Example: 3 × 4.2 × 2.5
+        ' = 31.5.
+        Total_Labor = CDbl(T_Qty.Text) * CDbl(T_Weight.Text) * CDbl(T_Labor_Cost_Price_Usd.Text)
 
         Insert_Product()
         MsgBox("Item Added successfully", MsgBoxStyle.Information, "")
