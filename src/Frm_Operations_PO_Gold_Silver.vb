@@ -85,7 +85,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
     ''' once WM_WININICHANGE is broadcast.
     ''' </summary>
     Private Declare Function WriteProfileString Lib "kernel32" Alias "WriteProfileStringA" (ByVal lpszSection As String, ByVal lpszKeyName As String, ByVal lpszString As String) As Long
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Long, ByVal wMsg As Long, ByVal wParam As Long, ByVal lparam As String) As Long
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lparam As String) As IntPtr
     ''' <summary>
     ''' Sending to HWND_BROADCAST reaches every top-level window. SendMessage waits for each one to
     ''' return, so a hung window stalls this form until it responds.
