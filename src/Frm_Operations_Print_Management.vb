@@ -54,17 +54,19 @@ Public Class Frm_Operations_Print_Management
         ' @C_ID is added even for the all-clients queries. SQL Server ignores a parameter the text
         ' never references.
         cmd.Parameters.AddWithValue("@C_ID", If(C_ID, ""))
-        ' The bounds are strings built from the picker's short-date text, so the server must parse
-        ' the machine's date format. The range runs from midnight on the From day to 11:59:59 PM
-        ' on the To day.
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+        ' The bounds are passed as date values taken from the pickers. The range runs from
+        ' midnight on the From day to 11:59:59 PM on the To day.
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         adp = New SqlDataAdapter(cmd)
         Dim DT As New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(DT)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(DT)
+        Finally
+            con.Close()
+        End Try
         ' The returned columns appear after the designer's Print column, which sets the indices
         ' the click handler reads.
         DG_Orders.DataSource = DT
@@ -167,8 +169,8 @@ Public Class Frm_Operations_Print_Management
 
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@C_ID", If(C_ID, ""))
-        cmd.Parameters.AddWithValue("@From", DTP_From_1.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_To_1.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From_1.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_To_1.Value.Date.Add(New TimeSpan(23, 59, 59)))
         adp = New SqlDataAdapter(cmd)
         Dim DT As New DataTable
         con.Open()
@@ -279,10 +281,11 @@ Public Class Frm_Operations_Print_Management
                 con.Close()
                 Cls_Print_Control.Fn_Print_Direct_CR("select * from Z_Client_PV Where Counter ='" & Frm_Main.Counter & "'  ", "Z_Client_PV", "CR_Check_Paid.rpt", Frm_Main.Printer_Cashier)
 
-                ' Truncate empties Z_Client_PV for every counter, not just this one. Only the
+                ' The rows staged for this counter are cleared after printing. Only the
                 ' maintenance branch does this.
-                sql = " Truncate table  Z_Client_PV"
+                sql = " Delete Z_Client_PV Where Counter =@Counter "
                 cmd = New SqlCommand(sql, con)
+                cmd.Parameters.AddWithValue("@Counter", If(Frm_Main.Counter, ""))
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()
