@@ -63,19 +63,22 @@ Public Class Frm_Operations_Return_Special_Maintenance_Order
         End If
 
         cmd = New SqlCommand(sql, con)
-        ' The picker's short date plus a time of day covers whole days. FROM 01/03 and TO 05/03
-        ' take in every entry up to 05/03 11:59:59 PM. The server has to parse this string.
-        cmd.Parameters.AddWithValue("@From_Date", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To_Date", DTP_TO.Text & " 11:59:59 PM")
+        ' The picker's date plus a time of day covers whole days. FROM 01/03 and TO 05/03
+        ' take in every entry up to 05/03 11:59:59 PM. The values are sent as dates, not text.
+        cmd.Parameters.AddWithValue("@From_Date", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To_Date", DTP_TO.Value.Date.AddHours(23).AddMinutes(59).AddSeconds(59))
         ' Both filter parameters are always added. Queries that don't reference them ignore them.
         cmd.Parameters.AddWithValue("@Reference", T_SO_Reference.Text)
         cmd.Parameters.AddWithValue("@Name_Mobile", T_Name_Mobile.Text)
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
-        con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            con.Open()
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
     End Sub
 
