@@ -15,6 +15,10 @@ Public Class Frm_Operations_Sales_Action
     ''' Set when an item is selected and used by the transfer as the Stock row ID.
     ''' </summary>
     Dim CT_ID, SC_ID, Stock_ID As String
+    ''' <summary>
+    ''' Reference and categories of the gold row whose stock was loaded, written to the trace.
+    ''' </summary>
+    Dim Sel_Ref_Number, Sel_Category, Sel_Sub_Category As String
 
     Private Sub B_Load_Details_Click(sender As Object, e As EventArgs) Handles B_Load_Details.Click
         If RB_Gold.Checked = True Then
@@ -82,6 +86,9 @@ Public Class Frm_Operations_Sales_Action
             SC_ID = DG.Item(2, DG.SelectedRows.Item(0).Index).Value.ToString
 
             Stock_ID = DG.Item(7, DG.SelectedRows.Item(0).Index).Value.ToString
+            Sel_Ref_Number = DG.Item(8, DG.SelectedRows.Item(0).Index).Value.ToString
+            Sel_Category = DG.Item(3, DG.SelectedRows.Item(0).Index).Value.ToString
+            Sel_Sub_Category = DG.Item(4, DG.SelectedRows.Item(0).Index).Value.ToString
 
             T_Transfer_Qty_Gold.Text = DG.Item(5, DG.SelectedRows.Item(0).Index).Value.ToString
             T_Transfer_Gold_Weight.Text = DG.Item(6, DG.SelectedRows.Item(0).Index).Value.ToString
@@ -189,8 +196,11 @@ Public Class Frm_Operations_Sales_Action
                 cmd.Parameters.AddWithValue("@Stock_ID", Stock_ID)
 
                 con.Open()
-                cmd.ExecuteNonQuery()
-                con.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    con.Close()
+                End Try
 
                 ' Re-reading after the update puts the new balances in the text boxes, and the
                 ' trace insert below records them as the stock level after the move, so this must
@@ -212,15 +222,14 @@ Public Class Frm_Operations_Sales_Action
                 '       'Stock Trace Update 
                 sql = "Insert into Stock_trace(Stock_Type,Ref_Number,S_ID,Description,Category,Sub_Category, Color, Size,QTY_Original,QTY,QTY_B,Delivery_Date,Cost_Price_Usd, Cost_Price_LBP,Cost_Price_Eur,Cost_Price_Additional, Selling_Price_USd, Selling_Price_LBP,Selling_Price_Eur,P_ID,Entry_Date,Last_Modified,Last_Modified_by,Delete_Flag, Weight_Gold, Weight_Gold_B,Weight_Diamond,Quality_Diamond,Type_Stone,Source,Number_Stone,Set_Number,Qty_Stock, Qty_B_Stock, Weight_Gold_Stock, Weight_Gold_B_Stock) VALUES  ('GOLD STOCK',@Ref_Number,'0',@Description,@Category,@Sub_Category,'','','0',@Qty,@Qty_B,@Delivery_Date,'0','0','0','0','0','0','0','0',@Entry_Date,@Last_Modified,@Last_Modified_by ,'0',@Weight_Gold,@Weight_Gold_B,'0','','','TRANSFER','0','',@Qty_Stock,@Qty_B_Stock,@Weight_Gold_Stock,@Weight_Gold_B_Stock)"
                 cmd = New SqlCommand(sql, con)
-                ' Ref_Number, Category and Sub_Category are read from whichever DG row is selected
-                ' when Submit is pressed, so that must be the row the stock figures were loaded
-                ' for.
-                cmd.Parameters.AddWithValue("@Ref_Number", DG.Item(8, DG.SelectedRows.Item(0).Index).Value.ToString)
+                ' Ref_Number, Category and Sub_Category are the values kept from the DG row the
+                ' stock figures were loaded for.
+                cmd.Parameters.AddWithValue("@Ref_Number", Sel_Ref_Number)
                 ' Description comes from DG_TEMP, filled when the item was selected (column 4 of
                 ' that select), not from the re-read in DG_TEMP2.
                 cmd.Parameters.AddWithValue("@Description", DG_TEMP.Item(4, 0).Value.ToString)
-                cmd.Parameters.AddWithValue("@Category", DG.Item(3, DG.SelectedRows.Item(0).Index).Value.ToString)
-                cmd.Parameters.AddWithValue("@Sub_Category", DG.Item(4, DG.SelectedRows.Item(0).Index).Value.ToString)
+                cmd.Parameters.AddWithValue("@Category", Sel_Category)
+                cmd.Parameters.AddWithValue("@Sub_Category", Sel_Sub_Category)
                 ' The trace stores the safe side as a negative amount and the showroom side as
                 ' positive, so transferring 3 writes Qty "-3" and Qty_B "3".
                 cmd.Parameters.AddWithValue("@Qty", CStr(CDbl(T_Transfer_Qty_Gold.Text) * (-1)))
@@ -254,7 +263,9 @@ Public Class Frm_Operations_Sales_Action
 
             End If
         Else
-            If CInt(T_Transfer_Qty_Gold.Text) > CInt((T_Safe_Qty.Text)) Then
+            If T_Transfer_Qty_Gold.Text = "" Then
+                MsgBox("Qty is mandatory", vbInformation, "")
+            ElseIf CInt(T_Transfer_Qty_Gold.Text) > CInt((T_Safe_Qty.Text)) Then
                 MsgBox("Transferred Qty can't be greater than Stock Main Qty", vbInformation, "")
             Else
                 sql = "Update Stock set Qty = Qty -(@Qty), Qty_B = Qty_B +(@Qty)  Where ID=@Stock_ID "
