@@ -259,7 +259,7 @@ Partial Public Class Frm_Operations_Sales_Order
         End Try
     End Sub
     Private Sub T_New_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_New_Price.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or (Asc(e.KeyChar) = 46 And T_New_Price.Text.IndexOf(".") = -1) Then
             ' Typing in the new price box stops discount changes from rewriting the price.
             Check_Stop_Discount = "1"
             If Asc(e.KeyChar) = 46 Then
@@ -390,8 +390,9 @@ Hide_Panels:
         ' The order line is only flagged as deleted, and its row stays in Order_Details.
         If Response = vbYes Then
             '''delete the item if exist
-            sql = " Update Order_Details set Delete_Flag='1',Delete_Date='" & Now() & "',Delete_User =@Delete_User,Modified_By=@Modified_By where ID= @ID"
+            sql = " Update Order_Details set Delete_Flag='1',Delete_Date=@Delete_Date,Delete_User =@Delete_User,Modified_By=@Modified_By where ID= @ID"
             cmd = New SqlCommand(sql, con)
+            cmd.Parameters.AddWithValue("@Delete_Date", Now())
             cmd.Parameters.AddWithValue("@Delete_User", Frm_Login.T_USER.Text.ToUpper)
             cmd.Parameters.AddWithValue("@Modified_By", Frm_Login.T_USER.Text.ToUpper)
             cmd.Parameters.AddWithValue("@ID", DG_Details(1, DG_Details.SelectedRows(0).Index).Value.ToString)
