@@ -97,13 +97,13 @@ Partial Public Class Frm_Operations_Sales_Order
                 MsgBox("There is not enough Qty in the stock", MsgBoxStyle.Information, "")
                 Exit Sub
             Else
-                Gold_Labor_Cost_Price_Gram = DG_Main(12, 0).Value.ToString
-                Gold_Labor_Selling_Price_Gram = DG_Main(15, 0).Value.ToString
+                Gold_Labor_Cost_Price_Gram = DG_Main(12, DG_Main.SelectedRows(0).Index).Value.ToString
+                Gold_Labor_Selling_Price_Gram = DG_Main(15, DG_Main.SelectedRows(0).Index).Value.ToString
 
 
                 T_Gold_Qty.Text = T_Item_Qty.Text
                 T_Gold_Price.Text = Gold_Labor_Selling_Price_Gram
-                Gold_Weight = DG_Main(19, 0).Value.ToString
+                Gold_Weight = DG_Main(19, DG_Main.SelectedRows(0).Index).Value.ToString
 
 
                 ' The item is written first, then the order list is reloaded and the search grid
@@ -255,10 +255,12 @@ Partial Public Class Frm_Operations_Sales_Order
         ' The range covers the whole of the current day, and rows come in entry order so running
         ' balances read top to bottom.
         sql = " select  Entry_date ,Reference,R_ID as [REF#],DEBIT,CREDIT,BALANCE_BEFORE,BALANCE_AFTER  from CLIENT_STATEMENT where  c_id =@C_ID" &
-             " and Entry_DATE between '" & Today & " 00:00:00 AM' and '" & Today & " 11:59:59 PM' ORDER BY ID ASC "
+             " and Entry_DATE between @Date_Start and @Date_End ORDER BY ID ASC "
 
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@C_ID", If(C_ID, ""))
+        cmd.Parameters.AddWithValue("@Date_Start", Today)
+        cmd.Parameters.AddWithValue("@Date_End", Today.AddDays(1).AddSeconds(-1))
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
         con.Open()
@@ -324,9 +326,9 @@ Partial Public Class Frm_Operations_Sales_Order
         con.Close()
         Dim z As Int16
         z = 0
-        ' Do...Loop runs at least once, and it stops one short of Rows.Count so the new-entry row
+        ' The loop stops one short of Rows.Count so the new-entry row
         ' is not written.
-        Do
+        Do While z < DG_Temp.Rows.Count - 1
 
             Dim D_C As String = DG_Temp.Item(3, z).Value.ToString
             Dim C_C As String = DG_Temp.Item(4, z).Value.ToString
@@ -350,7 +352,7 @@ Partial Public Class Frm_Operations_Sales_Order
             cmd.ExecuteNonQuery()
             con.Close()
             z = z + 1
-        Loop Until z = DG_Temp.Rows.Count - 1
+        Loop
 
         ' The report reads the single header row together with all detail rows.
         Cls_Print_Control.Fn_Print_Direct_CR("select * from Z_Statement,Z_Statement_DETAILS ", "Account_Statement", "CR_Client_Mini_Statement.rpt", Frm_Main.Printer_Cashier)
