@@ -55,10 +55,13 @@ Partial Public Class Frm_Operations_Special_Order
         cmd.Parameters.AddWithValue("@DownPayment", T_Down_Payment.Text)
         cmd.Parameters.AddWithValue("@Employee", Frm_Login.T_USER.Text.ToUpper)
         con.Open()
-        ' P_ID must be set before the image folder and the printed ticket are created, since both
-        ' use it.
-        P_ID = cmd.ExecuteScalar()
-        con.Close()
+        Try
+            ' P_ID must be set before the image folder and the printed ticket are created, since both
+            ' use it.
+            P_ID = cmd.ExecuteScalar()
+        Finally
+            con.Close()
+        End Try
 
         ' In VB, Nothing = "" is True, so a missing file name also skips the image step.
         If File_Name <> "" Then
