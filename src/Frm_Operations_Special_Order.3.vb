@@ -29,7 +29,14 @@ Partial Public Class Frm_Operations_Special_Order
         Catch
             Ref_cost = "0"
         End Try
-        T_Item_Cost_Price.Text = CDbl(T_Supplier_USD.Text) + CDbl(Ref_cost)
+        Dim Usd_cost As Double
+        ' Non-numeric USD text is treated as 0 in the same way as the gold part.
+        Try
+            Usd_cost = CDbl(T_Supplier_USD.Text)
+        Catch
+            Usd_cost = 0
+        End Try
+        T_Item_Cost_Price.Text = Usd_cost + CDbl(Ref_cost)
         T_Item_Cost_Price.Text = Math.Round(CDbl(T_Item_Cost_Price.Text), 3)
 
     End Sub
@@ -94,9 +101,12 @@ Partial Public Class Frm_Operations_Special_Order
         adp = New SqlDataAdapter(cmd)
         Dim dt As DataTable = New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG_Products.DataSource = dt
 
         ' A RowCount of 1 is only the grid's empty new-row line, meaning no results.
