@@ -156,10 +156,10 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
         Directory = DG_Temp.Item(16, 0).Value.ToString
         ' A missing or unreadable image path falls back to the shared placeholder picture.
         Try
-            PB_Gallery1.BackgroundImage = Image.FromFile(Directory)
+            Show_Image(Directory)
             PB_Gallery1.BackgroundImageLayout = ImageLayout.Stretch
         Catch
-            PB_Gallery1.BackgroundImage = Image.FromFile("C:\Backoffice\Gallery\Empty.jpg")
+            Show_Image("C:\Backoffice\Gallery\Empty.jpg")
             PB_Gallery1.BackgroundImageLayout = ImageLayout.Stretch
         End Try
 
@@ -240,7 +240,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
         End If
         ' Only a count here; details load when it is non-zero. The save buttons are hidden when
         ' nothing matches.
-        sql = "select count(id) from Stock where Stock_Type='GOLD STOCK' and C_ID =@C_ID and Sub_Category =@SC_ID"
+        sql = "select count(id) from Stock where Stock_Type='GOLD STOCK' and C_ID =@C_ID and Sub_Category =@SC_ID and delete_flag='0'"
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@C_ID", C_ID)
         cmd.Parameters.AddWithValue("@SC_ID", SC_ID)
@@ -526,13 +526,24 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
         End If
 
         ' Skips the copy when the source already is the destination, as on a second save of the
-        ' same item. Copy errors are ignored, and the row still records the destination path.
+        ' same item. If the copy fails, the placeholder name and gallery folder are recorded instead.
         If Not Directory = Image_Directory & File_Name Then
             Try
                 IO.File.Copy(Directory, Image_Directory & File_Name, True)
             Catch
+                MsgBox("Image could not be copied; the item is saved without it.", MsgBoxStyle.Information, "")
+                File_Name = "Empty.jpg"
+                Image_Directory = "C:\Backoffice\Gallery\"
             End Try
         End If
+    End Sub
+
+    Private Sub Show_Image(File_Path As String)
+        Dim Old_Image As Image = PB_Gallery1.BackgroundImage
+        Using Loaded As Image = Image.FromFile(File_Path)
+            PB_Gallery1.BackgroundImage = New Bitmap(Loaded)
+        End Using
+        If Old_Image IsNot Nothing Then Old_Image.Dispose()
     End Sub
     ''' <summary>
     ''' Same steps as Save &amp; New, then closes the form.
@@ -578,6 +589,10 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
         End If
         If T_Add_Weight_Gold.Text = "" And T_Add_Weight_Show_Room.Text = "" Then
             MsgBox("Weight to be added Is Mandatory", MsgBoxStyle.Information, "")
+            Exit Sub
+        End If
+        If T_Reason.Text = "" Then
+            MsgBox("Reason Is Mandatory", MsgBoxStyle.Information, "")
             Exit Sub
         End If
         sql = "Select QTY,QTY_B, Weight_Gold,Weight_Gold_B  From stock where id =@ID"
@@ -820,6 +835,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
             DG_Temp.DataSource = tbl_ID
             SC_ID = DG_Temp.Item(0, 0).Value.ToString
         Catch
+            SC_ID = ""
         End Try
     End Sub
 
@@ -919,13 +935,13 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
 
         ' Directory and File_Name are set from the dialog before the picture load is tried; load
         ' errors are ignored.
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         OpenFileDialog1.Filter = "Image (*.*) |*.*"
 
         Try
             Directory = OpenFileDialog1.FileName
             File_Name = OpenFileDialog1.SafeFileName
-            PB_Gallery1.BackgroundImage = Image.FromFile(Directory)
+            Show_Image(Directory)
             PB_Gallery1.BackgroundImageLayout = ImageLayout.Stretch
         Catch
         End Try
