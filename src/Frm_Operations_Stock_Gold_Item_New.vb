@@ -67,6 +67,12 @@ Public Class Frm_Operations_Stock_Gold_Item_New
         cmd.Parameters.AddWithValue(Parameter_Name, If(Parameter_Value, ""))
     End Sub
 
+    Private Function Load_Image(File_Path As String) As Image
+        Using Img As Image = Image.FromFile(File_Path)
+            Return New Bitmap(Img)
+        End Using
+    End Function
+
     Private Sub CB_Category_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Category.KeyPress
         ' Rejects the apostrophe (39). The same rule is applied to description, reason and ref
         ' search.
@@ -93,6 +99,7 @@ Public Class Frm_Operations_Stock_Gold_Item_New
                 DG_Temp.DataSource = Dt
                 ' An unknown category text leaves only the placeholder row, so ToString throws and
                 ' the outer Catch keeps the previous C_ID and Prefix.
+                If DG_Temp.Item(0, 0).Value.ToString <> C_ID Then SC_ID = ""
                 C_ID = DG_Temp.Item(0, 0).Value.ToString
                 Prefix = DG_Temp.Item(1, 0).Value.ToString
 
@@ -207,7 +214,7 @@ Public Class Frm_Operations_Stock_Gold_Item_New
         ' save and update code.
         Directory = DG_Temp.Item(16, 0).Value.ToString
         Try
-            PB_Gallery1.BackgroundImage = Image.FromFile(Directory)
+            PB_Gallery1.BackgroundImage = Load_Image(Directory)
             PB_Gallery1.BackgroundImageLayout = ImageLayout.Stretch
         Catch
             ' A missing or unreadable stored image falls back to the shared placeholder picture.
@@ -522,12 +529,17 @@ Public Class Frm_Operations_Stock_Gold_Item_New
         Add_Parameter("@Weight_Gold", T_Weight_Gold.Text)
         Add_Parameter("@Weight_Gold_B", T_Weight_Show_Room.Text)
         con.Open()
-        cmd.ExecuteNonQuery()
-        con.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
 
-        sql = "Select ID from stock where Entry_Date=@Entry_Date"
+        sql = "Select ID from stock where Entry_Date=@Entry_Date and Ref_Number=@Ref_Number and Last_Modified_by=@Last_Modified_by order by id desc"
         cmd = New SqlCommand(sql, con)
         Add_Parameter("@Entry_Date", a)
+        Add_Parameter("@Ref_Number", T_Ref_Number.Text)
+        Add_Parameter("@Last_Modified_by", Frm_Login.T_USER.Text.ToUpper)
         adp = New SqlDataAdapter(cmd)
         Dim Dt1 As New DataTable
         con.Open()
@@ -662,12 +674,17 @@ Public Class Frm_Operations_Stock_Gold_Item_New
         Add_Parameter("@Weight_Gold", T_Weight_Gold.Text)
         Add_Parameter("@Weight_Gold_B", T_Weight_Show_Room.Text)
         con.Open()
-        cmd.ExecuteNonQuery()
-        con.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
 
-        sql = "Select ID from stock where Entry_Date=@Entry_Date"
+        sql = "Select ID from stock where Entry_Date=@Entry_Date and Ref_Number=@Ref_Number and Last_Modified_by=@Last_Modified_by order by id desc"
         cmd = New SqlCommand(sql, con)
         Add_Parameter("@Entry_Date", a)
+        Add_Parameter("@Ref_Number", T_Ref_Number.Text)
+        Add_Parameter("@Last_Modified_by", Frm_Login.T_USER.Text.ToUpper)
         adp = New SqlDataAdapter(cmd)
         Dim Dt1 As New DataTable
         con.Open()
@@ -695,8 +712,10 @@ Public Class Frm_Operations_Stock_Gold_Item_New
         cmd.ExecuteNonQuery()
         con.Close()
 
-        sql = "Insert into Stock_trace(Stock_Type,Prefix,Ref_Number,S_ID,Description,Category,Sub_Category, Color, Size,QTY_Original,QTY,QTY_B,Delivery_Date,Cost_Price_Usd, Cost_Price_LBP,Cost_Price_Eur,Cost_Price_Additional, Selling_Price_USd, Selling_Price_LBP,Selling_Price_Eur,P_ID,Entry_Date,Last_Modified,Last_Modified_by,Delete_Flag, Weight_Gold, Weight_Gold_B,Weight_Diamond,Quality_Diamond,Type_Stone,Source,Number_Stone,Set_Number) VALUES  ('STOCK',@Prefix,@Ref_Number,@S_ID,@Description,@Category,@Sub_Category,'','',@QTY_Original,@QTY,@QTY_B,@Delivery_Date,@Cost_Price_Usd,@Cost_Price_LBP,@Cost_Price_Eur,'0',@Selling_Price_USd,@Selling_Price_LBP,@Selling_Price_Eur,'0',@Entry_Date,@Last_Modified,@Last_Modified_by ,'0',@Weight_Gold,@Weight_Gold_B,'0','','','NEW','0','')"
+        sql = "Insert into Stock_trace(Image_File_Name,Image_File_Directory,Stock_Type,Prefix,Ref_Number,S_ID,Description,Category,Sub_Category, Color, Size,QTY_Original,QTY,QTY_B,Delivery_Date,Cost_Price_Usd, Cost_Price_LBP,Cost_Price_Eur,Cost_Price_Additional, Selling_Price_USd, Selling_Price_LBP,Selling_Price_Eur,P_ID,Entry_Date,Last_Modified,Last_Modified_by,Delete_Flag, Weight_Gold, Weight_Gold_B,Weight_Diamond,Quality_Diamond,Type_Stone,Source,Number_Stone,Set_Number) VALUES  (@Image_File_Name,@Image_File_Directory,'STOCK',@Prefix,@Ref_Number,@S_ID,@Description,@Category,@Sub_Category,'','',@QTY_Original,@QTY,@QTY_B,@Delivery_Date,@Cost_Price_Usd,@Cost_Price_LBP,@Cost_Price_Eur,'0',@Selling_Price_USd,@Selling_Price_LBP,@Selling_Price_Eur,'0',@Entry_Date,@Last_Modified,@Last_Modified_by ,'0',@Weight_Gold,@Weight_Gold_B,'0','','','NEW','0','')"
         cmd = New SqlCommand(sql, con)
+        Add_Parameter("@Image_File_Name", File_Name)
+        Add_Parameter("@Image_File_Directory", Image_Directory & File_Name)
         Add_Parameter("@Prefix", Prefix)
         Add_Parameter("@Ref_Number", T_Ref_Number.Text)
         Add_Parameter("@S_ID", T_S_ID.Text)
@@ -1099,7 +1118,7 @@ Public Class Frm_Operations_Stock_Gold_Item_New
     End Sub
 
     Private Sub B_Upload_Image_Click(sender As Object, e As EventArgs) Handles B_Upload_Image.Click
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' The filter is assigned after the dialog returns, so it takes effect from the next
         ' opening.
         OpenFileDialog1.Filter = "Image (*.*) |*.*"
@@ -1108,7 +1127,7 @@ Public Class Frm_Operations_Stock_Gold_Item_New
             ' as an image, the Catch leaves the picture box unchanged.
             Directory = OpenFileDialog1.FileName
             File_Name = OpenFileDialog1.SafeFileName
-            PB_Gallery1.BackgroundImage = Image.FromFile(Directory)
+            PB_Gallery1.BackgroundImage = Load_Image(Directory)
             PB_Gallery1.BackgroundImageLayout = ImageLayout.Stretch
         Catch
 
