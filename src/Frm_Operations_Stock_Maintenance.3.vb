@@ -166,6 +166,8 @@ Partial Public Class Frm_Operations_Stock_Maintenance
             End Try
 
         Catch
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -202,9 +204,12 @@ Partial Public Class Frm_Operations_Stock_Maintenance
         adp = New SqlDataAdapter(cmd)
         Dim dt_get = New DataTable()
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt_get)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt_get)
+        Finally
+            con.Close()
+        End Try
 
         Me.DG.DataSource = dt_get
 
@@ -283,6 +288,9 @@ Partial Public Class Frm_Operations_Stock_Maintenance
             ' Directory receives Image_File_Directory and is loaded as a full file path; File_Name
             ' is stored but not used for loading.
             Directory = DG.Item(36, DG.SelectedRows(0).Index).Value.ToString
+            Dim oldImage As Image = Me.PB_Gallery1.BackgroundImage
+            Me.PB_Gallery1.BackgroundImage = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             Try
                 ' Image.FromFile keeps the file locked while the image is in use.
                 Me.PB_Gallery1.BackgroundImage = Image.FromFile(Directory)
@@ -316,7 +324,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
             con.Close()
             DG_TEMP.DataSource = dt
             ' Only the first matching supplier name is used.
-            T_Supplier_Name.Text = DG_TEMP.Item(0, 0).Value.ToString
+            T_Supplier_Name.Text = If(dt.Rows.Count > 0, DG_TEMP.Item(0, 0).Value.ToString, "")
 
             category_flag = 1
         End If
