@@ -94,8 +94,11 @@ Partial Public Class Frm_Operations_Stock_Maintenance
         cmd.Parameters.AddWithValue("@Quality_C", Quality_C)
         cmd.Parameters.AddWithValue("@Color_C", Color_C)
         con.Open()
-        cmd.ExecuteNonQuery()
-        con.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
 
         ' Empty weights are set to "0" only after the insert, so the stored row keeps the empty
         ' text while CDbl below cannot fail on it.
@@ -179,17 +182,24 @@ Partial Public Class Frm_Operations_Stock_Maintenance
     End Sub
 
     Private Sub B_Upload_Image_Click(sender As Object, e As EventArgs) Handles B_Upload_Image.Click
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         OpenFileDialog1.Filter = "Image (*.*) |*.*"
-        ' Directory and File_Name are set before the image loads. A cancelled or unreadable choice
-        ' still overwrites them, leaves the picture as it was, and the exception is swallowed.
+        ' Directory and File_Name are set only once the chosen image has loaded. An unreadable
+        ' choice leaves them and the picture as they were, and the error is shown.
         Try
+            Dim Loaded As Image
+            Using Img As Image = Image.FromFile(OpenFileDialog1.FileName)
+                Loaded = New Bitmap(Img)
+            End Using
             Directory = OpenFileDialog1.FileName
             File_Name = OpenFileDialog1.SafeFileName
 
-            PB_Gallery1.BackgroundImage = Image.FromFile(Directory)
+            Dim Old As Image = PB_Gallery1.BackgroundImage
+            PB_Gallery1.BackgroundImage = Loaded
             PB_Gallery1.BackgroundImageLayout = ImageLayout.Stretch
+            If Old IsNot Nothing Then Old.Dispose()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
