@@ -41,6 +41,7 @@ Public Class Frm_Other_Contacts
     End Sub
 
     Private Sub DG_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG.CellContentClick
+        If e.ColumnIndex <> 0 OrElse e.RowIndex < 0 Then Exit Sub
         Try
             Dim Msg, Style, Title, Response
             Msg = "Are you sure you want to Delete the Selected Entry ?"    ' Define message.
@@ -59,7 +60,7 @@ Public Class Frm_Other_Contacts
                 cmd.Parameters.AddWithValue("@Date", CStr(Now))
                 ' Reads the hidden id column, so it relies on the column order set up in
                 ' Load_Grid.
-                cmd.Parameters.AddWithValue("@ID", DG.Item(1, (DG.SelectedRows(0).Index)).Value.ToString)
+                cmd.Parameters.AddWithValue("@ID", DG.Item(1, e.RowIndex).Value.ToString)
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()
@@ -68,6 +69,8 @@ Public Class Frm_Other_Contacts
             End If
         Catch ex As Exception
 
+        Finally
+            con.Close()
         End Try
 
         Call Load_Grid()
@@ -102,9 +105,12 @@ Public Class Frm_Other_Contacts
             sql = "insert into Other_Contacts (Mobile,Delete_Flag) values (@Mobile,'0')"
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Mobile", T_Mobile_Number.Text)
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                con.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
             MsgBox("Entry succeffuly Saved", vbInformation, "")
             T_Mobile_Number.Clear()
             Call Load_Grid()
