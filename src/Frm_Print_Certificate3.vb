@@ -20,7 +20,8 @@ Public Class Frm_Print_Certificate3
                 End If
 
             Next
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
