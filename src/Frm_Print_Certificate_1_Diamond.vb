@@ -22,7 +22,8 @@ Public Class Frm_Print_Certificate_1_Diamond
                 End If
 
             Next
-        Catch
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show("The certificate could not be printed: " & ex.Message)
         End Try
 
     End Sub
