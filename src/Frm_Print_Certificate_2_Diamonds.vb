@@ -21,7 +21,8 @@ Public Class Frm_Print_Certificate_2_Diamonds
                 End If
 
             Next
-        Catch
+        Catch ex As Exception
+            MessageBox.Show("The certificate could not be printed: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
