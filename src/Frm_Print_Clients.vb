@@ -38,4 +38,10 @@ Public Class Frm_Print_Clients
 
     End Sub
 
+    Private Sub Frm_Print_Clients_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Me.CrystalReportViewer1.ReportSource = Nothing
+        objXrpFilter.Close()
+        objXrpFilter.Dispose()
+    End Sub
+
 End Class
