@@ -28,4 +28,10 @@ Public Class Frm_Print_Expenses
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.RefreshReport()
     End Sub
+
+    Private Sub Frm_Print_Expenses_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        CrystalReportViewer1.ReportSource = Nothing
+        Me.objXrpFilter.Close()
+        Me.objXrpFilter.Dispose()
+    End Sub
 End Class
