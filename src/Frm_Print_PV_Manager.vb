@@ -7,7 +7,7 @@ Public Class Frm_Print_PV_Manager
             ' showing the report.
             For Each printer As String In PrinterSettings.InstalledPrinters
                 If printer = Frm_Main.Printer_Cashier Then
-                    CR_PV_Manager1.PrintOptions.PrinterName = Frm_Main.Printer_Orders_1
+                    CR_PV_Manager1.PrintOptions.PrinterName = Frm_Main.Printer_Cashier
                     ' One collated copy of pages 1 to 10 only.
                     CR_PV_Manager1.PrintToPrinter(1, True, 1, 10)
                     CR_PV_Manager1.Close()
@@ -15,7 +15,8 @@ Public Class Frm_Print_PV_Manager
                     Me.Close()
                 End If
             Next
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Print", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
