@@ -14,7 +14,8 @@ Public Class Frm_Print_PV_Manager_Ex
                     Me.Close()
                 End If
             Next
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 End Class
