@@ -15,7 +15,8 @@ Public Class Frm_Print_RV_Manager
                     Me.Close()
                 End If
             Next
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
