@@ -42,7 +42,8 @@ Public Class Frm_Print_Stats
             CrystalReportViewer1.Refresh()
             CrystalReportViewer1.RefreshReport()
 
-        Catch
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
 
