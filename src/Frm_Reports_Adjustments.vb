@@ -33,9 +33,12 @@ Public Class Frm_Reports_Adjustments
         adp = New SqlDataAdapter(cmd)
         Dim dt As DataTable = New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
         DG.Rows(0).Selected = False
     End Sub
@@ -55,10 +58,10 @@ Public Class Frm_Reports_Adjustments
             cmd.ExecuteNonQuery()
             con.Close()
 
-            ' Stops before the grid's new-row placeholder. Any failure ends the copy silently, and
-            ' Frm_Print_Adjustments still opens.
+            ' Stops before the grid's new-row placeholder. Any failure ends the copy with a message,
+            ' and Frm_Print_Adjustments is not opened.
             Dim i As Int16 = 0
-            Do
+            Do While i < DG.Rows.Count - 1
 
                 sql = "insert into Z_Adjustment ( A_ID, Entry_Date, Type, Debit, Credit, Reason,Date_From,Date_To) values (@A_ID, @Entry_Date, @Type, @Debit, @Credit, @Reason, @Date_From, @Date_To)"
 
@@ -77,10 +80,12 @@ Public Class Frm_Reports_Adjustments
                 cmd.ExecuteNonQuery()
                 con.Close()
                 i = i + 1
-            Loop Until i = DG.Rows.Count - 1
+            Loop
 
-        Catch
-
+        Catch ex As Exception
+            con.Close()
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
         Frm_Print_Adjustments.Show()
