@@ -39,13 +39,18 @@ Public Class Frm_Reports_Attendance_Log
             cmd.Parameters.AddWithValue("@user_name", CB_Users.Text)
             adp = New SqlClient.SqlDataAdapter(cmd)
             Dim dt As New DataTable
+            U_ID = ""
             con.Open()
-            adp.SelectCommand.ExecuteNonQuery()
-            adp.Fill(dt)
-            con.Close()
-            ' With no undeleted match this throws, and the outer Catch keeps the previous U_ID and
-            ' photo.
+            Try
+                adp.SelectCommand.ExecuteNonQuery()
+                adp.Fill(dt)
+            Finally
+                con.Close()
+            End Try
+            ' With no undeleted match this throws, and the outer Catch leaves U_ID empty and keeps
+            ' the previous photo.
             U_ID = dt.Rows(0).ItemArray(0)
+            Dim oldImage As Image = PB_Gallery1.BackgroundImage
             Try
                 PB_Gallery1.BackgroundImage = Image.FromFile(dt.Rows(0).ItemArray(1))
                 PB_Gallery1.BackgroundImageLayout = ImageLayout.Stretch
@@ -53,6 +58,7 @@ Public Class Frm_Reports_Attendance_Log
                 PB_Gallery1.BackgroundImage = Image.FromFile("C:\Backoffice\Gallery\Empty.jpg")
                 PB_Gallery1.BackgroundImageLayout = ImageLayout.Stretch
             End Try
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Catch
         End Try
     End Sub
@@ -66,15 +72,18 @@ Public Class Frm_Reports_Attendance_Log
         sql = "Select Operation_Day, Status,Check_In_Date, Check_Out_Date,datediff(mi, Check_In_Date, Check_Out_Date) as [Working Minutes] from Attendance_Log where Operation_Day between @from_date and @to_date and status='Check Out' and U_ID =@u_id "
         cmd = New SqlClient.SqlCommand(sql, con)
         ' The bounds span the start of the From day to the last second of the To day.
-        cmd.Parameters.AddWithValue("@from_date", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@to_date", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@from_date", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@to_date", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
         cmd.Parameters.AddWithValue("@u_id", U_ID)
         adp = New SqlClient.SqlDataAdapter(cmd)
         Dim dt As New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
         T_Total.Text = "0"
         Dim cont As Integer
