@@ -66,9 +66,12 @@ Public Class Frm_Reports_Bank_Account_History
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
         DG.Rows(0).Selected = False
         ' Index 5 is Balance_Before by SELECT order; reordering that list also shifts the Debit
@@ -79,8 +82,8 @@ Public Class Frm_Reports_Bank_Account_History
         Try
             Dim i As Integer = 0
             Do
-                T_Total_DR.Text = CDbl(T_Total_DR.Text) + CDbl(DG.Item(3, i).Value.ToString)
-                T_Total_Credit.Text = CDbl(T_Total_Credit.Text) + CDbl(DG.Item(4, i).Value.ToString)
+                T_Total_DR.Text = CDbl(T_Total_DR.Text) + If(IsDBNull(DG.Item(3, i).Value), 0, CDbl(DG.Item(3, i).Value.ToString))
+                T_Total_Credit.Text = CDbl(T_Total_Credit.Text) + If(IsDBNull(DG.Item(4, i).Value), 0, CDbl(DG.Item(4, i).Value.ToString))
                 i += 1
             Loop Until i = DG.RowCount - 1
         Catch ex As Exception
