@@ -27,14 +27,17 @@ Public Class Frm_Reports_Bulk_SMS_Report
         cmd = New SqlCommand(sql, con)
         ' The bounds cover whole days, from midnight of the From date to 11:59:59 PM of the To
         ' date.
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
         adp = New SqlDataAdapter(cmd)
         Dim ds As New DataTable
-        con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(ds)
-        con.Close()
+        Try
+            con.Open()
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(ds)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = ds
         ' Index 1 is Bulk_ID in the select list, so reordering the selected columns changes which
         ' column is hidden.
@@ -43,14 +46,17 @@ Public Class Frm_Reports_Bulk_SMS_Report
 
         sql = "Select Count(*) from Bulk_SMS_Details where status='Delivered' and Trasaction_date between @From and @To "
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
         adp = New SqlDataAdapter(cmd)
         Dim ds1 As New DataTable
-        con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(ds1)
-        con.Close()
+        Try
+            con.Open()
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(ds1)
+        Finally
+            con.Close()
+        End Try
 
         ' The count query always returns exactly one row and one column.
         T_Total_SMS.Text = ds1.Rows(0).ItemArray(0)
@@ -65,14 +71,17 @@ Public Class Frm_Reports_Bulk_SMS_Report
 
         sql = "Select  Id,Bulk_ID,Trasaction_date, Sender_ID, Mobile_Number, SMS_Body, Status,Response_Code,Delivery_Status  From Bulk_SMS_Details where Trasaction_date between @From and @To"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
         adp = New SqlDataAdapter(cmd)
         Dim ds As New DataTable
-        con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(ds)
-        con.Close()
+        Try
+            con.Open()
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(ds)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = ds
         DG.Columns(1).Visible = False
 
