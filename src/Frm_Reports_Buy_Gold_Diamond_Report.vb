@@ -21,7 +21,7 @@ Public Class Frm_Reports_Buy_Gold_Diamond_Report
         ' Revenue%, 13 Employee), so the select list order must not change. Revenue% is
         ' Revenue/Buying_Price*100, e.g. 50/1000*100 = 5.
         sql = "select  GPP.Entry_Date,  GPP.Value_Date, C.Name, GPP.Purchase_Type, " _
-       & " GPP.Description,  GPP.Stock_Type,  GPP.Buying_Price_Grams_Real,Buying_Price_Grams,  GPP.Weight,  GPP.Buying_Price,GPP.Revenue,(GPP.Revenue/GPP.Buying_price*100)as [Revenue%], gpp.Remarks,gp.modified_by as [Employee]" _
+       & " GPP.Description,  GPP.Stock_Type,  GPP.Buying_Price_Grams_Real,Buying_Price_Grams,  GPP.Weight,  GPP.Buying_Price,GPP.Revenue,(GPP.Revenue/NULLIF(GPP.Buying_price,0)*100)as [Revenue%], gpp.Remarks,gp.modified_by as [Employee]" _
        & " FROM Clients C, Gold_Purchase_Details GPP , Gold_Purchase GP where 1=1 and GP.ID = GPP.GP_ID and" _
        & " GPP.C_ID = C.ID and  GPP.value_date between @From_Date and @To_Date and  gpp.delete_flag='0'"
 
@@ -34,9 +34,12 @@ Public Class Frm_Reports_Buy_Gold_Diamond_Report
         Dim dt As New DataTable
 
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
 
         DG.Rows(0).Selected = False
@@ -49,9 +52,9 @@ Public Class Frm_Reports_Buy_Gold_Diamond_Report
         Try
             dd = 0
             Do
-                T_Total_USD.Text = CDbl(T_Total_USD.Text) + CDbl(DG.Item(10, dd).Value.ToString())
-                T_Total_Amount.Text = CDbl(T_Total_Amount.Text) + CDbl(DG.Item(9, dd).Value.ToString())
-                T_Total_Gold.Text = CDbl(T_Total_Gold.Text) + CDbl(DG.Item(8, dd).Value.ToString())
+                T_Total_USD.Text = CDbl(T_Total_USD.Text) + CellToDouble(DG.Item(10, dd).Value)
+                T_Total_Amount.Text = CDbl(T_Total_Amount.Text) + CellToDouble(DG.Item(9, dd).Value)
+                T_Total_Gold.Text = CDbl(T_Total_Gold.Text) + CellToDouble(DG.Item(8, dd).Value)
                 dd = dd + 1
             Loop Until dd = DG.Rows.Count - 1
         Catch ex As Exception
@@ -63,6 +66,11 @@ Public Class Frm_Reports_Buy_Gold_Diamond_Report
     Sub load_grid()
 
     End Sub
+
+    Private Function CellToDouble(v As Object) As Double
+        If v Is Nothing OrElse IsDBNull(v) OrElse v.ToString() = "" Then Return 0
+        Return CDbl(v.ToString())
+    End Function
 
     Private Sub T_Total_USD_TextChanged(sender As Object, e As EventArgs) Handles T_Total_USD.TextChanged
 
