@@ -112,9 +112,12 @@ Public Class Frm_Reports_Clients
         Dim dt As New DataTable
 
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         Me.DG.DataSource = dt
 
         With DG
@@ -161,7 +164,7 @@ Public Class Frm_Reports_Clients
 
 
             Dim i As Int16
-            Do
+            Do While i < DG.Rows.Count - 1
 
                 sql = "insert into Z_Clients (Client_ID,Name,account_balance,mobile,email,address,Active_Date,total) values (@Client_ID,@Name,@account_balance,@mobile ,@email,@address,@Active_Date,@total)"
                 cmd = New SqlCommand(sql, con)
@@ -179,8 +182,11 @@ Public Class Frm_Reports_Clients
                 con.Close()
 
                 i += 1
-            Loop Until i = DG.Rows.Count - 1
-        Catch
+            Loop
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+            Exit Sub
         End Try
         Frm_Print_Clients.Show()
     End Sub
