@@ -22,21 +22,24 @@ Public Class Frm_Reports_Deleted_Expenses
     Private Sub B_Load_Report_Click(sender As Object, e As EventArgs) Handles B_Load_Report.Click
         ' The join drops expenses without a matching supplier.
         sql = "select E_ID as [EXPENSE#],e.Delete_Date,e.Delete_User,Value_Date,S.Name, Amount_USd, Amount_LBP, Rate, Total," &
-              "Gold_Amount, Expense_Type, E.Remarks from  Expenses E,Suppliers S where e.S_ID=S.ID and e.Delete_Date between @FromDate and @ToDate"
+              "Gold_Amount, Expense_Type, E.Remarks from  Expenses E,Suppliers S where e.S_ID=S.ID and e.Delete_Date >= @FromDate and e.Delete_Date < @ToDate"
 
 
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.Add("@FromDate", SqlDbType.DateTime).Value = DTP_From.Value.Date
-        ' Ends the range one second before the next midnight so BETWEEN covers the whole last day,
-        ' e.g. picking the 5th gives 23:59:59 on the 5th.
-        cmd.Parameters.Add("@ToDate", SqlDbType.DateTime).Value = DTP_TO.Value.Date.AddDays(1).AddSeconds(-1)
+        ' Ends the range at the next midnight, excluded, so the whole last day is covered,
+        ' e.g. picking the 5th gives midnight at the start of the 6th.
+        cmd.Parameters.Add("@ToDate", SqlDbType.DateTime).Value = DTP_TO.Value.Date.AddDays(1)
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
 
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
 
         DG.DataSource = dt
         If DG.Rows.Count > 0 Then
