@@ -48,9 +48,12 @@ Public Class Frm_Reports_Diamonds_Stock
         adp = New SqlDataAdapter(cmd)
         Dim dt As DataTable = New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
         ' Index 4 is Category, which is only filled by the first SELECT. Reordering the select
         ' list changes which column is hidden.
