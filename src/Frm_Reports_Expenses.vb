@@ -104,6 +104,7 @@ Public Class Frm_Reports_Expenses
     Private Sub B_Print_Report_Click(sender As Object, e As EventArgs) Handles B_Print_Report.Click
         ' Clears the report table first, so it only holds the rows currently in the grid. Every
         ' inserted row carries the same date range and totals.
+        If DG.Columns.Count < 9 Then Exit Sub
         sql = " delete Z_Expenses"
         cmd = New SqlCommand(sql, con)
         con.Open()
@@ -111,7 +112,7 @@ Public Class Frm_Reports_Expenses
         con.Close()
 
         Dim i As Int16 = 0
-        Do
+        Do While i < DG.Rows.Count - 1
             sql = "insert into Z_Expenses (E_ID, Date,Amount,Gold_Amount,Expense_Type,Remarks,Date_From,Date_To,Total,Total_Grams) values (@E_ID,@Date,@Amount,@Gold_Amount,@Expense_Type" _
             & ",@Remarks ,@Date_From,@Date_To,@Total,@Total_Grams)"
             cmd = New SqlCommand(sql, con)
@@ -128,10 +129,13 @@ Public Class Frm_Reports_Expenses
             cmd.Parameters.AddWithValue("@Total", T_Total_USD.Text)
             cmd.Parameters.AddWithValue("@Total_Grams", T_Total_Grams.Text)
             con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
             i = i + 1
-        Loop Until i = DG.Rows.Count - 1
+        Loop
 
         Frm_Print_Expenses.Show()
     End Sub
