@@ -24,26 +24,30 @@ Public Class Frm_Reports_Fund_Statement
         Else
             sql = "select  Entry_Date,Source, Action as [Designation], Account, Debit, Credit, Balance_Before, Balance_After,Notes " _
                 & "from Fund_Statement " _
-                & "where entry_date between @date_from " _
-                & "and @date_to " _
+                & "where entry_date >= @date_from " _
+                & "and entry_date < @date_to " _
                 & "and account = @account " _
                 & "order by id asc"
             cmd = New SqlCommand(sql, con)
-            ' The appended times widen the range to whole days, from midnight on the From date to
-            ' 11:59:59 PM on the To date.
-            cmd.Parameters.AddWithValue("@date_from", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@date_to", DTP_TO.Text & " 11:59:59 PM")
+            ' The range covers whole days, from midnight on the From date up to, but not including,
+            ' midnight after the To date.
+            cmd.Parameters.AddWithValue("@date_from", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@date_to", DTP_TO.Value.Date.AddDays(1))
             cmd.Parameters.AddWithValue("@account", CB_Account.Text)
             adp = New SqlDataAdapter(cmd)
             Dim dt As New DataTable
-            con.Open()
-            adp.SelectCommand.ExecuteNonQuery()
-            adp.Fill(dt)
-            con.Close()
+            Try
+                con.Open()
+                adp.SelectCommand.ExecuteNonQuery()
+                adp.Fill(dt)
+            Finally
+                con.Close()
+            End Try
             DG.DataSource = dt
             ' A row count of 1 means only the blank new-entry row is shown, so the brought-forward
-            ' box keeps its previous text.
+            ' box is cleared.
             If DG.RowCount = 1 Then
+                T_Brought_Forward.Text = ""
             Else
                 ' Column 6 is Balance_Before of the earliest movement (ordered by id), so it is
                 ' the balance before the range starts.
@@ -98,7 +102,7 @@ Public Class Frm_Reports_Fund_Statement
             con.Close()
 
             Dim counter As Short = 0
-            Do
+            Do While counter < DG.Rows.Count - 1
                 sql = "insert into Z_Statement_DETAILS (Entry_Date,Source,Designation,Debit,Credit,balance_after,Notes) values " _
                 & "(@entry_date, " _
                 & "@source," _
@@ -121,10 +125,13 @@ Public Class Frm_Reports_Fund_Statement
                 cmd.ExecuteNonQuery()
                 con.Close()
                 counter = counter + 1
-            Loop Until counter = DG.Rows.Count - 1
+            Loop
             Frm_Print_Fund_Statement.Show()
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            con.Close()
         End Try
 
     End Sub
