@@ -112,15 +112,18 @@ Public Class Frm_Reports_Gold_Stock_Summary
         cmd.Parameters.AddWithValue("@To_Date", DTP_TO.Text & " 11:59:59 PM")
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
-        con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            con.Open()
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
         ' The grid selects the first row when it binds, so that selection is cleared here.
         DG.Rows(0).Selected = False
         ' RowCount includes the empty new-entry row the grid shows at the bottom, so a count of 1
-        ' means the query returned no rows and the totals keep their previous values.
+        ' means the query returned no rows and the totals are set to zero.
         If DG.RowCount <> 1 Then
             Dim i As Integer = 0
             T_QTY.Text = "0"
@@ -145,6 +148,13 @@ Public Class Frm_Reports_Gold_Stock_Summary
             T_Qty_B.Text = Format(T_Qty_B.Text, "Standard")
             T_Weight_Gold.Text = Format(T_Weight_Gold.Text, "Standard")
             T_Weight_Gold_B.Text = Format(T_Weight_Gold_B.Text, "Standard")
+        Else
+            T_QTY.Text = "0"
+            T_Qty_B.Text = "0"
+            T_Weight_Gold.Text = "0"
+            T_Weight_Gold_B.Text = "0"
+            T_Qty_Total.Text = "0"
+            T_Weight_Gold_Total.Text = "0"
         End If
     End Sub
 
@@ -166,7 +176,7 @@ Public Class Frm_Reports_Gold_Stock_Summary
         ' differs for each, so the inserts below read different column positions.
         If Receiver = "Showroom" Or Receiver = "Safe" Then
             Dim i As Int16 = 0
-            Do
+            Do While i < DG.Rows.Count - 1
                 sql = "insert into Z_StocK(Sub_Category,Ref_Number, Description, Qty, Weight_Gold) values (@Sub_Category,@Ref_Number,@Description,@Qty,@Weight_Gold )"
                 cmd = New SqlCommand(sql, con)
                 ' The location name is stored in Sub_Category, so the printed rows read "Showroom
@@ -182,11 +192,11 @@ Public Class Frm_Reports_Gold_Stock_Summary
                 cmd.ExecuteNonQuery()
                 con.Close()
                 i += 1
-            Loop Until i = DG.Rows.Count - 1
+            Loop
             Frm_Print_Stock_Qty_Only.Show()
         Else
             Dim i As Int16 = 0
-            Do
+            Do While i < DG.Rows.Count - 1
                 sql = "insert into Z_Stock ( From_Date, To_Date, Category, Total_Qty_Main, Total_Weight_Main, Total_Qty_Show, Total_Weight_Show, Ref_Number, Description, Sub_Category, Qty, Weight_Gold, Qty_B, Weight_Gold_B) values (@From_Date,@To_Date,@Category,@Total_Qty_Main,@Total_Weight_Main,@Total_Qty_Show,@Total_Weight_Show, @Ref_Number,@Description,@Sub_Category,@Qty ,@Weight_Gold,@Qty_B,@Weight_Gold_B)"
                 cmd = New SqlCommand(sql, con)
                 cmd.Parameters.AddWithValue("@From_Date", DTP_From.Text)
@@ -209,7 +219,7 @@ Public Class Frm_Reports_Gold_Stock_Summary
                 cmd.ExecuteNonQuery()
                 con.Close()
                 i += 1
-            Loop Until i = DG.Rows.Count - 1
+            Loop
             Frm_Print_Gold_Stock_Summary.Show()
         End If
     End Sub
@@ -229,6 +239,7 @@ Public Class Frm_Reports_Gold_Stock_Summary
             DG_DROP.DataSource = dt
             C_ID = DG_DROP.Item(0, 0).Value.ToString
         Catch
+            C_ID = Nothing
         End Try
     End Sub
 
@@ -273,6 +284,13 @@ Public Class Frm_Reports_Gold_Stock_Summary
             T_Qty_B.Text = Format(T_Qty_B.Text, "Standard")
             T_Weight_Gold.Text = Format(T_Weight_Gold.Text, "Standard")
             T_Weight_Gold_B.Text = Format(T_Weight_Gold_B.Text, "Standard")
+        Else
+            T_QTY.Text = "0"
+            T_Qty_B.Text = "0"
+            T_Weight_Gold.Text = "0"
+            T_Weight_Gold_B.Text = "0"
+            T_Qty_Total.Text = "0"
+            T_Weight_Gold_Total.Text = "0"
         End If
     End Sub
 
@@ -318,6 +336,13 @@ Public Class Frm_Reports_Gold_Stock_Summary
             T_Qty_B.Text = Format(T_Qty_B.Text, "Standard")
             T_Weight_Gold.Text = Format(T_Weight_Gold.Text, "Standard")
             T_Weight_Gold_B.Text = Format(T_Weight_Gold_B.Text, "Standard")
+        Else
+            T_QTY.Text = "0"
+            T_Qty_B.Text = "0"
+            T_Weight_Gold.Text = "0"
+            T_Weight_Gold_B.Text = "0"
+            T_Qty_Total.Text = "0"
+            T_Weight_Gold_Total.Text = "0"
         End If
     End Sub
 End Class
