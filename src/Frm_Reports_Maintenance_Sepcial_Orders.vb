@@ -26,42 +26,47 @@ Public Class Frm_Reports_Maintenance_Sepcial_Orders
                 ' The range covers whole days by Last_Modified, not Entry_Date: from the start of
                 ' the From date through the end of the To date. Only rows with delete_flag '0' are
                 ' listed.
-                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where  C.ID = p.Client_ID and p.Last_Modified between '" + DTP_From.Text + " 00:00:00 AM' and '" + DTP_TO.Text + " 11:59:59 PM'  and  p.delete_flag='0'"
+                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where  C.ID = p.Client_ID and p.Last_Modified between @From and @To  and  p.delete_flag='0'"
             ElseIf RB_Maintenance_Others.Checked Then
-                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Maintenance Order' and C.ID = p.Client_ID and p.Last_Modified between '" + DTP_From.Text + " 00:00:00 AM' and '" + DTP_TO.Text + " 11:59:59 PM'  and  p.delete_flag='0'"
+                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Maintenance Order' and C.ID = p.Client_ID and p.Last_Modified between @From and @To  and  p.delete_flag='0'"
             ElseIf RB_Special_Orders.Checked Then
-                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Special Order' and C.ID = p.Client_ID and p.Last_Modified between '" + DTP_From.Text + " 00:00:00 AM' and '" + DTP_TO.Text + " 11:59:59 PM'  and p.delete_flag='0'"
+                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Special Order' and C.ID = p.Client_ID and p.Last_Modified between @From and @To  and p.delete_flag='0'"
             End If
         ElseIf T_SO_Reference.Text <> "" Then
             If RB_All.Checked Then
-                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where  C.ID = p.Client_ID and p.Last_Modified between '" + DTP_From.Text + " 00:00:00 AM' and '" + DTP_TO.Text + " 11:59:59 PM' and p.ID =@SO_Reference  and  p.delete_flag='0'"
+                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where  C.ID = p.Client_ID and p.Last_Modified between @From and @To and p.ID =@SO_Reference  and  p.delete_flag='0'"
             ElseIf RB_Maintenance_Others.Checked Then
-                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Maintenance Order' and C.ID = p.Client_ID and p.Last_Modified between '" + DTP_From.Text + " 00:00:00 AM' and '" + DTP_TO.Text + " 11:59:59 PM' and p.ID =@SO_Reference and  p.delete_flag='0'"
+                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Maintenance Order' and C.ID = p.Client_ID and p.Last_Modified between @From and @To and p.ID =@SO_Reference and  p.delete_flag='0'"
             ElseIf RB_Special_Orders.Checked Then
-                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Special Order' and C.ID = p.Client_ID and p.Last_Modified between '" + DTP_From.Text + " 00:00:00 AM' and '" + DTP_TO.Text + " 11:59:59 PM' and p.ID =@SO_Reference and p.delete_flag='0'"
+                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Special Order' and C.ID = p.Client_ID and p.Last_Modified between @From and @To and p.ID =@SO_Reference and p.delete_flag='0'"
             End If
         Else
             If RB_All.Checked Then
                 ' Matches the text anywhere in the client's name or mobile.
-                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where  C.ID = p.Client_ID and p.Last_Modified between '" + DTP_From.Text + " 00:00:00 AM' and '" + DTP_TO.Text + " 11:59:59 PM' and (C.Name like '%' + @Name_Mobile + '%' or C.Mobile like '%' + @Name_Mobile + '%')  and  p.delete_flag='0'"
+                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where  C.ID = p.Client_ID and p.Last_Modified between @From and @To and (C.Name like '%' + @Name_Mobile + '%' or C.Mobile like '%' + @Name_Mobile + '%')  and  p.delete_flag='0'"
             ElseIf RB_Maintenance_Others.Checked Then
-                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Maintenance Order' and C.ID = p.Client_ID and p.Last_Modified between '" + DTP_From.Text + " 00:00:00 AM' and '" + DTP_TO.Text + " 11:59:59 PM' and (C.Name like '%' + @Name_Mobile + '%' or C.Mobile like '%' + @Name_Mobile + '%') and  p.delete_flag='0'"
+                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Maintenance Order' and C.ID = p.Client_ID and p.Last_Modified between @From and @To and (C.Name like '%' + @Name_Mobile + '%' or C.Mobile like '%' + @Name_Mobile + '%') and  p.delete_flag='0'"
             ElseIf RB_Special_Orders.Checked Then
-                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Special Order' and C.ID = p.Client_ID and p.Last_Modified between '" + DTP_From.Text + " 00:00:00 AM' and '" + DTP_TO.Text + " 11:59:59 PM' and (C.Name like '%' + @Name_Mobile + '%' or C.Mobile like '%' + @Name_Mobile + '%') and p.delete_flag='0'"
+                sql = "select p.ID, Entry_Date, C.Name, Product, Ref_Number, Qty, Description, Status, Cost_Price_Labor, Cost_Price_Diamonds, Cost_Price_Stones, Cost_Price_Additional,  Weight_Gold, Weight_Diamond, Last_Modified, Last_Modified_By, Type, Total_Cost_Price, Total_Selling_Price, Counter, Employee from Product P, Clients C where Type='Special Order' and C.ID = p.Client_ID and p.Last_Modified between @From and @To and (C.Name like '%' + @Name_Mobile + '%' or C.Mobile like '%' + @Name_Mobile + '%') and p.delete_flag='0'"
             End If
         End If
 
 
         cmd = New SqlCommand(sql, con)
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
         ' Both parameters are always added. The statement simply ignores the one it does not use.
         cmd.Parameters.AddWithValue("@SO_Reference", T_SO_Reference.Text)
         cmd.Parameters.AddWithValue("@Name_Mobile", T_Name_Mobile.Text)
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
-        con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            con.Open()
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
         ' Rows(0) always exists here because of the new-row line, so this never fails on an empty
         ' result. It leaves no order looking selected.
@@ -76,13 +81,13 @@ Public Class Frm_Reports_Maintenance_Sepcial_Orders
             Dim i As Int16 = 0
             ' The loop stops before the last grid row, which is the grid's empty new-row line.
             ' With no matching rows, that line is the only row, so reading it throws, the Catch
-            ' swallows it, and both totals stay 0. An empty cell also ends the sum there.
+            ' swallows it, and both totals stay 0. An empty cell counts as 0.
             Do
                 ' The grid's column 0 is the designer's Select button column, so every bound
                 ' column sits one index later than in the query. Index 19 is Total_Selling_Price
                 ' and index 18 is Total_Cost_Price.
-                T_Total_USD.Text = CDbl(T_Total_USD.Text) + CDbl(DG.Item(19, i).Value.ToString)
-                T_Total_Cost.Text = CDbl(T_Total_Cost.Text) + CDbl(DG.Item(18, i).Value.ToString)
+                T_Total_USD.Text = CDbl(T_Total_USD.Text) + If(IsDBNull(DG.Item(19, i).Value), 0, CDbl(DG.Item(19, i).Value.ToString))
+                T_Total_Cost.Text = CDbl(T_Total_Cost.Text) + If(IsDBNull(DG.Item(18, i).Value), 0, CDbl(DG.Item(18, i).Value.ToString))
                 i = i + 1
             Loop Until i = DG.Rows.Count - 1
 
