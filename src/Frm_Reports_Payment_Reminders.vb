@@ -17,16 +17,19 @@ Public Class Frm_Reports_Payment_Reminders
         Call Load_Grid()
     End Sub
     Public Sub Load_Grid()
-        sql = " select P.ID,P.Entry_Date,P.Reminder_Date,C.Name,C.Mobile,Process_Flag From Payment_Reminders p, Clients C  where C.ID=P.C_ID and Reminder_date between @From and @To and p.delete_flag='0' "
+        sql = " select P.ID,P.Entry_Date,P.Reminder_Date,C.Name,C.Mobile,Process_Flag From Payment_Reminders p, Clients C  where C.ID=P.C_ID and Reminder_date >= @From and Reminder_date < @To and p.delete_flag='0' "
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text)
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text)
+        cmd.Parameters.Add("@From", SqlDbType.DateTime).Value = DTP_From.Value.Date
+        cmd.Parameters.Add("@To", SqlDbType.DateTime).Value = DTP_TO.Value.Date.AddDays(1)
         adp = New SqlDataAdapter(cmd)
         Dim DT As DataTable = New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(DT)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(DT)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = DT
         With Me.DG
             .EditMode = DataGridViewEditMode.EditOnEnter
@@ -93,10 +96,14 @@ Public Class Frm_Reports_Payment_Reminders
                 cmd.Parameters.AddWithValue("@Date", CStr(Now))
                 cmd.Parameters.AddWithValue("@ID", If(ID, ""))
                 con.Open()
-                cmd.ExecuteNonQuery()
-                con.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    con.Close()
+                End Try
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
         ' Runs even when the user answers No or the update throws.
@@ -124,10 +131,14 @@ Public Class Frm_Reports_Payment_Reminders
                 cmd.Parameters.AddWithValue("@Date", CStr(Now))
                 cmd.Parameters.AddWithValue("@ID", If(ID, ""))
                 con.Open()
-                cmd.ExecuteNonQuery()
-                con.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    con.Close()
+                End Try
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
         Call Load_Grid()
