@@ -18,19 +18,22 @@ Public Class Frm_Reports_Periodic_Stock_Entry
         sql = "SELECT     Ref_Number, Description, Category, Sub_Category, Qty, Qty_B, Last_Modified, Last_Modified_By, Weight_Gold, Weight_Gold_B, Source as [Type], Qty_Stock, Qty_B_Stock, Weight_Gold_Stock, Weight_Gold_B_Stock, reason FROM Stock_Trace  where last_modified between @From and @To and source like '%' + @Source + '%' ORDER BY ID DESC"
 
         cmd = New SqlCommand(sql, con)
-        ' Appending these times makes both chosen days inclusive under BETWEEN; the server must
-        ' parse the picker's short-date text.
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text + " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text + " 11:59:59 PM")
+        ' Setting these times makes both chosen days inclusive under BETWEEN; the picker's
+        ' dates are sent as date values.
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         ' Matched as a substring, so an empty type lists every source.
         cmd.Parameters.AddWithValue("@Source", CB_Source.Text)
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
 
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
 
     End Sub
