@@ -7,8 +7,8 @@ Public Class Frm_Reports_Stock
     Dim adp As SqlDataAdapter
     Public Receiver As String
     ''' <summary>
-    ''' Set only when a category lookup finds a match. An unmatched or cleared category box leaves
-    ''' the last ID in place, and later reports still filter by it.
+    ''' Set only when a category lookup finds a match. Any edit of the category box clears it
+    ''' first, so an unmatched or cleared box leaves it empty.
     ''' </summary>
     Public C_ID As String
     Public SC_ID As String
@@ -222,7 +222,7 @@ Public Class Frm_Reports_Stock
         ' new-row placeholder, even when no data came back.
         DG.Rows(0).Selected = False
         ' The grid keeps a trailing new-row placeholder, so a RowCount of 1 means no data rows. In
-        ' that case the totals are skipped and keep their previous values.
+        ' that case the totals are reset to zero.
         If DG.RowCount <> 1 Then
             Dim i As Integer = 0
             T_QTY.Text = "0"
@@ -265,11 +265,19 @@ Public Class Frm_Reports_Stock
             T_Weight_Gold.Text = Format(T_Weight_Gold.Text, "Standard")
             T_Weight_Gold_B.Text = Format(T_Weight_Gold_B.Text, "Standard")
 
+        Else
+            T_QTY.Text = Format(0, "Standard")
+            T_Qty_B.Text = Format(0, "Standard")
+            T_Weight_Gold.Text = Format(0, "Standard")
+            T_Weight_Gold_B.Text = Format(0, "Standard")
+            T_Qty_Total.Text = Format(0, "Standard")
+            T_Weight_Gold_Total.Text = Format(0, "Standard")
         End If
 
 
     End Sub
     Private Sub CB_S_SubCategory_TextChanged(sender As Object, e As EventArgs) Handles CB_S_SubCategory.TextChanged
+        SC_ID = Nothing
         Try
 
             sql = " Select ID FROM Setup_Sub_Category where C_ID=@C_ID and  Sub_Category =@Sub_Category and delete_flag ='0'  "
@@ -380,6 +388,8 @@ and st.delete_flag='0' and st.Stock_Type='GOLD STOCK' "
     End Sub
 
     Private Sub CB_S_Category_TextChanged(sender As Object, e As EventArgs) Handles CB_S_Category.TextChanged
+        C_ID = Nothing
+        SC_ID = Nothing
         Try
 
             sql = " Select ID FROM Setup_Category where Category =@Category and delete_flag ='0'  "
