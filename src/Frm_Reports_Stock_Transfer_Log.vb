@@ -22,15 +22,18 @@ Public Class Frm_Reports_Stock_Transfer_Log
         ' listed.
         sql = "SELECT l.Transfer_Date, l.Stock_Type, l.Source, l.Destination, l.Qty, l.Weight_Gold, l.Modified_By, Sc.Category, SSC.Sub_Category, St.Ref_Number, St.Description FROM transfer_log l ,Stock St,setup_Category sc, Setup_Sub_Category SSC where sc.id = st.C_ID and ssc.id = st.Sub_Category and l.Stock_Id = St.ID and l.Transfer_Date between @FromDate and @ToDate"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.AddWithValue("@FromDate", DTP_From.Text & " 00:00:00 AM")
+        cmd.Parameters.AddWithValue("@FromDate", DTP_From.Value.Date)
         ' BETWEEN is inclusive, so midnight to the last second covers both whole days.
-        cmd.Parameters.AddWithValue("@ToDate", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@ToDate", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
         adp = New SqlDataAdapter(cmd)
         Dim table As New DataTable()
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(table)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(table)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = table
         ' Clears the default first-row selection; skipped when no rows load.
         If DG.Rows.Count > 0 Then
