@@ -88,9 +88,12 @@ Public Class Frm_Reports_Suppliers
         adp = New SqlDataAdapter(cmd)
         Dim tbl As New DataTable()
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(tbl)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(tbl)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = tbl
         With DG
             .EditMode = DataGridViewEditMode.EditOnEnter
@@ -112,8 +115,8 @@ Public Class Frm_Reports_Suppliers
                 DG.Rows(j).DefaultCellStyle.ForeColor = Color.Black
                 ' The running total is kept as text and converted back each pass, e.g. "0" + 100 +
                 ' 25.5 gives "125.5".
-                T_Total.Text = CDbl(T_Total.Text) + CDbl(DG.Item(2, j).Value.ToString)
-                T_Total_Gold.Text = CDbl(T_Total_Gold.Text) + CDbl(DG.Item(3, j).Value.ToString)
+                T_Total.Text = CDbl(T_Total.Text) + If(IsDBNull(DG.Item(2, j).Value), 0, CDbl(DG.Item(2, j).Value.ToString))
+                T_Total_Gold.Text = CDbl(T_Total_Gold.Text) + If(IsDBNull(DG.Item(3, j).Value), 0, CDbl(DG.Item(3, j).Value.ToString))
 
                 j += 1
             Loop Until j = DG.Rows.Count
@@ -163,9 +166,13 @@ Public Class Frm_Reports_Suppliers
 
                 r += 1
             Loop Until r = DG.Rows.Count
+        Catch ex As SqlException
+            con.Close()
+            MsgBox(ex.Message)
+            Exit Sub
         Catch
         End Try
-        ' The print form opens even if staging stopped early on an exception.
+        ' The print form opens once staging stops at the blank new row.
         Frm_Print_Suppliers.Show()
 
     End Sub
