@@ -43,7 +43,7 @@ Public Class Frm_Setup_Banks
             DG1.DataSource = DT
             ' The hidden grid DG1 holds the one-cell count result, read at column 0, row 0.
             Dim result As String = DG1.Item(0, 0).Value.ToString
-            If result = "1" Then
+            If result <> "0" Then
                 MsgBox("Bank Already Exists!", MsgBoxStyle.Information, "")
                 Exit Sub
             End If
@@ -60,6 +60,8 @@ Public Class Frm_Setup_Banks
             MsgBox("Entry succeffuly Saved", MsgBoxStyle.Information, "")
             load_grid()
         Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
     End Sub
 
@@ -73,6 +75,21 @@ Public Class Frm_Setup_Banks
             title = "Confirm Update !"
             response = MsgBox(msg, style, title)
             If response = vbYes Then    ' "Yes" was clicked
+                If T_Bank.Text = "" Then
+                    MsgBox("Bank can not be Empty", MsgBoxStyle.Information, "")
+                    Exit Sub
+                End If
+                sql = "select count(ID) FROM Setup_Bank where Bank=@Bank and Bank<>@OldBank"
+                cmd = New SqlCommand(sql, con)
+                cmd.Parameters.AddWithValue("@Bank", T_Bank.Text)
+                cmd.Parameters.AddWithValue("@OldBank", DG.Item(1, DG.SelectedRows(0).Index).Value.ToString)
+                con.Open()
+                Dim existing As Integer = CInt(cmd.ExecuteScalar())
+                con.Close()
+                If existing > 0 Then
+                    MsgBox("Bank Already Exists!", MsgBoxStyle.Information, "")
+                    Exit Sub
+                End If
                 ' Matches on the old name, so every row with that name is renamed.
                 sql = "Update Setup_Bank set Bank=@Bank where Bank=@OldBank"
                 cmd = New SqlCommand(sql, con)
@@ -87,6 +104,8 @@ Public Class Frm_Setup_Banks
             End If
 
         Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
 
         load_grid()
@@ -117,6 +136,8 @@ Public Class Frm_Setup_Banks
                 con.Close()
             End If
         Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
 
         load_grid()
