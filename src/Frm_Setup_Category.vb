@@ -87,7 +87,8 @@ Public Class Frm_Setup_Category
 
             Call load_grid()
         Catch ex As Exception
-
+            If con.State = ConnectionState.Open Then con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
     End Sub
 
@@ -131,7 +132,8 @@ Public Class Frm_Setup_Category
             Me.B_Delete.Visible = False
             Me.B_Update.Visible = False
         Catch ex As Exception
-
+            If con.State = ConnectionState.Open Then con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
     End Sub
 
@@ -155,6 +157,8 @@ Public Class Frm_Setup_Category
                 con.Close()
             End If
         Catch ex As Exception
+            If con.State = ConnectionState.Open Then con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
         ' The grid reloads after the Try block, so it runs whether or not the delete succeeded.
         Call load_grid()
