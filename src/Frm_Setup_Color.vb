@@ -30,7 +30,7 @@ Public Class Frm_Setup_Color
             ' already carry this name.
             Dim valeur As String = DG1(0, 0).Value.ToString
 
-            If valeur = "1" Then
+            If valeur <> "0" Then
                 MsgBox("Color Already Exists!", MsgBoxStyle.Information, "")
                 Return
             End If
@@ -46,7 +46,10 @@ Public Class Frm_Setup_Color
 
                 load_grid()
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            If con.State = ConnectionState.Open Then con.Close()
         End Try
     End Sub
 
@@ -77,7 +80,10 @@ Public Class Frm_Setup_Color
                 cmd.ExecuteNonQuery()
                 con.Close()
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            If con.State = ConnectionState.Open Then con.Close()
         End Try
         ' The reload runs whatever the answer and also clears the text box; hiding the buttons
         ' means a row must be picked again before the next update or delete.
@@ -101,7 +107,10 @@ Public Class Frm_Setup_Color
                 cmd.ExecuteNonQuery()
                 con.Close()
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            If con.State = ConnectionState.Open Then con.Close()
         End Try
         load_grid()
         B_Delete.Visible = False
