@@ -76,7 +76,7 @@ Public Class Frm_Setup_Configure_Printers
         response = MsgBox(msg, style, title)
         If response = vbYes Then    ' User chose Yes.
 
-            ' This only updates an existing row for the counter; no row is created here.
+            ' This updates the existing row for the counter, or adds one if none is saved yet.
             sql = "Update Setup_Printers set Barcode=@Barcode ,Orders_1=@Orders_1 , Orders_2=@Orders_2 ,Cashier=@Cashier where counter =@Counter"
             cmd = New SqlCommand(sql, con)
             ' Text is used, so a name typed in rather than picked from the list is saved as it is.
@@ -86,8 +86,14 @@ Public Class Frm_Setup_Configure_Printers
             cmd.Parameters.AddWithValue("@Cashier", CB_Cashier.Text.ToString)
             cmd.Parameters.AddWithValue("@Counter", Frm_Main.Counter & "")
             con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                If cmd.ExecuteNonQuery() = 0 Then
+                    cmd.CommandText = "Insert into Setup_Printers (Barcode,Orders_1,Orders_2,Cashier,counter) values (@Barcode,@Orders_1,@Orders_2,@Cashier,@Counter)"
+                    cmd.ExecuteNonQuery()
+                End If
+            Finally
+                con.Close()
+            End Try
 
             ' The main screen gets the new printers at once, without reloading from the database.
             Frm_Main.Printer_Orders_1 = CB_Orders_1.Text
