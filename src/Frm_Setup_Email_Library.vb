@@ -66,7 +66,10 @@ Public Class Frm_Setup_Email_Library
                     load_grid()
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -85,9 +88,14 @@ Public Class Frm_Setup_Email_Library
             cmd = New SqlCommand(sql, con)
             ' Column 1 holds the hidden ID of the selected row.
             cmd.Parameters.AddWithValue("@ID", DG(1, DG.SelectedRows(0).Index).Value.ToString)
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                con.Open()
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+            Finally
+                con.Close()
+            End Try
             load_grid()
         End If
 
