@@ -52,7 +52,8 @@ Public Class Frm_Setup_Exchange_Rates
 
 
         ' DG1 is hidden and only holds the query result. With an empty Exchange_Rates table there
-        ' is no row 0, and reading these cells throws.
+        ' is no row 0, so the boxes are left empty.
+        If dt.Rows.Count = 0 Then Exit Sub
         T_LBP_Selling.Text = DG1(0, 0).Value.ToString
         T_LBP_Buying.Text = DG1(1, 0).Value.ToString
         T_EUR_Selling.Text = DG1(2, 0).Value.ToString
@@ -159,6 +160,9 @@ Public Class Frm_Setup_Exchange_Rates
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -337,9 +341,9 @@ Public Class Frm_Setup_Exchange_Rates
     End Sub
 
     Private Sub T_Gold_Ounce_Price_TextChanged(sender As Object, e As EventArgs) Handles T_Gold_Ounce_Price.TextChanged
-        ' Only an empty box is skipped. Any other text must convert with CDbl, and the results are
-        ' written back as text.
-        If T_Gold_Ounce_Price.Text <> "" Then
+        ' Text that does not convert with CDbl, such as an empty box, is skipped, and the results
+        ' are written back as text.
+        If IsNumeric(T_Gold_Ounce_Price.Text) Then
             ' Example for an ounce price of 2000: (2000 + 3.5) * 32 = 64112, so 18K selling =
             ' 64112 * 0.00075 = 48.084, 21K = 56.098 and 14K = 37.50552.
             T_Selling_18K.Text = (((CDbl(T_Gold_Ounce_Price.Text) + 3.5) * 32) * 0.00075)
