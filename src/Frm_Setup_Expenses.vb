@@ -52,10 +52,10 @@ Public Class Frm_Setup_Expenses
                 DG1.DataSource = dt
 
                 ' DG1 is a hidden grid that only holds the count result; cell (0, 0) is the number
-                ' of rows already named like the text box. Only a count of exactly 1 is treated as
+                ' of rows already named like the text box. Any count above 0 is treated as
                 ' a duplicate.
                 Dim KK As String = DG1.Item(0, 0).Value.ToString
-                If KK = "1" Then
+                If CInt(KK) > 0 Then
                     MsgBox("Expense Already Exists!", MsgBoxStyle.Information, "")
                 Else
                     sql = "insert into Setup_Expense (Expense) values (@Expense)"
@@ -69,7 +69,9 @@ Public Class Frm_Setup_Expenses
                 End If
 
             End If
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
     End Sub
 
@@ -94,7 +96,9 @@ Public Class Frm_Setup_Expenses
                 con.Close()
             Else
             End If
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
         ' This runs even after No or a failed command. It clears the text box and hides the
         ' buttons, so a row must be picked again.
@@ -121,7 +125,9 @@ Public Class Frm_Setup_Expenses
                 con.Close()
             Else
             End If
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
         load_grid()
         B_Delete.Visible = False
