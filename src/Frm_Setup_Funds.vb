@@ -223,6 +223,7 @@ Public Class Frm_Setup_Funds
             ' The funds table keeps one full snapshot per change, and Load_Summary reads only the
             ' highest id. Every insert must therefore carry all nine balances; a column left out
             ' would not carry its balance forward.
+            Try
             sql = "Insert into funds(Safe_Usd,  Safe_Gold_18K, Safe_Gold_21K, Safe_Gold_14K,Safe_Gold_24K,Safe_Gold_995, Cashier_Usd,Safe_Cheques,Cashier_Cheques,Last_modified,Modified_By) values (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)"
 
             cmd = New SqlCommand(sql, con)
@@ -307,6 +308,12 @@ Public Class Frm_Setup_Funds
                 con.Close()
 
             End If
+            Catch ex As SqlException
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+                Exit Sub
+            Finally
+                con.Close()
+            End Try
 
             MsgBox("Amount Successfully transferred", MsgBoxStyle.Information, "")
 
@@ -465,6 +472,8 @@ Public Class Frm_Setup_Funds
                 T_Safe_Cheque_Balance.Text = CDbl(T_Safe_Cheque_Balance.Text) + CDbl(T_Adjustment_Amount.Text)
             End If
 
+            Try
+
             sql = "Insert into funds(Safe_Usd, Safe_Gold_18K, Safe_Gold_21K, Safe_Gold_14K,Safe_Gold_24K,Safe_Gold_995, Cashier_Usd,Safe_Cheques,Cashier_Cheques,Last_modified,Modified_By) values (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)"
             cmd = New SqlCommand(sql, con)
             Add_Parameters(cmd, T_Safe_Usd_Balance.Text, T_Safe_Gold_Balance_18K.Text, T_Safe_Gold_Balance_21K.Text, T_Safe_Gold_Balance_14K.Text, T_Safe_Gold_Balance_24K.Text, T_Safe_Gold_Balance_995.Text, T_Cashier_Balance_USD.Text, T_Safe_Cheque_Balance.Text, T_Cashier_Cheque_Balance.Text, Transfer_Date, Frm_Login.T_USER.Text.ToUpper)
@@ -561,6 +570,13 @@ Public Class Frm_Setup_Funds
 
             End If
 
+            Catch ex As SqlException
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+                Exit Sub
+            Finally
+                con.Close()
+            End Try
+
             MsgBox("Amount Successfully Adjusted", MsgBoxStyle.Information, "")
 
             T_Adjustment_Amount.Clear()
@@ -656,6 +672,7 @@ Public Class Frm_Setup_Funds
         A_Balance = CDbl(A_Balance) + CDbl(T_CA_Transfer_Amount.Text)
         Transfer_Date = Now()
 
+        Try
         If Source = "Cheque" Then
 
 
@@ -765,6 +782,12 @@ Public Class Frm_Setup_Funds
             con.Close()
 
         End If
+        Catch ex As SqlException
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+            Exit Sub
+        Finally
+            con.Close()
+        End Try
 
 
         MsgBox("Amount Successfully transferred", MsgBoxStyle.Information, "")
