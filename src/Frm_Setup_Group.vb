@@ -68,7 +68,7 @@ Public Class Frm_Setup_Group
         DG1.DataSource = dt
         ' The count arrives as the only cell of the hidden grid DG1.
         Dim val = DG1.Item(0, 0).Value.ToString
-        If val = "1" Then
+        If val <> "0" Then
             MsgBox("Group Already Exists!", vbInformation, "")
             Exit Sub
 
@@ -116,9 +116,11 @@ Public Class Frm_Setup_Group
                 con.Close()
 
             End If
-        Catch
+        Catch exc As Exception
             ' Any failure skips the rest of the update and still reloads the grid and hides the
             ' buttons.
+            con.Close()
+            MsgBox(exc.Message, vbCritical, "")
             GoTo ex
         End Try
 ex:
@@ -147,8 +149,9 @@ ex:
                 con.Close()
 
             End If
-        Catch
-
+        Catch exc As Exception
+            con.Close()
+            MsgBox(exc.Message, vbCritical, "")
         End Try
         ' This runs whether the delete succeeded, failed or was declined, and leaves no row
         ' chosen.
@@ -182,9 +185,9 @@ ex:
         If e.KeyChar = ChrW(Keys.Back) Then
             Exit Sub
         ElseIf Char.IsNumber(e.KeyChar) Then
-            ' The digit is tested as if added to the end of the text, so "10" then "5" gives 105
-            ' and is refused, while "10" then "0" gives 100 and is kept.
-            If CDbl(T_Discount.Text & e.KeyChar.ToString) <= 100 Then
+            ' The digit is tested in place of any selected text at the caret, so "10" then "5"
+            ' gives 105 and is refused, while "10" then "0" gives 100 and is kept.
+            If CDbl(T_Discount.Text.Remove(T_Discount.SelectionStart, T_Discount.SelectionLength).Insert(T_Discount.SelectionStart, e.KeyChar.ToString)) <= 100 Then
                 e.Handled = False
             Else
                 e.Handled = True
