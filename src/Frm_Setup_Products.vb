@@ -40,8 +40,8 @@ Public Class Frm_Setup_Products
                 ' The count comes back through the hidden DG1 grid. Its first cell holds the
                 ' number of rows that already have this name.
                 Dim p As String = DG1.Item(0, 0).Value.ToString
-                ' The insert is blocked only when that count reads 1.
-                If p = "1" Then
+                ' The insert is blocked when any row already has that name.
+                If p <> "0" Then
                     MsgBox("Product Already Exists!", MsgBoxStyle.Information, "")
                     Exit Sub
                 End If
@@ -59,7 +59,10 @@ Public Class Frm_Setup_Products
 
             End If
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -84,7 +87,9 @@ Public Class Frm_Setup_Products
                 ' end update type
             End If
 
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
         ' This runs even if the update was declined or failed. It reloads the list, empties the
         ' box and hides the row buttons again.
@@ -116,7 +121,9 @@ Public Class Frm_Setup_Products
 
             End If
 
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
         load_grid()
         B_Delete.Visible = False
