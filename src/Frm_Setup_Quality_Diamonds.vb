@@ -51,8 +51,8 @@ Public Class Frm_Setup_Quality_Diamonds
             DG1.DataSource = dt
             ' The count is read back through the hidden DG1 grid; cell (0, 0) holds it.
             Dim a As String = DG1(0, 0).Value.ToString()
-            ' Only a count of exactly 1 stops the insert.
-            If a = "1" Then
+            ' Any nonzero count stops the insert.
+            If a <> "0" Then
                 MsgBox("Quality_Diamond Already Exists!", MsgBoxStyle.Information, "")
                 Exit Sub
             End If
@@ -64,7 +64,10 @@ Public Class Frm_Setup_Quality_Diamonds
             con.Close()
             MsgBox("Entry succeffuly Saved", MsgBoxStyle.Information, "")
             load_grid()
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -74,6 +77,17 @@ Public Class Frm_Setup_Quality_Diamonds
             ' button.
             Dim confirm = MsgBox("Are you sure you want to Update the Quality_Diamond Entry ?", 276, "Confirm Update !")
             If confirm = vbYes Then
+                sql = "select count(ID) FROM Setup_Quality_Diamond where Quality_Diamond=@NewQuality and Quality_Diamond<>@OldQuality"
+                cmd = New SqlCommand(sql, con)
+                cmd.Parameters.AddWithValue("@NewQuality", T_Quality_Diamond.Text)
+                cmd.Parameters.AddWithValue("@OldQuality", DG.Item(1, DG.SelectedRows(0).Index).Value.ToString)
+                con.Open()
+                Dim n As Integer = CInt(cmd.ExecuteScalar())
+                con.Close()
+                If n > 0 Then
+                    MsgBox("Quality_Diamond Already Exists!", MsgBoxStyle.Information, "")
+                    Exit Sub
+                End If
                 ' Rows are matched by name, not ID, so every row with the old name is renamed.
                 sql = "Update Setup_Quality_Diamond set Quality_Diamond=@NewQuality where Quality_Diamond=@OldQuality"
                 cmd = New SqlCommand(sql, con)
@@ -85,7 +99,11 @@ Public Class Frm_Setup_Quality_Diamonds
                 cmd.ExecuteNonQuery()
                 con.Close()
             End If
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            con.Close()
+        End Try
         ' This runs even after No or an error and clears the text box; hiding the buttons forces a
         ' fresh grid selection before the next edit.
         load_grid()
@@ -104,7 +122,11 @@ Public Class Frm_Setup_Quality_Diamonds
                 cmd.ExecuteNonQuery()
                 con.Close()
             End If
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+        Finally
+            con.Close()
+        End Try
         load_grid()
         B_Delete.Visible = False
         B_Update.Visible = False
