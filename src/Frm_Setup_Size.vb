@@ -50,8 +50,8 @@ Public Class Frm_Setup_Size
             DG1.DataSource = dt
             Dim var As String
             var = DG1.Item(0, 0).Value.ToString()
-            ' Only a count of exactly 1 stops the insert.
-            If var = "1" Then
+            ' Any nonzero count stops the insert.
+            If var <> "0" Then
                 MsgBox("Size Already Exists!", MsgBoxStyle.Information, "")
                 Exit Sub
             End If
@@ -63,7 +63,9 @@ Public Class Frm_Setup_Size
             con.Close()
             MsgBox("Entry succeffuly Saved", MsgBoxStyle.Information, "")
             load_grid()
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
     End Sub
 
@@ -86,7 +88,9 @@ Public Class Frm_Setup_Size
                 cmd.ExecuteNonQuery()
                 con.Close()
             End If
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
         ' The grid reloads and the text box clears even when the user chose No or the command
         ' failed.
@@ -110,7 +114,9 @@ Public Class Frm_Setup_Size
                 cmd.ExecuteNonQuery()
                 con.Close()
             End If
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try
         load_grid()
         B_Delete.Visible = False
