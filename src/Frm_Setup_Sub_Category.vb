@@ -98,6 +98,7 @@ Public Class Frm_Setup_Sub_Category
         con.Close()
 
         CB_Category.Text = ""
+        C_ID = ""
         T_Sub_Category.Clear()
 
         Call load_grid()
@@ -148,6 +149,7 @@ Public Class Frm_Setup_Sub_Category
                 con.Close()
             End If
         Catch
+            con.Close()
         End Try
         ' The reload and button hiding run whether the user confirmed, declined or the command
         ' failed.
@@ -193,7 +195,9 @@ Public Class Frm_Setup_Sub_Category
                 cmd.ExecuteNonQuery()
                 con.Close()
             End If
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         Call load_grid()
         B_Delete.Visible = False
