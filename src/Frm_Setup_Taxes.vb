@@ -61,31 +61,40 @@ Public Class Frm_Setup_Taxes
         If ID <> "" Then
             ' Ending the old period as of yesterday and starting the new one today keeps the two
             ' date ranges from overlapping.
-            sql = "Update Setup_Taxes set End_Date = '" & Today.AddDays(-1) & "' where id= @ID"
+            sql = "Update Setup_Taxes set End_Date = @End_Date where id= @ID"
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@ID", ID)
+            cmd.Parameters.AddWithValue("@End_Date", Today.AddDays(-1))
             con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                Dim tran As SqlTransaction = con.BeginTransaction()
+                cmd.Transaction = tran
+                cmd.ExecuteNonQuery()
 
-            ' An End_Date 1000 years ahead marks the period as open-ended until the next update
-            ' ends it.
-            sql = "insert into Setup_Taxes ( State_Tax,Excise_Tax,Additional_Tax,Start_Date,End_Date) values (@State_Tax,@Excise_Tax,@Additional_Tax,'" & Today & "','" & Today.AddYears(1000) & "')"
-            cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@State_Tax", T_State_Tax.Text)
-            cmd.Parameters.AddWithValue("@Excise_Tax", T_Excise_Tax.Text)
-            cmd.Parameters.AddWithValue("@Additional_Tax", T_Additional_Tax.Text)
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+                ' An End_Date 1000 years ahead marks the period as open-ended until the next update
+                ' ends it.
+                sql = "insert into Setup_Taxes ( State_Tax,Excise_Tax,Additional_Tax,Start_Date,End_Date) values (@State_Tax,@Excise_Tax,@Additional_Tax,@Start_Date,@End_Date)"
+                cmd = New SqlCommand(sql, con, tran)
+                cmd.Parameters.AddWithValue("@State_Tax", T_State_Tax.Text)
+                cmd.Parameters.AddWithValue("@Excise_Tax", T_Excise_Tax.Text)
+                cmd.Parameters.AddWithValue("@Additional_Tax", T_Additional_Tax.Text)
+                cmd.Parameters.AddWithValue("@Start_Date", Today)
+                cmd.Parameters.AddWithValue("@End_Date", Today.AddYears(1000))
+                cmd.ExecuteNonQuery()
+                tran.Commit()
+            Finally
+                con.Close()
+            End Try
             MsgBox("Taxes Successfully Updated", MsgBoxStyle.Information)
             Me.Close()
         Else
-            sql = "insert into Setup_Taxes ( State_Tax,Excise_Tax,Additional_Tax,Start_Date,End_Date) values (@State_Tax,@Excise_Tax,@Additional_Tax,'" & Today & "','" & Today.AddYears(1000) & "')"
+            sql = "insert into Setup_Taxes ( State_Tax,Excise_Tax,Additional_Tax,Start_Date,End_Date) values (@State_Tax,@Excise_Tax,@Additional_Tax,@Start_Date,@End_Date)"
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@State_Tax", T_State_Tax.Text)
             cmd.Parameters.AddWithValue("@Excise_Tax", T_Excise_Tax.Text)
             cmd.Parameters.AddWithValue("@Additional_Tax", T_Additional_Tax.Text)
+            cmd.Parameters.AddWithValue("@Start_Date", Today)
+            cmd.Parameters.AddWithValue("@End_Date", Today.AddYears(1000))
             con.Open()
             cmd.ExecuteNonQuery()
             con.Close()
