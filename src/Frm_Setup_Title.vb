@@ -14,7 +14,7 @@ Public Class Frm_Setup_Title
     End Sub
     Private Sub B_Add_Click(sender As Object,  e As EventArgs) Handles B_Add.Click
 
-        ' Any exception is discarded without a message.
+        ' Any exception is shown in a message.
         Try
             ' Only an exact empty string is rejected; spaces alone pass.
             If T_Title.Text = "" Then
@@ -35,7 +35,7 @@ Public Class Frm_Setup_Title
             DG1.DataSource = table
             ' The count is read back through the hidden DG1 grid, cell (0,0).
             Dim data As String = DG1(0, 0).Value.ToString
-            If data = "1" Then
+            If data <> "0" Then
                 MsgBox("Title Already Exists!", MsgBoxStyle.Information, " ")
                 Exit Sub
             End If
@@ -48,10 +48,27 @@ Public Class Frm_Setup_Title
             MsgBox("Entry succeffuly Saved", MsgBoxStyle.Information, " ")
             load_grid()
         Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, " ")
         End Try
     End Sub
     Private Sub B_Update_Click(sender As Object, e As EventArgs) Handles B_Update.Click
         Try
+            If T_Title.Text = "" Then
+                MsgBox("Title can not be Empty", MsgBoxStyle.Information, " ")
+                Exit Sub
+            End If
+            sql = " select count(ID)FROM Setup_Title where Title=@Title and delete_flag='0' and id<>@ID "
+            cmd = New SqlCommand(sql, con)
+            cmd.Parameters.AddWithValue("@Title", T_Title.Text.ToString)
+            cmd.Parameters.AddWithValue("@ID", DG(2, DG.SelectedRows(0).Index).Value.ToString)
+            con.Open()
+            Dim count As String = cmd.ExecuteScalar().ToString
+            con.Close()
+            If count <> "0" Then
+                MsgBox("Title Already Exists!", MsgBoxStyle.Information, " ")
+                Exit Sub
+            End If
             ' 276 is 256 + 16 + 4: Yes/No buttons, critical icon, and No as the default button.
             Dim S_ANS = MsgBox("Are you sure you want to Update the Title Entry ?", 276, "Confirm Update !")
             If S_ANS = vbYes Then
@@ -64,6 +81,8 @@ Public Class Frm_Setup_Title
                 con.Close()
             End If
         Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, " ")
         End Try
         ' This runs even when the user answers No; the selection is cleared and load_grid empties
         ' the text box.
@@ -86,6 +105,8 @@ Public Class Frm_Setup_Title
                 con.Close()
             End If
         Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, " ")
         End Try
         load_grid()
         B_Delete.Visible = False
