@@ -34,7 +34,7 @@ Public Class Frm_Setup_Type_Service
                 ' The count comes back as a single cell, which is read from row 0, column 0 of the
                 ' hidden grid DG1.
                 Dim chek As String = DG1.Item(0, 0).Value.ToString
-                If chek = "1" Then
+                If chek <> "0" Then
                     MsgBox("Type of Service Already Exists!", MsgBoxStyle.Information, "")
                 Else
                     sql = "insert into Setup_Type_Service (Type_Service,Price) values (@Type_Service,@Price)"
@@ -49,7 +49,9 @@ Public Class Frm_Setup_Type_Service
                 End If
             End If
        
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try
     End Sub
 
@@ -84,7 +86,9 @@ Public Class Frm_Setup_Type_Service
                 End If
 
             End If
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try
         ' This runs after the Try even on "No" or an error, so the inputs are cleared and the
         ' buttons hidden either way.
@@ -109,7 +113,9 @@ Public Class Frm_Setup_Type_Service
                 con.Close()
             End If
 
-        Catch
+        Catch ex As Exception
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try
         load_grid()
         B_Delete.Visible = False
