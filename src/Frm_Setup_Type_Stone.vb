@@ -63,7 +63,7 @@ Public Class Frm_Setup_Type_Stone
             ' The count comes back through the hidden DG1 grid, in its first cell.
             Dim i As String = DG1.Item(0, 0).Value.ToString
 
-            If i = "1" Then
+            If i <> "0" Then
                 MsgBox("Type_Stone Already Exists!", MsgBoxStyle.Information)
                 Return
             End If
@@ -77,12 +77,30 @@ Public Class Frm_Setup_Type_Stone
             con.Close()
             MsgBox("Entry succeffuly Saved", MsgBoxStyle.Information)
             load_grid()
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            con.Close()
         End Try
     End Sub
 
     Private Sub B_Update_Click(sender As Object, e As EventArgs) Handles B_Update.Click
         Try
+            If T_Type_Stone.Text = "" Then
+                MsgBox("Type_Stone can not be Empty", MsgBoxStyle.Information)
+                Return
+            End If
+            sql = " select count(ID)FROM Setup_Type_Stone where Type_Stone=@Type_Stone and Type_Stone<>@OldType "
+            cmd = New SqlCommand(sql, con)
+            cmd.Parameters.AddWithValue("@Type_Stone", T_Type_Stone.Text)
+            cmd.Parameters.AddWithValue("@OldType", DG.Item(1, DG.SelectedRows(0).Index).Value.ToString)
+            con.Open()
+            Dim n As Integer = CInt(cmd.ExecuteScalar())
+            con.Close()
+            If n <> 0 Then
+                MsgBox("Type_Stone Already Exists!", MsgBoxStyle.Information)
+                Return
+            End If
             Dim msg = "Are you sure you want to Update the Type_Stone Entry ?"
             ' 276 = YesNo (4) + Critical (16) + DefaultButton2 (256), so No is the default button.
             Dim style = 276
@@ -102,6 +120,8 @@ Public Class Frm_Setup_Type_Stone
                 con.Close()
             End If
         Catch
+        Finally
+            con.Close()
         End Try
         ' Runs even after No or a failure; it clears the text box, so a row must be picked again.
         load_grid()
@@ -126,6 +146,8 @@ Public Class Frm_Setup_Type_Stone
                 con.Close()
             End If
         Catch
+        Finally
+            con.Close()
         End Try
         load_grid()
         Me.B_Delete.Visible = False
