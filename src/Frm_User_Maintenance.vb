@@ -15,7 +15,7 @@ Public Class Frm_User_Maintenance
 
     Private Sub DG_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG.CellContentClick
         ' The last row is the grid's empty new-row placeholder, which has no user behind it.
-        If DG.SelectedRows(0).Index = DG.RowCount - 1 Then
+        If e.ColumnIndex <> 0 OrElse DG.SelectedRows(0).Index = DG.RowCount - 1 Then
         Else
             Try
                 Dim msg, style, title, ret_value
@@ -35,8 +35,10 @@ Public Class Frm_User_Maintenance
                     con.Close()
                     load_Grid()
                 End If
-            Catch
-
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Finally
+                con.Close()
             End Try
         End If
     End Sub
