@@ -20,7 +20,7 @@ Public Class PaymentVoucherTests
         ' 150 USD and 4,500,000 LBP at 90,000 make 200 in cash, and the cheque 100.
         Assert.Equal(-200.0, CDbl(Scalar("select Account_Balance from Clients where ID=@P0", Client_ID)))
         Assert.Equal({800.0, 300.0}, Table("select top 1 Cashier_Usd,Cashier_Cheques from Funds order by ID desc").Rows(0).ItemArray.Select(Function(Value) CDbl(Value)))
-        Assert.Equal("Two Hundred US Dollars", Scalar("select Invoice_txt from Z_Receipt_Manager"))
+        Assert.Equal("Three Hundred US Dollars", Scalar("select Invoice_txt from Z_Receipt_Manager"))
         Assert.Equal("2", Scalar("select count(*) from Z_Receipt_Details_Manager"))
         Assert.Equal(Today, CDate(Scalar("select min(Value_Date) from Client_PV_Details where C_ID=@P0", Client_ID)).Date)
     End Sub
