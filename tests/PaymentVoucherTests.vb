@@ -127,6 +127,24 @@ Public Class PaymentVoucherTests
         Assert.Equal(New Date(1990, 5, 16), CDate(Scalar("select DOB from Clients where Name='Birthday Client'")).Date)
     End Sub
 
+    <Fact>
+    Public Sub Update_Client_Information_keeps_the_stored_dates_and_saves_a_changed_birth_date()
+        Dim Client_ID = New_Client("Profile Client", 0)
+        Scalar("update Clients set Active_Date=@P0, DOB=@P1 where ID=@P2", New Date(2023, 2, 10), New Date(1985, 7, 4), Client_ID)
+        Sign_In()
+
+        Forms.Frm_Main.UpdateClientInformationToolStripMenuItem.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = "Profile Client"
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Dim Profile = Forms.Frm_Accounts_Client_New
+        Assert.True(Profile.Visible)
+        Profile.DTP_DOB.Value = New Date(1985, 7, 14)
+        Using Box As New MessageBoxAnswerer(DialogResult.Yes)
+            Profile.B_Update.PerformClick()
+        End Using
+        Assert.Equal({New Date(2023, 2, 10), New Date(1985, 7, 14)}, Table("select Active_Date,DOB from Clients where ID=@P0", Client_ID).Rows(0).ItemArray.Select(Function(Value) CDate(Value).Date))
+    End Sub
+
     Friend Shared Function New_Client(Name As String, Balance As Double) As String
         Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr',@P0,@P1,'70111222','Beirut','0','0')", Name, Balance)
         Scalar("update Exchange_Rates set LBP_Rate_Buy=90000, LBP_Rate_Sell=90000, Gold_Buying_18K=60, Gold_Buying_18K_Real=65")
