@@ -145,6 +145,46 @@ Public Class PaymentVoucherTests
         Assert.Equal({New Date(2023, 2, 10), New Date(1985, 7, 14)}, Table("select Active_Date,DOB from Clients where ID=@P0", Client_ID).Rows(0).ItemArray.Select(Function(Value) CDate(Value).Date))
     End Sub
 
+    <Fact>
+    Public Sub A_bank_account_PV_line_taken_off_or_left_unsaved_goes_back_to_the_account_and_out_of_the_voucher()
+        Dim Client_ID = New_Client("Cheque Payee", 0)
+        Scalar("insert into Setup_Accounts (Account,Balance,Delete_Flag) values ('Line Bank',500,'0')")
+        Dim Bank = "select Balance from Setup_Accounts where Account='Line Bank'"
+        Sign_In()
+
+        For Each Amounts In {({"100", "50"}), ({"30"})}
+            Next_Second()
+            Forms.Frm_Main.NewPaymentVoucherToolStripMenuItem1.PerformClick()
+            Forms.Frm_LookUp.T_LookUp.Text = "Cheque Payee"
+            Forms.Frm_LookUp.B_Search.PerformClick()
+            Dim Voucher = Forms.Frm_Accounts_Client_Payment_Voucher
+            Voucher.RB_Bank_Account.Checked = True
+            Voucher.CB_Account.SelectedItem = "Line Bank"
+            For Each Amount In Amounts
+                Voucher.T_AMOUNT_usd.Text = Amount
+                Voucher.T_ChequeNum.Text = "4455"
+                Voucher.CB_Bank.Text = "Test Bank"
+                Voucher.B_Add.PerformClick()
+            Next
+            If Amounts.Length = 2 Then
+                ' The 100 line is taken off: it leaves the voucher and goes back to the bank.
+                Assert.Equal(350.0, CDbl(Scalar(Bank)))
+                Using Box As New MessageBoxAnswerer(DialogResult.Yes, DialogResult.No)
+                    Click(Voucher.DG_PMT)
+                    Assert.Equal(2, Voucher.DG_PMT.RowCount)
+                    Assert.Equal(450.0, CDbl(Scalar(Bank)))
+                    Voucher.B_Save_Close.PerformClick()
+                End Using
+                Assert.Equal(50.0, CDbl(Scalar("select Account_Balance from Clients where ID=@P0", Client_ID)))
+            Else
+                ' A voucher closed unsaved gives its line back.
+                Assert.Equal(420.0, CDbl(Scalar(Bank)))
+                Voucher.Close()
+            End If
+            Assert.Equal(450.0, CDbl(Scalar(Bank)))
+        Next
+    End Sub
+
     Friend Shared Function New_Client(Name As String, Balance As Double) As String
         Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr',@P0,@P1,'70111222','Beirut','0','0')", Name, Balance)
         Scalar("update Exchange_Rates set LBP_Rate_Buy=90000, LBP_Rate_Sell=90000, Gold_Buying_18K=60, Gold_Buying_18K_Real=65")
