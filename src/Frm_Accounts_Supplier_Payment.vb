@@ -438,12 +438,13 @@ Public Class Frm_Accounts_Supplier_Payment
     End Sub
 
     ''' <summary>
-    ''' The amount in words is built from T_Total_USD before the cheque total is folded in below.
+    ''' The amount in words is built from cash plus cheques, the total the header shows.
     ''' </summary>
     Public Sub Print_Receipt()
 
         Dim oToWord As ToWord
-        oToWord = New ToWord(Convert.ToDecimal(T_Total_USD.Text), currencies(0))
+        If T_Total_Cheque.Text = "" Then T_Total_Cheque.Text = "0"
+        oToWord = New ToWord(Convert.ToDecimal(CDbl(T_Total_USD.Text) + CDbl(T_Total_Cheque.Text)), currencies(0))
         Invoice_txt = oToWord.ConvertToEnglish()
         ' This Counter's rows are cleared first so the report shows only this voucher.
         sql = " Delete Z_Receipt_Manager Where Counter=@Counter "
@@ -462,7 +463,6 @@ Public Class Frm_Accounts_Supplier_Payment
 
         Dim t As String
         t = T_Receipt_Number.Text
-        If T_Total_Cheque.Text = "" Then T_Total_Cheque.Text = "0"
         ' From here T_Total_USD holds cash plus cheques, which is the total printed.
         T_Total_USD.Text = CDbl(T_Total_USD.Text) + CDbl(T_Total_Cheque.Text)
 
