@@ -423,9 +423,16 @@ end_line:
                 T_Supplier_Gold_24.Text = "0"
             End Try
         End If
+        Dim Usd_cost As Double
+        ' Non-numeric USD text is treated as 0 in the same way as the gold part.
+        Try
+            Usd_cost = CDbl(T_Supplier_USD.Text)
+        Catch
+            Usd_cost = 0
+        End Try
         ' Item cost is the supplier USD plus the gold cost computed above, rounded to three
         ' decimals.
-        T_Item_Cost_Price.Text = CDbl(T_Supplier_USD.Text) + CDbl(Cost_Price_18K)
+        T_Item_Cost_Price.Text = Usd_cost + CDbl(Cost_Price_18K)
         T_Item_Cost_Price.Text = Math.Round(CDbl(T_Item_Cost_Price.Text), 3)
     End Sub
 
