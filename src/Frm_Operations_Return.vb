@@ -808,10 +808,10 @@ Public Class Frm_Operations_Return
 
         cmd = New SqlCommand(sql, con)
         Add_Parameter("@C_ID", Client_ID)
-        ' The day bounds are built as text from Today in the current culture, so the server must
-        ' be able to parse that format. Entries after 11:59:59 PM fall outside the range.
-        Add_Parameter("@Date_From", Today & " 00:00:00 AM")
-        Add_Parameter("@Date_To", Today & " 11:59:59 PM")
+        ' The day bounds are sent as dates, not text. Entries after 11:59:59 PM fall outside the
+        ' range.
+        Add_Parameter("@Date_From", Today)
+        Add_Parameter("@Date_To", Today.AddDays(1).AddSeconds(-1))
         adp = New SqlDataAdapter(cmd)
         Dim check As New DataTable
         con.Open()
