@@ -132,6 +132,37 @@ Public Class MaintenanceOrderTests
         Assert.Equal("0", Scalar("select Supplier_USD from Product_Details where Description='Polish'"))
     End Sub
 
+    <Fact>
+    Public Sub A_line_moved_to_another_supplier_leaves_the_first_owed_nothing()
+        Scalar("insert into Suppliers (Name,Type,Account_Balance,Account_Balance_Gold,Delete_Flag) values ('Gold Smith','Stock',0,0,'0'), ('Stone Setter','Stock',0,0,'0')")
+        New_Client("Moved Client")
+        Dim Form = New_Order("Moved Client")
+        Form.B_Create_Product.PerformClick()
+        Form.CB_Type_Of_Service.SelectedItem = "Labor"
+        Form.CB_Product.SelectedItem = "Ring"
+        Form.T_Weight_Before.Text = "4"
+        Form.T_Description.Text = "Solder"
+        Form.B_Add.PerformClick()
+
+        ' The smith charges 10 USD and 2 g of 18K (1.508 g of 24K); then the setter takes the
+        ' line at 10 USD and 4 g of 18K (3.015 g).
+        Click(Form.DG_Product_Details)
+        Form.Button3.PerformClick()
+        Pick("Gold Smith")
+        Form.T_Weight_After.Text = "4"
+        Form.T_Supplier_USD.Text = "10"
+        Form.T_Supplier_Gold_18.Text = "2"
+        Form.B_Update.PerformClick()
+        Click(Form.DG_Product_Details)
+        Form.Button3.PerformClick()
+        Pick("Stone Setter")
+        Form.T_Supplier_Gold_18.Text = "4"
+        Form.B_Update.PerformClick()
+
+        Assert.Equal("0 0", Scalar("select Account_Balance from Suppliers where Name='Gold Smith'") & " " & Scalar("select Account_Balance_Gold from Suppliers where Name='Gold Smith'"))
+        Assert.Equal("10 3.015", Scalar("select Account_Balance from Suppliers where Name='Stone Setter'") & " " & Scalar("select Account_Balance_Gold from Suppliers where Name='Stone Setter'"))
+    End Sub
+
     ''' <summary>Opens the form, starts a new order with New and picks the client in the lookup it opens.</summary>
     Private Shared Function New_Order(Client As String) As Frm_Operations_Maintenance_Order
         Dim Form = Forms.Frm_Operations_Maintenance_Order
