@@ -33,6 +33,26 @@ Public Class ManagementReportsTests
     End Sub
 
     <Fact>
+    Public Sub An_adjustment_whose_type_changes_after_its_client_needs_its_supplier()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Switched Client',100,'70777999','Beirut','0','0')")
+        Forms.Frm_Main.AdjustmentNewToolStripMenuItem.PerformClick()
+        Dim Adjustment = Forms.Frm_Operations_Adjustments_New
+        Adjustment.CB_Type.SelectedItem = "Client - USD"
+        Adjustment.B_Load.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = "Switched Client"
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Adjustment.CB_Type.SelectedItem = "Supplier - USD"
+        Adjustment.RB_DR.Checked = True
+        Adjustment.T_Amount.Text = "25"
+        Adjustment.T_Reason.Text = "Rounding"
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Adjustment.B_Save_Close.PerformClick()
+            Assert.Equal("Supplier is mandatory", Box.Texts.Single().Trim())
+        End Using
+        Assert.Equal("0", Scalar("select count(*) from Adjustments where A_ID=@P0", Adjustment.A_ID))
+    End Sub
+
+    <Fact>
     Public Sub Gold_stock_movements_prints_hold_each_movements_fields()
         Scalar("insert into Setup_Category (Category,Delete_Flag) values ('Chains','0')")
         Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Gold Chain',ID,'0' from Setup_Category where Category='Chains'")
