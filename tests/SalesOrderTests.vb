@@ -111,6 +111,22 @@ Public Class SalesOrderTests
         Assert.Equal("1", Scalar("select O_Status from Order_Main where C_ID=@P0", Client_ID))
     End Sub
 
+    <Fact>
+    Public Sub A_piece_picked_among_several_found_is_sold_at_its_own_price()
+        Sign_In("SUPPORT", "support")
+        Dim Client_ID = New_Client("Choosing Client")
+        New_Stock("STOCK", "P501", 300, 500)
+        New_Stock("STOCK", "P502", 400, 800)
+        Dim Form = Open_Order(Client_ID, "Choosing Client")
+        Form.T_S_Description.Text = "Ring P50"
+        Form.B_Search.PerformClick()
+        Dim Row = Form.DG_Main.Rows.Cast(Of DataGridViewRow).Single(Function(Found) CStr(Found.Cells(4).Value) = "P502")
+        Form.DG_Main.CurrentCell = Row.Cells(4)
+        Row.Selected = True
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.DG_Main, {New DataGridViewCellEventArgs(0, Row.Index)})
+        Assert.Equal("800 400", Scalar("select Final_Price from Order_Details where Ref_Number='P502'") & " " & Scalar("select Cost_Price from Order_Details where Ref_Number='P502'"))
+    End Sub
+
     Private Shared Function Open_Order(Client_ID As String, Name As String) As Frm_Operations_Sales_Order
         ' As the gold purchase hands a client to a new order.
         Dim Form = Forms.Frm_Operations_Sales_Order
