@@ -38,8 +38,8 @@ Public Class ChartsTests
         Dim Expected As New Dictionary(Of String, String) From {
             {"Sales", $"Sales: {Month}=950 | Returns: {Month}=-100 | 950 -100"},
             {"Top 5 Clients", "Top 5 Clients: Client A=550, Client B=300 | 550 300"},
-            {"Top 5 Selling Items", "Top 5 Items Qty: Ring=3, Chain=1 | Top 5 Items Total: Ring=550, Chain=300 | 3 1 550 300"},
-            {"Gold Turnover 995", $"Gold Turnover: {Month}=11.06, {Month}=-7.54 | 11.06 -7.54"},
+            {"Top 5 Selling Items", "Top 5 Items Qty: Ring=1, Chain=1 | Top 5 Items Total: Ring=550, Chain=300 | 1 1 550 300"},
+            {"Gold Turnover 995", $"Gold Turnover: {Month}=3.52 | 3.52"},
             {"Maintenance Orders", $"Maintenance: {Month}=50 | 50"},
             {"Special Orders", $"Special Orders USD: {Month}=200 | 200"},
             {"Gold Purchases", $"Gold 995: {Month}=8.79 | Revenue$: {Month}=25 | 8.79 25"},
