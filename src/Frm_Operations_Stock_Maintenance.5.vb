@@ -212,12 +212,15 @@ Partial Public Class Frm_Operations_Stock_Maintenance
         If IO.Directory.Exists(Image_Directory) = False Then
             IO.Directory.CreateDirectory(Image_Directory)
         End If
-        ' The existing file is overwritten. A failed copy is ignored, and the row still stores the
-        ' target path.
+        ' The existing file is overwritten. If the copy fails, the placeholder name and gallery
+        ' folder are recorded instead.
         If Directory <> Image_Directory + File_Name Then
             Try
                 IO.File.Copy(Directory, Image_Directory + File_Name, True)
             Catch
+                MsgBox("Image could not be copied; the item is saved without it.", vbInformation, "")
+                File_Name = "Empty.jpg"
+                Image_Directory = "C:\Backoffice\Gallery\"
             End Try
         End If
     End Sub
