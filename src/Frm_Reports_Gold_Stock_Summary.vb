@@ -106,10 +106,10 @@ Public Class Frm_Reports_Gold_Stock_Summary
         ' If no category was ever resolved, C_ID is Nothing and an empty string is sent instead.
         ' The queries without a category filter do not use @C_ID.
         cmd.Parameters.AddWithValue("@C_ID", If(C_ID, ""))
-        ' The picker text is extended to the first and last second of the day, so the whole of
-        ' both the From and To days falls inside the BETWEEN range.
-        cmd.Parameters.AddWithValue("@From_Date", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To_Date", DTP_TO.Text & " 11:59:59 PM")
+        ' The picker dates are sent as dates, from the first to the last second of the day, so
+        ' the whole of both the From and To days falls inside the BETWEEN range.
+        cmd.Parameters.AddWithValue("@From_Date", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To_Date", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
         Try
