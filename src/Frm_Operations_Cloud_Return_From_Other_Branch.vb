@@ -60,10 +60,10 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
                 cmd = New SqlCommand(sql, Con2)
                 cmd.Parameters.AddWithValue("@Invoice_Number", T_Invoice_Number.Text)
                 cmd.Parameters.AddWithValue("@Barcode", T_Barcode.Text)
-                ' The dates are sent as text with a time added, so the range covers the whole From
-                ' and To days.
-                cmd.Parameters.AddWithValue("@Date_From", DTP_From.Text & " 00:00:00 AM")
-                cmd.Parameters.AddWithValue("@Date_To", DTP_To.Text & " 11:59:59 PM")
+                ' The dates are sent as dates, from the start of the From day to the last second of
+                ' the To day, so the range covers both whole days.
+                cmd.Parameters.AddWithValue("@Date_From", DTP_From.Value.Date)
+                cmd.Parameters.AddWithValue("@Date_To", DTP_To.Value.Date.AddDays(1).AddSeconds(-1))
                 ' All parameters are added every time; the query text decides which ones are used.
                 cmd.Parameters.AddWithValue("@Tenant", If(Tenant, ""))
                 adp = New SqlDataAdapter(cmd)
