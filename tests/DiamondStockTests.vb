@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Stock > New Stock > Diamond &amp; Other and Stock > Add Items > Diamond &amp; Other, against the SQL
 ''' Server stand-in: the new item labelled and seen in the stock reports and in Stock Maintenance,
-''' and items added to an existing one.
+''' and items added to an existing one; the gold forms' category checks and the stock report's
+''' totals beside them.
 ''' </summary>
 Public Class DiamondStockTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
@@ -141,6 +142,55 @@ Public Class DiamondStockTests
         End Using
         Assert.Equal("1", Scalar("select count(*) from Stock where Ref_Number like 'P%'"))
         Assert.Equal("4", Scalar("select Qty from Stock where Ref_Number='P900'"))
+    End Sub
+
+    <Fact>
+    Public Sub A_gold_item_takes_only_a_sub_category_of_its_own_category()
+        Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Bangles','G','0'),('Anklets','K','0')")
+        Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Twisted',ID,'0' from Setup_Category where Category='Bangles'")
+        Dim Form = Forms.Frm_Operations_Stock_Gold_Item_New
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Form.Show()
+            Form.CB_Category.SelectedItem = "Bangles"
+            Form.CB_SubCategory.SelectedItem = "Twisted"
+            ' Another category is picked, and Twisted is none of its sub-categories.
+            Form.CB_Category.SelectedItem = "Anklets"
+            Form.B_Proceed.PerformClick()
+            Assert.Equal({"Category and Sub Category are both Mandatory to proceed"}, Box.Texts)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Items_are_not_added_to_a_deleted_gold_item()
+        Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Brooches','B','0')")
+        Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Floral',ID,'0' from Setup_Category where Category='Brooches'")
+        Scalar("insert into Stock (Stock_Type,Ref_Number,Description,C_ID,Sub_Category,Qty,Qty_B,Delete_Flag) select 'GOLD STOCK','B101','Floral brooch',C_ID,ID,2,0,'1' from Setup_Sub_Category where Sub_Category='Floral'")
+        Dim Form = Forms.Frm_Operations_Stock_Gold_Item_Add_Items
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Form.Show()
+            Form.CB_Category.SelectedItem = "Brooches"
+            Form.CB_SubCategory.SelectedItem = "Floral"
+            Form.B_Proceed.PerformClick()
+            Assert.Equal({"Stock Item Doesn't exist"}, Box.Texts)
+            Assert.False(Form.B_Save_New.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_stock_reports_totals_are_those_of_the_items_listed()
+        Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Lockets','L','0')")
+        Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Oval',ID,'0' from Setup_Category where Category='Lockets'")
+        Scalar("insert into Stock (Stock_Type,Ref_Number,Description,C_ID,Sub_Category,Qty,Qty_B,Weight_Gold,Weight_Gold_B,Delete_Flag) select 'STOCK','L101','Oval locket',C_ID,ID,2,1,3,0,'0' from Setup_Sub_Category where Sub_Category='Oval'")
+        Dim Stock = Forms.Frm_Reports_Stock
+        Stock.Show()
+        Stock.T_S_REF_NUMBER.Text = "L101"
+        Stock.B_Load_Report.PerformClick()
+        Assert.Equal({Format(2, "Standard"), Format(1, "Standard"), Format(3, "Standard")}, {Stock.T_QTY.Text, Stock.T_Qty_B.Text, Stock.T_Qty_Total.Text})
+        ' A ref that lists nothing leaves no totals of the item before.
+        Stock.T_S_REF_NUMBER.Text = "L999"
+        Stock.B_Load_Report.PerformClick()
+        Assert.Equal({Format(0, "Standard"), Format(0, "Standard"), Format(0, "Standard")}, {Stock.T_QTY.Text, Stock.T_Qty_B.Text, Stock.T_Qty_Total.Text})
+        Stock.Close()
     End Sub
 
     Private Function Label_Files() As String()
