@@ -1,6 +1,6 @@
 ''' <summary>
-''' The Adjustments Report, Gold Stock Movement's two prints and the Sales Summary, opened from
-''' Frm_Main's menus against the SQL Server stand-in.
+''' The Adjustments Report, Gold Stock Movement's two prints, the Gold Stock Summary's print and
+''' the Sales Summary, opened from Frm_Main's menus against the SQL Server stand-in.
 ''' </summary>
 Public Class ManagementReportsTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
@@ -74,6 +74,18 @@ Public Class ManagementReportsTests
         Form.Button1.PerformClick()
         Assert.True(Forms.Frm_Print_Stock_Gold_Movement_Showroom.Visible)
         Assert.Equal({"GC1 Chain GC1 Gold Chain TRANSFER 1 10 1 10 MANAGER"}, Printed())
+    End Sub
+
+    <Fact>
+    Public Sub The_gold_stock_summary_prints_a_period_without_stock_as_empty()
+        Forms.Frm_Main.GoldStockSummaryReportToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Reports_Gold_Stock_Summary
+        Form.DTP_From.Value = New Date(2001, 1, 1)
+        Form.DTP_TO.Value = New Date(2001, 1, 31)
+        Form.B_Load_Report.PerformClick()
+        Form.Button1.PerformClick()
+        Assert.True(Forms.Frm_Print_Gold_Stock_Summary.Visible)
+        Assert.Empty(Printed())
     End Sub
 
     <Fact>
