@@ -171,9 +171,8 @@ Public Class Frm_Operations_Adjustment_RV_PV
         ElseIf RB_Gold_Purchase.Checked = True Then
             ' This query takes no @Name parameter, so the name box has no effect for gold
             ' purchases. The date range applies to Value_Date rather than Entry_Date. Revenue%
-            ' divides by Buying_Price, so a row with a price of 0 raises a divide-by-zero error
-            ' and nothing loads.
-            sql = "select  GPP.ID,GPP.Entry_Date,  GPP.Value_Date, C.Name, GPP.Purchase_Type,  GPP.Description,  GPP.Stock_Type,  GPP.Buying_Price_Grams_Real,Buying_Price_Grams,  GPP.Weight,  GPP.Buying_Price,GPP.Revenue,(GPP.Revenue/GPP.Buying_price*100)as [Revenue%], gpp.Remarks,gp.modified_by as [Employee],gpp.C_ID FROM Clients C, Gold_Purchase_Details GPP , Gold_Purchase GP where 1=1 and GP.ID = GPP.GP_ID and GPP.C_ID = C.ID and  GPP.value_date between @From and @To and  gpp.delete_flag='0'"
+            ' divides by Buying_Price, and is left empty for a row with a price of 0.
+            sql = "select  GPP.ID,GPP.Entry_Date,  GPP.Value_Date, C.Name, GPP.Purchase_Type,  GPP.Description,  GPP.Stock_Type,  GPP.Buying_Price_Grams_Real,Buying_Price_Grams,  GPP.Weight,  GPP.Buying_Price,GPP.Revenue,(GPP.Revenue/NULLIF(GPP.Buying_price,0)*100)as [Revenue%], gpp.Remarks,gp.modified_by as [Employee],gpp.C_ID FROM Clients C, Gold_Purchase_Details GPP , Gold_Purchase GP where 1=1 and GP.ID = GPP.GP_ID and GPP.C_ID = C.ID and  GPP.value_date between @From and @To and  gpp.delete_flag='0'"
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@From", DTP_From.Text + " 00:00:00 AM")
             cmd.Parameters.AddWithValue("@To", DTP_TO.Text + " 11:59:59 PM")
