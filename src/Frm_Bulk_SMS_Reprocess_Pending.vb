@@ -44,8 +44,8 @@ Public Class Frm_Bulk_SMS_Reprocess_Pending
         cmd = New SqlCommand(sql, con)
         ' The bounds stretch the picked dates to whole days, from midnight to one second before
         ' the next.
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.AddDays(1).AddSeconds(-1))
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
         con.Open()
