@@ -33,6 +33,19 @@ Public Class SmsTests
     End Sub
 
     <Fact>
+    Public Sub Bulk_SMS_opens_with_no_sender_ID_set_up_and_asks_for_one()
+        Scalar("delete from Setup_Sender_Id", "")
+        Using Form As New Frm_Bulk_SMS_All, Box As New MessageBoxAnswerer(DialogResult.OK)
+            Form.receiver = "Clients"
+            Form.Show()
+            Form.CB_Language.Text = "English"
+            Form.T_SMS_Body.Text = "Season greetings"
+            Form.Button1.PerformClick()
+            Assert.Equal({"Sender ID is mandatory"}, Box.Texts)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub The_SMS_report_records_the_delivery_status()
         Send_Single("English", "71234567", "Delivery check")
         Using Report As New Frm_Reports_Bulk_SMS_Report
