@@ -33,6 +33,11 @@ Public Class SmsTests
     End Sub
 
     <Fact>
+    Public Sub A_refused_Arabic_SMS_is_not_reported_as_sent()
+        Assert.Equal({"SMS Not Sent"}, Send_Single("Arabic", "", "لم يصل"))
+    End Sub
+
+    <Fact>
     Public Sub Bulk_SMS_opens_with_no_sender_ID_set_up_and_asks_for_one()
         Scalar("delete from Setup_Sender_Id", "")
         Using Form As New Frm_Bulk_SMS_All, Box As New MessageBoxAnswerer(DialogResult.OK)
