@@ -95,6 +95,28 @@ Public Class FundsSessionsAndToolsTests
         Next
     End Sub
 
+    ''' <summary>As above, with no database files in the Source folder.</summary>
+    <Fact>
+    Public Sub On_POS_a_failed_backup_starts_the_database_service_again()
+        Set_Setting("Source", IO.Directory.CreateDirectory(IO.Path.Combine(Database.Folder, "moved")).FullName & "/")
+        For Each Setting In {"PC_Drive", "USB_Drive", "Google_Drive"}
+            Set_Setting(Setting, IO.Path.Combine(Database.Folder, Setting) & "/")
+        Next
+        Sign_In()
+        Dim Own_Name = Environment.MachineName
+        Assert.Equal(0, unshare(&H4000000))
+        Try
+            Assert.Equal(0, sethostname("POS", New IntPtr(3)))
+            Using Box As New MessageBoxAnswerer(DialogResult.Yes)
+                Forms.Frm_Main.TB_Exit.PerformClick()
+                Assert.StartsWith("Database Backup Failed", Box.Texts.Last())
+            End Using
+        Finally
+            sethostname(Own_Name, New IntPtr(Own_Name.Length))
+        End Try
+        Assert.Equal(ServiceProcess.ServiceControllerStatus.Running, New ServiceProcess.ServiceController("MSSQL$POS", "POS").Status)
+    End Sub
+
     <Fact>
     Public Sub Calculator_and_NotePad_open_their_windows()
         Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(Root(), "stubs/HostPrograms") & ":" & Environment.GetEnvironmentVariable("PATH"))
