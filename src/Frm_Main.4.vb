@@ -58,8 +58,11 @@ Partial Public Class Frm_Main
             cmd.Parameters.AddWithValue("@Shift_Id", If(Shift_Id, ""))
             cmd.Parameters.AddWithValue("@Employee", Frm_Login.T_USER.Text.ToUpper())
             con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
             MsgBox("Start Shift Successfully Done!", MsgBoxStyle.Exclamation, "")
             ' The operation buttons are enabled only after a shift row has been written.
             MI_Start_Shift.Text = "End Shift"
