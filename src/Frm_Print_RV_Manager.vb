@@ -7,7 +7,7 @@ Public Class Frm_Print_RV_Manager
         Try
             For Each printer As String In PrinterSettings.InstalledPrinters
                 If printer = Frm_Main.Printer_Cashier Then
-                    CR_RV_Manager1.PrintOptions.PrinterName = Frm_Main.Printer_Orders_1
+                    CR_RV_Manager1.PrintOptions.PrinterName = Frm_Main.Printer_Cashier
                     ' A 12-page report prints only pages 1 to 10.
                     CR_RV_Manager1.PrintToPrinter(1, True, 1, 10)
                     CR_RV_Manager1.Close()
