@@ -6,7 +6,7 @@ Public Class Frm_Print_PV_Manager_Ex
         Try
             For Each printer As String In PrinterSettings.InstalledPrinters
                 If printer = Frm_Main.Printer_Cashier Then
-                    CR_PV_Manager_Ex1.PrintOptions.PrinterName = Frm_Main.Printer_Orders_1
+                    CR_PV_Manager_Ex1.PrintOptions.PrinterName = Frm_Main.Printer_Cashier
                     ' One collated copy of pages 1 to 10 only.
                     CR_PV_Manager_Ex1.PrintToPrinter(1, True, 1, 10)
                     CR_PV_Manager_Ex1.Close()
