@@ -1,6 +1,6 @@
 ''' <summary>
-''' Invoice details, previewed and printed as a slip through the report stand-in
-''' (stubs/CrystalDecisions), against the SQL Server stand-in.
+''' Invoice details, previewed and printed as a slip, and receipt vouchers, printed, through the
+''' report stand-in (stubs/CrystalDecisions), against the SQL Server stand-in.
 ''' </summary>
 Public Class PrintTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
@@ -42,6 +42,32 @@ Public Class PrintTests
         Dim Printed = IO.File.ReadAllLines(IO.Directory.GetFiles(Folder).Except(Before).Single())
         Assert.Equal({"Report: CR_Invoice_Details.rpt", "Printer: PDF"}, Printed.Take(2))
         Assert.Contains(Printed.Skip(3), Function(Line) Line.StartsWith("R-100" & vbTab & "Ring" & vbTab) AndAlso Line.Contains("Invoice Client"))
+    End Sub
+
+    <Fact>
+    Public Sub A_receipt_is_printed_on_the_cashier_printer_at_either_counter()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Receipt Client',500,'70111333','Beirut','0','0')")
+        ' The orders printer is another than the cashier's.
+        Scalar("update Setup_Printers set Orders_1='Orders'")
+        Sign_In()
+        Dim Folder = Configuration.ConfigurationManager.AppSettings("Print Output Directory")
+        For Each Counter In {"1", "Cashier"}
+            Forms.Frm_Main.Counter = Counter
+            Dim Before = If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder), {})
+            Forms.Frm_Main.NewReceiptVoucherToolStripMenuItem.PerformClick()
+            Forms.Frm_LookUp.T_LookUp.Text = "Receipt Client"
+            Forms.Frm_LookUp.B_Search.PerformClick()
+            Dim Voucher = Forms.Frm_Accounts_Client_Receipt_Voucher
+            Voucher.RB_Cash.Checked = True
+            Voucher.T_AMOUNT_usd.Text = "50"
+            Voucher.B_Add.PerformClick()
+            Using Box As New MessageBoxAnswerer(DialogResult.Yes)
+                Voucher.B_Save_Close.PerformClick()
+            End Using
+
+            Dim Printed = IO.File.ReadAllLines(IO.Directory.GetFiles(Folder).Except(Before).Single())
+            Assert.Equal({"Report: CR_RV_" & If(Counter = "1", "Manager", "Cashier") & ".rpt", "Printer: PDF"}, Printed.Take(2))
+        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
