@@ -43,6 +43,29 @@ Public Class FundsSessionsAndToolsTests
     End Sub
 
     <Fact>
+    Public Sub The_funds_log_of_an_account_without_movements_brings_nothing_forward_and_prints()
+        Scalar("insert into Fund_Statement (Entry_Date,Debit,Credit,Balance_Before,Balance_After,Source,Action,Account,Notes,Priority) values (@P0,100,0,500,600,'Safe','Adjustment','USD','Opening',3)", New Date(2024, 3, 5, 10, 0, 0))
+        Sign_In()
+        Forms.Frm_Main.MI_Reports_Funds.PerformClick()
+        Dim Log = Forms.Frm_Reports_Fund_Statement
+        Log.DTP_From.Value = New Date(2024, 3, 5)
+        Log.DTP_TO.Value = New Date(2024, 3, 5)
+        Log.CB_Account.Text = "USD"
+        Log.B_Load_Report.PerformClick()
+        Assert.Equal("500", Log.T_Brought_Forward.Text)
+
+        Log.CB_Account.Text = "GOLD 995"
+        Log.B_Load_Report.PerformClick()
+        Assert.Equal("", Log.T_Brought_Forward.Text)
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Log.Button1.PerformClick()
+            Assert.Empty(Box.Texts)
+        End Using
+        Assert.True(Forms.Frm_Print_Fund_Statement.Visible)
+        Assert.Equal({"GOLD 995", ""}, Table("select Name,Brought_Forward from Z_Statement").Rows(0).ItemArray.Select(Function(Value) Convert.ToString(Value)))
+    End Sub
+
+    <Fact>
     Public Sub Ten_switch_user_rounds_answer_at_once_and_leave_no_timer_running()
         Dim Closed As New List(Of Global.SyriLix.Frm_Main)
         Dim Started = Date.Now
