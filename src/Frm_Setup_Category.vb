@@ -62,7 +62,7 @@ Public Class Frm_Setup_Category
             ' The count of live rows with this category comes back in the first cell of the hidden
             ' grid DG1.
             A = DG1(0, 0).Value.ToString
-            If A = "1" Then
+            If A <> "0" Then
                 MsgBox("Category Already Exists!", MsgBoxStyle.Information, "")
                 Exit Sub
             End If
