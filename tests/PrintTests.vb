@@ -70,6 +70,19 @@ Public Class PrintTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub Printers_set_up_on_a_counter_without_printers_are_kept_for_that_counter()
+        Forms.Frm_Main.Counter = "2"
+        Dim Setup = Forms.Frm_Setup_Configure_Printers
+        Setup.Show()
+        Setup.CB_Cashier.Text = "PDF"
+        Setup.CB_Barcode.Text = "PDF"
+        Using Box As New MessageBoxAnswerer(DialogResult.Yes, DialogResult.OK)
+            Setup.B_Add.PerformClick()
+        End Using
+        Assert.Equal("PDF PDF", Scalar("select Cashier+' '+Barcode from Setup_Printers where Counter='2'"))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Close_Forms()
     End Sub
