@@ -95,6 +95,21 @@ Public Class StockMaintenanceTests
         Form.Close()
     End Sub
 
+    <Fact>
+    Public Sub A_sub_category_is_added_only_under_the_category_picked_for_it()
+        Dim Setup = Forms.Frm_Setup_Sub_Category
+        Setup.Show()
+        Setup.CB_Category.SelectedItem = "Rings"
+        Setup.T_Sub_Category.Text = "Band"
+        Setup.Button1.PerformClick()
+        Setup.T_Sub_Category.Text = "Chain"
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Setup.Button1.PerformClick()
+            Assert.Contains("Category Selection is mandatory", Box.Texts.Single())
+        End Using
+        Assert.Equal("Band", Scalar("select Sub_Category from Setup_Sub_Category where C_ID=(select ID from Setup_Category where Category='Rings')"))
+    End Sub
+
     ''' <summary>
     ''' Finds the item by its ref and picks its row, as a click on the row's button does.
     ''' </summary>
