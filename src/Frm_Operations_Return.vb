@@ -1094,7 +1094,7 @@ Public Class Frm_Operations_Return
         If e.KeyChar = Chr(8) Then Return
         If Char.IsNumber(e.KeyChar) Then
             'if Price does not exceed 100 % then allow else dont 
-            If T_Item_Discount.Text & e.KeyChar <= 100 Then
+            If T_Item_Discount.Text.Remove(T_Item_Discount.SelectionStart, T_Item_Discount.SelectionLength).Insert(T_Item_Discount.SelectionStart, e.KeyChar) <= 100 Then
                 e.Handled = False
                 ' Two flags keep the discount and price boxes from updating each other in a loop.
                 ' Check_Stop_Discount "0" lets a discount edit recompute the price, and a price
