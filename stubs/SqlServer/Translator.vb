@@ -92,6 +92,10 @@ Public Class Translator
     Public Function Translate(Tokens As List(Of Token), Stores As Dictionary(Of String, Dictionary(Of String, String))) As Statement
         Dim Wrap As New List(Of Tuple(Of Integer, Integer, String))
         T = New List(Of Token)(Tokens) : P = 0 : Result = New Statement
+        ' A table hint, WITH (TABLOCKX) and the like, after a table's name: SQLite takes none.
+        For I = T.Count - 2 To 1 Step -1
+            If T(I).Up = "WITH" AndAlso T(I + 1).Up = "(" AndAlso "wq".Contains(T(I - 1).Kind) Then T.RemoveRange(I, T.FindIndex(I, Function(K) K.Up = ")") - I + 1)
+        Next
         Select Case T(0).Up
             Case "SELECT" : Result.Command = &HC1
             Case "INSERT"
