@@ -156,10 +156,10 @@ Public Class Frm_Accounts_Client_New
     Private Sub T_Discount_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Discount.KeyPress
         If e.KeyChar <> ChrW(Keys.Back) Then
             If Char.IsNumber(e.KeyChar) Then
-                ' The string and the number are compared as Doubles. With "9" typed and "5"
-                ' pressed, 95 passes. With "10" and "5", 105 is refused. Backspace skips this
-                ' check and is never blocked.
-                If (T_Discount.Text & e.KeyChar.ToString) <= 100 Then
+                ' The digit is tested in place of any selected text at the caret. With "9" typed
+                ' and "5" pressed, 95 passes. With "10" and "5", 105 is refused. Backspace skips
+                ' this check and is never blocked.
+                If T_Discount.Text.Remove(T_Discount.SelectionStart, T_Discount.SelectionLength).Insert(T_Discount.SelectionStart, e.KeyChar.ToString) <= 100 Then
 
                     e.Handled = False
 

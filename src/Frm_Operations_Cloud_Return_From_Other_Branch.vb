@@ -139,10 +139,10 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
     Private Sub T_Item_Discount_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Item_Discount.KeyPress
         If (e.KeyChar <> ChrW(Keys.Back)) Then
             If Char.IsNumber(e.KeyChar) Then
-                ' The typed digit is appended to the end of the current text before checking. For
-                ' example, "10" then "5" gives 105, which is rejected. Backspace is always
+                ' The typed digit takes the place of any selected text at the caret before checking.
+                ' For example, "10" then "5" gives 105, which is rejected. Backspace is always
                 ' allowed.
-                If CDbl(T_Item_Discount.Text & e.KeyChar.ToString()) <= 100 Then
+                If CDbl(T_Item_Discount.Text.Remove(T_Item_Discount.SelectionStart, T_Item_Discount.SelectionLength).Insert(T_Item_Discount.SelectionStart, e.KeyChar.ToString())) <= 100 Then
                     e.Handled = False
                     Check_Stop_Discount = "0"
                 Else

@@ -233,9 +233,9 @@ Partial Public Class Frm_Operations_Sales_Order
             Exit Sub
         End If
         If Char.IsNumber(e.KeyChar) Then
-            ' The text plus the new digit is compared to 100 as a number, so typing 10 then 5
-            ' forms 105 and is rejected. The check assumes the digit is typed at the end.
-            If T_Item_Discount.Text & e.KeyChar.ToString <= 100 Then
+            ' The text with the new digit at the caret, in place of any selection, is compared to
+            ' 100 as a number, so typing 10 then 5 forms 105 and is rejected.
+            If T_Item_Discount.Text.Remove(T_Item_Discount.SelectionStart, T_Item_Discount.SelectionLength).Insert(T_Item_Discount.SelectionStart, e.KeyChar.ToString) <= 100 Then
                 e.Handled = False
                 ' Typing in the discount box lets discount changes drive the new price again.
                 Check_Stop_Discount = "0"
