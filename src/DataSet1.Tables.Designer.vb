@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-'The parts of the typed dataset DataSet1 that DataSet1.Designer.vb and DataSet1.2.Designer.vb
+'The parts of the typed dataset DataSet1 that DataSet1.Designer.vb and DataSet1.StatsRow.Designer.vb
 'call and do not hold: the DataSet class, the Stats table and the row classes.
 Partial Public Class DataSet1
     Inherits Global.System.Data.DataSet
