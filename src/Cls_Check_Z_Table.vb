@@ -8,7 +8,7 @@ Public Module Cls_Check_Z_Table
     ''' in it. Rows left from an earlier print are removed here, before a new batch is queued, so
     ''' only that batch is printed.
     ''' </summary>
-    Public Sub FnCheck_Check_Barcode()
+    Public Sub Clear_Return_Barcodes()
         Using con As New SqlConnection(ConfigurationManager.AppSettings.Get(0))
             Dim cmd As New SqlCommand("delete Z_Barcode_Return", con)
             con.Open()

@@ -241,16 +241,16 @@ Public Class Frm_Accounts_Client_Payment_Voucher
             T_Receipt_Number.Text = CInt(DG_Drop.Item(0, 0).Value.ToString) + 1
         End If
 
-        Dim refrence As String
+        Dim Reference As String
         Dim source2 As String
 
         ' The designer texts on the hidden barcode labels mean nothing was set, and then "0" and
         ' an empty source are stored. A set reference has its first four characters cut off, so it
         ' must be at least four long.
         If L_Reference.Text = "Reference_Number" Then
-            refrence = "0"
+            Reference = "0"
         Else
-            refrence = L_Reference.Text.Substring(4)
+            Reference = L_Reference.Text.Substring(4)
         End If
 
         If L_Source.Text = "Source" Then
@@ -265,7 +265,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
         cmd = New SqlCommand(sql, con)
         Add_Parameter("@Modified_By", Frm_Login.T_USER.Text.ToUpper)
         Add_Parameter("@Source", source2)
-        Add_Parameter("@I_ID", refrence)
+        Add_Parameter("@I_ID", Reference)
         Add_Parameter("@Payment_Source", Source)
         Add_Parameter("@Receipt_Number", T_Receipt_Number.Text)
         Add_Parameter("@Entry_Date", Entry_Date)

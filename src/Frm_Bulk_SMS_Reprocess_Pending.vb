@@ -114,7 +114,7 @@ Public Class Frm_Bulk_SMS_Reprocess_Pending
                 Dim c As Integer = 0
                 ' One timestamp for the whole batch, so every cancelled row gets the same
                 ' Reprocess_Date.
-                Dim DDD As String = Now
+                Dim Reprocess_Date As String = Now
                 ' RowCount includes the grid's blank new-entry row, so the loop stops at RowCount
                 ' - 1 to leave it out.
                 Do While c < DG.RowCount - 1
@@ -122,7 +122,7 @@ Public Class Frm_Bulk_SMS_Reprocess_Pending
                     sql = " update Bulk_SMS_Failure set status ='2',Reprocess_By=@User,Reprocess_Date=@Date where Id= @Id"
                     cmd = New SqlCommand(sql, con)
                     cmd.Parameters.AddWithValue("@User", Frm_Login.T_USER.Text.ToUpper)
-                    cmd.Parameters.AddWithValue("@Date", DDD)
+                    cmd.Parameters.AddWithValue("@Date", Reprocess_Date)
                     cmd.Parameters.AddWithValue("@Id", DG.Item(1, c).Value.ToString)
 
                     con.Open()

@@ -30,7 +30,7 @@ Public Class Frm_End_Of_Shift
             MsgBox("END OF Shift Successfully Done!", MsgBoxStyle.Exclamation, "")
             ' Shift menu items and order entry are turned off once the shift is closed.
             Frm_Main.MI_Start_Shift.Text = "Start Shift"
-            Frm_Main.FLAG = 0
+            Frm_Main.Shift_Flag = 0
             Frm_Main.MI_Start_Shift.Enabled = False
             Frm_Main.MI_Operations.Enabled = False
             Frm_Main.TB_Payment.Enabled = False

@@ -29,7 +29,7 @@ Public Class Frm_Login
         cmd = New SqlCommand(sql, con)
         ' Names are stored upper-cased and passwords in the form Frm_New_User stores them.
         cmd.Parameters.AddWithValue("@User_Name", T_USER.Text.ToUpper)
-        cmd.Parameters.AddWithValue("@Password", Security1.encryptString(t_password.Text))
+        cmd.Parameters.AddWithValue("@Password", Security1.Hash_Password(t_password.Text))
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
         con.Open()

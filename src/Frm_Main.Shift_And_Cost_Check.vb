@@ -6,11 +6,11 @@ Partial Public Class Frm_Main
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Toggles between starting a shift and ending it, based on FLAG.
+    ''' Toggles between starting a shift and ending it, based on Shift_Flag.
     ''' </summary>
     Private Sub MI_Start_Shift_Click(sender As Object, e As EventArgs) Handles MI_Start_Shift.Click
         ' 1: show the end of shift screen
-        If FLAG = 1 Then
+        If Shift_Flag = 1 Then
 
             Frm_End_Of_Shift.Show()
             ' 2: start a new shift for the day
@@ -73,7 +73,7 @@ Partial Public Class Frm_Main
             TB_Sales.Enabled = True
             TB_Special_Order.Enabled = True
             NewExpensesEntryToolStripMenuItem.Enabled = True
-            FLAG = 1
+            Shift_Flag = 1
         End If
     End Sub
 

@@ -489,7 +489,7 @@ Partial Public Class Frm_Main
         ' One grid row is treated as an empty result. This relies on DG_Temp showing its blank
         ' new-entry row.
         If DG_Temp.RowCount = 1 Then
-            ' No open day: DAY_FLAG and FLAG are not reset here, so they keep whatever values they
+            ' No open day: DAY_FLAG and Shift_Flag are not reset here, so they keep whatever values they
             ' had before.
             MsgBox(" Start Day is not Executed Yet", MsgBoxStyle.Exclamation, "")
             MI_Start_Shift.Enabled = False
@@ -530,9 +530,9 @@ Partial Public Class Frm_Main
                 TB_Sales.Enabled = False
                 TB_Special_Order.Enabled = False
                 NewExpensesEntryToolStripMenuItem.Enabled = False
-                ' FLAG mirrors the shift state: 0 means no open shift and 1 means a shift is open.
+                ' Shift_Flag mirrors the shift state: 0 means no open shift and 1 means a shift is open.
                 ' Shift_Id and Employee are only set when a shift is open.
-                FLAG = 0
+                Shift_Flag = 0
             Else
                 MI_Start_Shift.Text = "End Shift"
                 MI_Operations.Enabled = True
@@ -542,7 +542,7 @@ Partial Public Class Frm_Main
                 TB_Sales.Enabled = True
                 TB_Special_Order.Enabled = True
                 NewExpensesEntryToolStripMenuItem.Enabled = True
-                FLAG = 1
+                Shift_Flag = 1
                 Shift_Id = DG_Temp.Item(0, 0).Value.ToString
                 Employee = DG_Temp.Item(1, 0).Value.ToString
             End If

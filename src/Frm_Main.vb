@@ -28,7 +28,7 @@ Partial Public Class Frm_Main
     ''' The Integer flags start at 0 until something sets them.
     ''' </summary>
     Public DAY_FLAG As Integer
-    Public FLAG As Integer
+    Public Shift_Flag As Integer
     Public Crystal_Report As String
     Public GIVE_ACCESS As String
 

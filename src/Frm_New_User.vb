@@ -115,7 +115,7 @@ Public Class Frm_New_User
         adp = New SqlDataAdapter(cmd)
 
         Dim dt As New DataTable
-        Dim resualt As Integer
+        Dim User_Count As Integer
 
         Try
             con.Open()
@@ -127,15 +127,15 @@ Public Class Frm_New_User
 
         DG1.DataSource = dt
         ' The hidden grid holds the one-cell count result.
-        resualt = CInt(DG1.Item(0, 0).Value)
+        User_Count = CInt(DG1.Item(0, 0).Value)
 
         ' A count above 1 matches neither branch, so nothing is saved and no message shows.
-        If resualt = 1 Then
+        If User_Count = 1 Then
             L_User_Exist.Visible = True
             Exit Sub
         End If
 
-        If resualt = 0 Then
+        If User_Count = 0 Then
 
             ' Levels are not contiguous (9-12 after 0-5). Text that matches no role leaves
             ' T_Access_Right unchanged.
@@ -162,7 +162,7 @@ Public Class Frm_New_User
             End If
 
             ' From here the box holds the encrypted form, and that is what gets saved.
-            T_Password.Text = Security1.encryptString(T_Password.Text)
+            T_Password.Text = Security1.Hash_Password(T_Password.Text)
 
             sql = "insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values (@User_Name,@Password,@Access_Right,@Code,'0')"
             cmd = New SqlCommand(sql, con)

@@ -212,8 +212,8 @@ Public Class Frm_Operations_Adjustment_RV_PV
     ''' </summary>
     Private Sub DG_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG.CellContentClick
         If Receiver <> "Report" Then
-            Dim Dleyting = MsgBox("Are you sure you want to Delete the selected transaction ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Delete !")
-            If Dleyting = vbYes Then
+            Dim Answer = MsgBox("Are you sure you want to Delete the selected transaction ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Delete !")
+            If Answer = vbYes Then
 
                 If RB_C_PV.Checked = True Then
                     Revoke_C_PV()

@@ -42,7 +42,7 @@ Public Class Frm_Operations_Create_Return_Barcode_Label
             MsgBox("Select the items to print", vbInformation, "")
             Exit Sub
         End If
-        Cls_Check_Z_Table.FnCheck_Check_Barcode()
+        Cls_Check_Z_Table.Clear_Return_Barcodes()
         For Each row As DataGridViewRow In DG_Items.Rows
             If row.Selected Then
                 sql = "insert into  Z_Barcode_Return(Barcode,Description,Weight_Gold) Values (@Barcode,@Description,@Weight_Gold)"

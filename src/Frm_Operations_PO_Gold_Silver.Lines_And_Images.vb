@@ -191,7 +191,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             Dim Barcode As String = DG_Temp.Item(1, 0).Value.ToString
             Dim Description As String = DG_Temp.Item(2, 0).Value.ToString
             Dim Qty As String = DG_Temp.Item(3, 0).Value.ToString
-            wEIGHT_gOLD = DG_Temp.Item(4, 0).Value.ToString
+            Weight_Gold = DG_Temp.Item(4, 0).Value.ToString
 
 
             '************************ INVETORY *************************************************************
@@ -201,13 +201,13 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Cost_Price", DG_Temp.Item(6, 0).Value.ToString & "/g - " & DG_Temp.Item(5, 0).Value.ToString & " Fixed")
             cmd.Parameters.AddWithValue("@Selling_Price", DG_Temp.Item(8, 0).Value.ToString & "/g - " & DG_Temp.Item(7, 0).Value.ToString & " Fixed")
-            cmd.Parameters.AddWithValue("@G_Weight_Gold", wEIGHT_gOLD)
+            cmd.Parameters.AddWithValue("@G_Weight_Gold", Weight_Gold)
             cmd.Parameters.AddWithValue("@Employee", Frm_Login.T_USER.Text)
             cmd.Parameters.AddWithValue("@Barcode", Barcode)
             cmd.Parameters.AddWithValue("@Description", Description)
             cmd.Parameters.AddWithValue("@Qty", Qty)
             cmd.Parameters.AddWithValue("@Entry_Date", CStr(Now))
-            cmd.Parameters.AddWithValue("@Weight_Gold", CDbl(Qty) * CDbl(wEIGHT_gOLD))
+            cmd.Parameters.AddWithValue("@Weight_Gold", CDbl(Qty) * CDbl(Weight_Gold))
             cmd.Parameters.AddWithValue("@Stock_Qty", Qty)
             con.Open()
             cmd.ExecuteNonQuery()

@@ -57,7 +57,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
     Public POD_ID As String
     Public PO_Directory As String
     Public Monture_Directory As String
-    Dim wEIGHT_gOLD As String
+    Dim Weight_Gold As String
     Dim Other_Stock As String
     Dim Entry_Date As String
     Dim Save_Flag As String

@@ -877,22 +877,22 @@ Public Class Frm_Operations_Return
         'insert into details the fetched details
 
         For I = 0 To DG_TEMP.Rows.Count - 2
-            Dim Debita As String
-            Debita = DG_TEMP(3, I).Value.ToString
+            Dim Debit As String
+            Debit = DG_TEMP(3, I).Value.ToString
 
-            Dim Credita As String
-            Credita = DG_TEMP(4, I).Value.ToString
-            If Debita = "0" Then Debita = ""
-            If Credita = "0" Then Credita = ""
-            Debita = Format(Debita, "Standard")
-            Credita = Format(Credita, "Standard")
+            Dim Credit As String
+            Credit = DG_TEMP(4, I).Value.ToString
+            If Debit = "0" Then Debit = ""
+            If Credit = "0" Then Credit = ""
+            Debit = Format(Debit, "Standard")
+            Credit = Format(Credit, "Standard")
 
             sql = "insert into Z_Statement_DETAILS (Entry_Date,INV_REC,Debit,Credit,balance_before,balance_after) values (@Entry_Date, @INV_REC,@Debit,@Credit,@Balance_Before,@Balance_After)"
             cmd = New SqlCommand(sql, con)
             Add_Parameter("@Entry_Date", DG_TEMP(0, I).Value.ToString.ToUpper)
             Add_Parameter("@INV_REC", DG_TEMP(1, I).Value.ToString.ToUpper & " / " & DG_TEMP(2, I).Value.ToString.ToUpper)
-            Add_Parameter("@Debit", Debita)
-            Add_Parameter("@Credit", Credita)
+            Add_Parameter("@Debit", Debit)
+            Add_Parameter("@Credit", Credit)
             Add_Parameter("@Balance_Before", DG_TEMP(5, I).Value.ToString.ToUpper)
             Add_Parameter("@Balance_After", Format(DG_TEMP(6, I).Value.ToString, "Standard"))
             con.Open()
@@ -1028,22 +1028,22 @@ Public Class Frm_Operations_Return
 
             For Row_2 = 0 To DG_Return_Details.Rows.Count - 2
                 'remove the .00 from the prices for print purposes
-                Dim Pricba As String
-                Pricba = DG_Return_Details(1, Row_2).Value.ToString.Replace(".00", "")
-                Dim Totala As String
-                Totala = DG_Return_Details(3, Row_2).Value.ToString.Replace(".00", "")
-                Dim Finala As String
-                Finala = DG_Return_Details(5, Row_2).Value.ToString.Replace(".00", "")
+                Dim Line_Price As String
+                Line_Price = DG_Return_Details(1, Row_2).Value.ToString.Replace(".00", "")
+                Dim Line_Total As String
+                Line_Total = DG_Return_Details(3, Row_2).Value.ToString.Replace(".00", "")
+                Dim Line_Final As String
+                Line_Final = DG_Return_Details(5, Row_2).Value.ToString.Replace(".00", "")
 
 
                 sql = "insert into Z_Receipt_Details ( DESCRIPTION,PRICE,Qty,TOTAL_PRICE,ITEM_DISCOUNT ,FINAL_PRICE) values  (@Description,@Price,@Qty,@Total_Price,@Item_Discount,@Final_Price)"
                 cmd = New SqlCommand(sql, con)
                 Add_Parameter("@Description", DG_Return_Details(0, Row_2).Value.ToString)
-                Add_Parameter("@Price", Pricba)
+                Add_Parameter("@Price", Line_Price)
                 Add_Parameter("@Qty", DG_Return_Details(2, Row_2).Value.ToString)
-                Add_Parameter("@Total_Price", Totala)
+                Add_Parameter("@Total_Price", Line_Total)
                 Add_Parameter("@Item_Discount", DG_Return_Details(4, Row_2).Value.ToString)
-                Add_Parameter("@Final_Price", Finala)
+                Add_Parameter("@Final_Price", Line_Final)
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()

@@ -173,55 +173,55 @@ Partial Public Class Frm_Operations_Sales_Order
     Sub Number()
         ' The first digit replaces the quantity and later ones append, so pressing 1 then 2 gives
         ' 12.
-        If Temp = 0 Then
-            T_Item_Qty.Text = x
+        If Keypad_Started = 0 Then
+            T_Item_Qty.Text = Keypad_Digit
         Else
-            T_Item_Qty.Text = T_Item_Qty.Text & x
+            T_Item_Qty.Text = T_Item_Qty.Text & Keypad_Digit
         End If
-        Temp = 1
+        Keypad_Started = 1
         T_S_REF_NUMBER.Focus()
     End Sub
 
     Private Sub B_1_Click(sender As Object, e As EventArgs) Handles B_1.Click
-        x = 1
+        Keypad_Digit = 1
         Number()
     End Sub
 
     Private Sub B_2_Click(sender As Object, e As EventArgs) Handles B_2.Click
-        x = 2
+        Keypad_Digit = 2
         Number()
     End Sub
     Private Sub B_3_Click(sender As Object, e As EventArgs) Handles B_3.Click
-        x = 3
+        Keypad_Digit = 3
         Number()
     End Sub
     Private Sub B_4_Click(sender As Object, e As EventArgs) Handles B_4.Click
-        x = 4
+        Keypad_Digit = 4
         Number()
     End Sub
     Private Sub B_5_Click(sender As Object, e As EventArgs) Handles B_5.Click
-        x = 5
+        Keypad_Digit = 5
         Number()
     End Sub
     Private Sub B_6_Click(sender As Object, e As EventArgs) Handles B_6.Click
-        x = 6
+        Keypad_Digit = 6
         Number()
     End Sub
     Private Sub B_7_Click(sender As Object, e As EventArgs) Handles B_7.Click
-        x = 7
+        Keypad_Digit = 7
         Number()
     End Sub
     Private Sub B_8_Click(sender As Object, e As EventArgs) Handles B_8.Click
-        x = 8
+        Keypad_Digit = 8
         Number()
     End Sub
 
     Private Sub B_9_Click(sender As Object, e As EventArgs) Handles B_9.Click
-        x = 9
+        Keypad_Digit = 9
         Number()
     End Sub
     Private Sub B_0_Click(sender As Object, e As EventArgs) Handles B_0.Click
-        x = 0
+        Keypad_Digit = 0
         Number()
     End Sub
     Private Sub B_CLR_Click(sender As Object, e As EventArgs) Handles B_CLR.Click

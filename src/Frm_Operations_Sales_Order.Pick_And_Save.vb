@@ -186,7 +186,7 @@ Partial Public Class Frm_Operations_Sales_Order
     End Sub
     Public Sub Print_Return_Barcodes()
         ' The Z_Barcode_Return table is checked before any barcode rows are inserted.
-        Cls_Check_Z_Table.FnCheck_Check_Barcode()
+        Cls_Check_Z_Table.Clear_Return_Barcodes()
         Dim i As Integer = 0
         Do
             sql = "insert into  Z_Barcode_Return(Barcode,Description,Weight_Gold) Values (@Barcode,@Description,@Weight_Gold)"

@@ -71,7 +71,7 @@ Partial Public Class Frm_Operations_Sales_Order
     ''' Values here are held as String, including totals, weights and prices. They need conversion
     ''' before arithmetic, and an empty string does not convert to a number.
     ''' </summary>
-    Dim Temp As String, Check_Trigger As String, Check_Stop_Discount As String, Total_Price As String, x As String, Stock_Type As String, Stock_Id As String, Stock_Ref_Number As String
+    Dim Keypad_Started As String, Check_Trigger As String, Check_Stop_Discount As String, Total_Price As String, Keypad_Digit As String, Stock_Type As String, Stock_Id As String, Stock_Ref_Number As String
     Dim Stock_Description As String, Row As String, Column As String, Header As String, Header_Row As String, Category As String, Sub_Category As String
     Dim Catg_ID As String, Gold_Selling_Price_Gram As String, Gold_Labor_Selling_Price_Gram As String, Gold_Labor_Cost_Price_Gram As String, Gold_Weight As String, Access_Right As String
     Dim C_ID_BC As String, SO_ID_BC As String, Total_Excise_Tax As String, Total_State_Tax As String, Total_Additional_Tax As String, Total_After_Tax As String, Decoded_Ref As String, Sub_Category_Decoded As String

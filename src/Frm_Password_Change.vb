@@ -26,7 +26,7 @@ Public Class Frm_Password_Change
         sql = " select count(ID) from users where User_Name=@User_Name and Password=@Password "
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@User_Name", Frm_Login.T_USER.Text.ToUpper)
-        cmd.Parameters.AddWithValue("@Password", Security1.encryptString(T_Old_Password.Text))
+        cmd.Parameters.AddWithValue("@Password", Security1.Hash_Password(T_Old_Password.Text))
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
         con.Open()
@@ -39,7 +39,7 @@ Public Class Frm_Password_Change
 
         sql = "update users set Password=@Password where User_Name=@User_Name"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.Add("@Password", SqlDbType.VarChar).Value = Security1.encryptString(T_New_Password.Text)
+        cmd.Parameters.Add("@Password", SqlDbType.VarChar).Value = Security1.Hash_Password(T_New_Password.Text)
         cmd.Parameters.Add("@User_Name", SqlDbType.NVarChar).Value = Frm_Login.T_USER.Text.ToUpper
         con.Open()
         cmd.ExecuteNonQuery()

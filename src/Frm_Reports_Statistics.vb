@@ -34,7 +34,7 @@ Public Class Frm_Reports_Statistics
         cmd.Parameters.AddWithValue("@To", DTP_TO.Text)
     End Sub
     'Loading total payments expenses
-    Public Sub Load_Expesnes()
+    Public Sub Load_Expenses()
         sql = " select sum(Amount_USd), Sum(Amount_LBP) ,Sum(Gold_Amount) from Expenses   where  Expense_Type ='Supplier IN' and  value_date between @From and @To and delete_flag ='0'"
         cmd = New SqlCommand(sql, con)
         Add_Date_Parameters()
@@ -406,7 +406,7 @@ and Sc.delete_flag='0'"
     Public Sub B_Search_Click(sender As Object, e As EventArgs) Handles B_Search.Click
         'Loading and Calculation procedures
         'Loading Expenses
-        Load_Expesnes()
+        Load_Expenses()
         'Loading Sales,returns
         Load_Sales()
         'Loading Costs

@@ -28,9 +28,9 @@ Public Class Frm_Setup_Color
             DG1.DataSource = dt
             ' The hidden DG1 grid holds the single count result; cell (0,0) is how many rows
             ' already carry this name.
-            Dim valeur As String = DG1(0, 0).Value.ToString
+            Dim Existing_Count As String = DG1(0, 0).Value.ToString
 
-            If valeur <> "0" Then
+            If Existing_Count <> "0" Then
                 MsgBox("Color Already Exists!", MsgBoxStyle.Information, "")
                 Return
             End If

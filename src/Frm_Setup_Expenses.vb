@@ -54,8 +54,8 @@ Public Class Frm_Setup_Expenses
                 ' DG1 is a hidden grid that only holds the count result; cell (0, 0) is the number
                 ' of rows already named like the text box. Any count above 0 is treated as
                 ' a duplicate.
-                Dim KK As String = DG1.Item(0, 0).Value.ToString
-                If CInt(KK) > 0 Then
+                Dim Existing_Count As String = DG1.Item(0, 0).Value.ToString
+                If CInt(Existing_Count) > 0 Then
                     MsgBox("Expense Already Exists!", MsgBoxStyle.Information, "")
                 Else
                     sql = "insert into Setup_Expense (Expense) values (@Expense)"

@@ -33,8 +33,8 @@ Public Class Frm_Setup_Type_Service
                 DG1.DataSource = dt
                 ' The count comes back as a single cell, which is read from row 0, column 0 of the
                 ' hidden grid DG1.
-                Dim chek As String = DG1.Item(0, 0).Value.ToString
-                If chek <> "0" Then
+                Dim Existing_Count As String = DG1.Item(0, 0).Value.ToString
+                If Existing_Count <> "0" Then
                     MsgBox("Type of Service Already Exists!", MsgBoxStyle.Information, "")
                 Else
                     sql = "insert into Setup_Type_Service (Type_Service,Price) values (@Type_Service,@Price)"

@@ -6,7 +6,7 @@ Imports System.Security.Cryptography
 ''' </summary>
 Public Class Security1
 
-    Public Shared Function encryptString(ByVal text As String) As String
+    Public Shared Function Hash_Password(ByVal text As String) As String
         Using sha As SHA256 = SHA256.Create()
             Return Convert.ToBase64String(sha.ComputeHash(System.Text.Encoding.UTF8.GetBytes(text)))
         End Using

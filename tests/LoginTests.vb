@@ -9,9 +9,9 @@ Public Class LoginTests
         Dispose()
         Scalar("delete from Attendance_Log")
         Scalar("delete from Users where User_Name<>'SUPPORT'")
-        Scalar("update Users set Password=@P0 where User_Name='SUPPORT'", Security1.encryptString("support"))
-        Scalar("insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values ('ADMIN',@P0,'2','','0')", Security1.encryptString("admin"))
-        Scalar("insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values ('CLERK',@P0,'0','77','0')", Security1.encryptString("clerk"))
+        Scalar("update Users set Password=@P0 where User_Name='SUPPORT'", Security1.Hash_Password("support"))
+        Scalar("insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values ('ADMIN',@P0,'2','','0')", Security1.Hash_Password("admin"))
+        Scalar("insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values ('CLERK',@P0,'0','77','0')", Security1.Hash_Password("clerk"))
     End Sub
 
     <Fact>
@@ -71,7 +71,7 @@ Public Class LoginTests
             Form.B_Save.PerformClick()
             Assert.Equal({"Old Password is wrong", "Password successfully Changed"}, Box.Texts)
         End Using
-        Assert.Equal(Security1.encryptString("secret"), Scalar("select Password from Users where User_Name='CLERK'"))
+        Assert.Equal(Security1.Hash_Password("secret"), Scalar("select Password from Users where User_Name='CLERK'"))
     End Sub
 
     <Fact>

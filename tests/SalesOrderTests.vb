@@ -18,9 +18,9 @@ Public Class SalesOrderTests
             Scalar("insert into Operation_Shift (Operation_Day,Status,Order_ID,Shift_ID,Counter,Employee) values (@P0,'0',1,1,'1','SUPPORT')", Today)
             Scalar("update Setup_Printers set Cashier='Cashier Printer',Barcode='Label Printer' where Counter='1'")
             Scalar("update Exchange_Rates set Gold_Selling_18K=60")
-            Scalar("update Users set Password=@P0", Global.SyriLix.Security1.encryptString("support"))
-            Scalar("insert into Users (User_Name,Access_Right,Password,Code,Delete_Flag) values ('SELLER','3',@P0,'1111','0')", Global.SyriLix.Security1.encryptString("seller"))
-            Scalar("insert into Users (User_Name,Access_Right,Password,Code,Delete_Flag) values ('MANAGER','1',@P0,'4321','0')", Global.SyriLix.Security1.encryptString("manager"))
+            Scalar("update Users set Password=@P0", Global.SyriLix.Security1.Hash_Password("support"))
+            Scalar("insert into Users (User_Name,Access_Right,Password,Code,Delete_Flag) values ('SELLER','3',@P0,'1111','0')", Global.SyriLix.Security1.Hash_Password("seller"))
+            Scalar("insert into Users (User_Name,Access_Right,Password,Code,Delete_Flag) values ('MANAGER','1',@P0,'4321','0')", Global.SyriLix.Security1.Hash_Password("manager"))
             Scalar("insert into Setup_Category (Category,Delete_Flag) values ('Rings','0')")
             Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Plain',ID,'0' from Setup_Category")
         End If

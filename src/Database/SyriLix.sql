@@ -1342,7 +1342,7 @@ CREATE TABLE [dbo].[Z_Stock] (
 GO
 
 -- First run: the first user, SUPPORT with password support (access right 2 and the name SUPPORT
--- see every menu; the password is stored as Security1.encryptString stores it), and the rows that
+-- see every menu; the password is stored as Security1.Hash_Password stores it), and the rows that
 -- the start reads before anyone can enter them: one exchange-rate row (read by Frm_Main_Load and
 -- the rates screen), one opening funds row (read by the funds screen that Start Day opens), the
 -- printers of counter 1 (the program only updates this row; PDF is the CUPS queue of start.sh)
