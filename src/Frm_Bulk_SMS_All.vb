@@ -20,7 +20,7 @@ Public Class Frm_Bulk_SMS_All
     Private Sub CB_Sender_ID_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Sender_ID.KeyPress
         e.Handled = True
     End Sub
-    Private Sub Frm_Bulk_SMS_Other_Contacts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_Bulk_SMS_All_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         con = New SqlConnection
         ' Uses the first appSettings entry as the connection string.
         con.ConnectionString = System.Configuration.ConfigurationManager.AppSettings.Get(0)

@@ -46,7 +46,7 @@ Public Class Frm_LookUp_Client_PV
         DG.Columns(6).Visible = False
     End Sub
 
-    Private Sub T_Receipt_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Payment_Number.KeyPress
+    Private Sub T_Payment_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Payment_Number.KeyPress
         If e.KeyChar <> ControlChars.Back Then
             If Char.IsNumber(e.KeyChar) Then
                 e.Handled = False

@@ -70,7 +70,7 @@ Public Class Frm_Lookup_PV
     ''' Only digits and backspace get through. Text pasted into the box does not raise KeyPress and
     ''' is not filtered.
     ''' </summary>
-    Private Sub T_Receipt_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Payment_Number.KeyPress
+    Private Sub T_Payment_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Payment_Number.KeyPress
         If e.KeyChar = ChrW(Keys.Back) Then
         ElseIf Char.IsNumber(e.KeyChar) Then
             e.Handled = False

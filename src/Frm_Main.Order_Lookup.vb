@@ -185,7 +185,7 @@ Partial Public Class Frm_Main
         End If
     End Sub
 
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles B_O_Close.Click
+    Private Sub B_O_Close_Click(sender As System.Object, e As System.EventArgs) Handles B_O_Close.Click
         P_Order.Visible = False
     End Sub
 
@@ -217,7 +217,7 @@ Partial Public Class Frm_Main
 
     End Sub
 
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles B_Print_Management.Click
+    Private Sub B_Print_Management_Click(sender As Object, e As EventArgs) Handles B_Print_Management.Click
         Frm_Operations_Print_Management.Show()
     End Sub
 

@@ -508,7 +508,7 @@ Partial Public Class Frm_Main
         Frm_Setup_Configure_Printers.Show()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles B_Check_Product_Price.Click
+    Private Sub B_Check_Product_Price_Click(sender As Object, e As EventArgs) Handles B_Check_Product_Price.Click
         ' The cost panel opens with focus on the reference box, the first field of the check.
         P_Cost_Price.Visible = True
         T_S_REF_NUMBER.Focus()

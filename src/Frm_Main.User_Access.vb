@@ -588,7 +588,7 @@ Partial Public Class Frm_Main
         About.Show()
     End Sub
 
-    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles TB_Exit.Click
+    Private Sub TB_Exit_Click(sender As Object, e As EventArgs) Handles TB_Exit.Click
         Me.Close()
 
     End Sub
@@ -602,7 +602,7 @@ Partial Public Class Frm_Main
         Frm_Setup_Exchange_Rates.Show()
     End Sub
 
-    Private Sub TB_New_Patient_Click(sender As Object, e As EventArgs) Handles TB_New_Client.Click
+    Private Sub TB_New_Client_Click(sender As Object, e As EventArgs) Handles TB_New_Client.Click
     End Sub
 
 

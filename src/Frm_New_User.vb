@@ -60,7 +60,7 @@ Public Class Frm_New_User
         Next
         Return bytIV
     End Function
-    Private Sub temp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_New_User_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         T_Password.Text = "123"
         Combo_Access.Text = "Sales"
         T_User.Focus()

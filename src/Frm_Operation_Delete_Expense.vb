@@ -14,7 +14,7 @@ Public Class Frm_Operation_Delete_Expense
     Public Type As String
 
 
-    Private Sub Frm_Lookup_Expense_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_Operation_Delete_Expense_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         con = New SqlConnection
 
         ' Takes the first appSettings entry, so that entry's position in the config file matters.

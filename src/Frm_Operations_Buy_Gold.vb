@@ -544,7 +544,7 @@ Public Class Frm_Operations_Buy_Gold
     ''' <summary>
     ''' Same save as B_Save_Click but without the voucher print.
     ''' </summary>
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles B_Save_Sales.Click
+    Private Sub B_Save_Sales_Click(sender As Object, e As EventArgs) Handles B_Save_Sales.Click
         If DG_Details.RowCount = 1 Then
             MsgBox("You can't save if no items were added", vbInformation)
             Exit Sub

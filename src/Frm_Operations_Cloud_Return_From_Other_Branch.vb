@@ -109,7 +109,7 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
         End If
     End Sub
 
-    Private Sub P_Discount_Paint(sender As Object, e As PaintEventArgs) Handles P_Return.Paint
+    Private Sub P_Return_Paint(sender As Object, e As PaintEventArgs) Handles P_Return.Paint
 
     End Sub
 

@@ -269,7 +269,7 @@ end_line:
             e.Handled = True
         End If
     End Sub
-    Private Sub T_Supplier_Gold_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Supplier_Gold_24.KeyPress
+    Private Sub T_Supplier_Gold_24_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Supplier_Gold_24.KeyPress
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Supplier_Gold_24.Text.IndexOf(".") > -1 Then
@@ -436,7 +436,7 @@ end_line:
         T_Item_Cost_Price.Text = Math.Round(CDbl(T_Item_Cost_Price.Text), 3)
     End Sub
 
-    Private Sub T_Item_Selling_Price_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Item_Selling_Price_USD.KeyPress
+    Private Sub T_Item_Selling_Price_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Item_Selling_Price_USD.KeyPress
 
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
@@ -449,7 +449,7 @@ end_line:
         End If
     End Sub
 
-    Private Sub T_Item_Selling_Price_LBP_TextChanged(sender As Object, e As EventArgs) Handles T_Item_Selling_Price_USD.TextChanged
+    Private Sub T_Item_Selling_Price_USD_TextChanged(sender As Object, e As EventArgs) Handles T_Item_Selling_Price_USD.TextChanged
         If T_Item_Selling_Price_USD.Text = "" Then
             T_Item_Selling_Price_USD.Text = "0"
         End If

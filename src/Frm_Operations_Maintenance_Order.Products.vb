@@ -8,7 +8,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
     ''' digits, backspace and a decimal point through, and the inner check refuses a second point.
     ''' The same pattern guards the weight and additional-cost boxes.
     ''' </summary>
-    Private Sub T_Cost_Price_EUR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Cost_Price_Stones.KeyPress
+    Private Sub T_Cost_Price_Stones_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Cost_Price_Stones.KeyPress
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = Keys.Delete Then
             If e.KeyChar = "." Then
                 If T_Cost_Price_Stones.Text.IndexOf(".") > -1 Then
@@ -416,7 +416,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
         Frm_LookUp.Show()
     End Sub
 
-    Private Sub T_Other_Cost_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Additional_Cost.KeyPress
+    Private Sub T_Additional_Cost_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Additional_Cost.KeyPress
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = Keys.Delete Then
             If e.KeyChar = "." Then
                 If T_Additional_Cost.Text.IndexOf(".") > -1 Then

@@ -387,7 +387,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
     ''' This handles B_Sell_Product. Checks run in order and stop at the first missing field;
     ''' Update_Product runs only when all of them pass.
     ''' </summary>
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles B_Sell_Product.Click
+    Private Sub B_Sell_Product_Click(sender As Object, e As EventArgs) Handles B_Sell_Product.Click
         Dim msg, style, response
         msg = "Are you sure you want to Update the Product Entry ?"
         style = MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.Critical Or MsgBoxStyle.YesNo

@@ -263,9 +263,9 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
         Else : e.Handled = False
         End If
     End Sub
-    Private Sub T_Weight_Gold_KeyUp(sender As Object, e As KeyEventArgs) Handles T_Weight.KeyUp
+    Private Sub T_Weight_KeyUp(sender As Object, e As KeyEventArgs) Handles T_Weight.KeyUp
     End Sub
-    Private Sub T_Weight_Gold_TextChanged(sender As Object, e As EventArgs) Handles T_Weight.TextChanged
+    Private Sub T_Weight_TextChanged(sender As Object, e As EventArgs) Handles T_Weight.TextChanged
         Cal_Selling()
     End Sub
 

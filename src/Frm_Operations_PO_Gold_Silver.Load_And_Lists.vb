@@ -1,7 +1,7 @@
 Partial Public Class Frm_Operations_PO_Gold_Silver
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_Operations_PO_Gold_Monture_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Frm_Operations_PO_Gold_Silver_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Closing is blocked only when the order is unsaved and the grid holds more than one row.
         If Save_Flag = "1" Then
         Else
@@ -20,7 +20,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
         End Try
     End Sub
 
-    Private Sub Frm_Operations_PO_Gold_Monture_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_Operations_PO_Gold_Silver_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Connection String
         con = New SqlClient.SqlConnection
         ' The connection string is read by position, so it must stay the first appSettings entry.
@@ -201,7 +201,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
 
     End Sub
 
-    Private Sub T_Weight_Gold_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight.KeyPress
+    Private Sub T_Weight_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight.KeyPress
         ' Only digits, Backspace (8) and a single '.' (46) are let through.
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
@@ -222,7 +222,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
         End If
     End Sub
 
-    Private Sub T_Cost_Price_Usd_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Cost_Price_Usd.KeyPress
+    Private Sub T_Labor_Cost_Price_Usd_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Cost_Price_Usd.KeyPress
         ' A '-' (45) is also allowed here, so negative amounts can be typed, and the minus can
         ' appear at any position.
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 45 Then
@@ -238,7 +238,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
         End If
     End Sub
 
-    Private Sub T_Selling_Price_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Selling_Price_USD.KeyPress
+    Private Sub T_Labor_Selling_Price_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Selling_Price_USD.KeyPress
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 45 Then
             If e.KeyChar = "." Then
                 If T_Labor_Selling_Price_USD.Text.IndexOf(".") > -1 Then

@@ -762,7 +762,7 @@ Public Class Frm_Operations_Return
 
         End If
     End Sub
-    Private Sub B_Save_Close_Click(sender As Object, e As EventArgs) Handles B_Save_Mini_Statement.Click
+    Private Sub B_Save_Mini_Statement_Click(sender As Object, e As EventArgs) Handles B_Save_Mini_Statement.Click
 
         'if the this form was loaded for print, no need to insert anything, bring back the invoice printed
         If Receiver = "PRINT" Then
@@ -1218,7 +1218,7 @@ Public Class Frm_Operations_Return
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles B_Save.Click
+    Private Sub B_Save_Click(sender As Object, e As EventArgs) Handles B_Save.Click
 
 
         If Receiver = "PRINT" Then
@@ -1287,7 +1287,7 @@ Public Class Frm_Operations_Return
         P_Discount.Visible = False
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles B_Cancel.Click
+    Private Sub B_Cancel_Click(sender As Object, e As EventArgs) Handles B_Cancel.Click
         ' Cancel follows the same safe or showroom choice as a return, and the two cancel routines
         ' also run the same steps.
         If DG_Return_Details.SelectedRows(0).Index <> DG_Return_Details.RowCount - 1 Then

@@ -169,7 +169,7 @@ Partial Public Class Frm_Operations_Special_Order
 
     End Sub
 
-    Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DG_Product_Details.CellContentClick
+    Private Sub DG_Product_Details_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DG_Product_Details.CellContentClick
 
         ' The last row is skipped as the new-row placeholder. The column indexes below must match
         ' the layout of DG_Product_Details.
@@ -211,7 +211,7 @@ Partial Public Class Frm_Operations_Special_Order
 
     End Sub
 
-    Private Sub Frm_Production_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_Operations_Special_Order_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         'Connection String

@@ -97,7 +97,7 @@ Partial Public Class Frm_Operations_Special_Order
 
     ''' <summary>
     ''' Lists the order's supplier lines. Their columns must keep the order that
-    ''' DataGridView1_CellContentClick and B_Update read: the line ID at 1, Weight_Before at 5,
+    ''' DG_Product_Details_CellContentClick and B_Update read: the line ID at 1, Weight_Before at 5,
     ''' Status at 6 and S_ID at 12. Labour lines' costs make the labour cost, the others' the
     ''' additional cost, and the last finished line's weight after is the piece's gold weight.
     ''' </summary>

@@ -155,7 +155,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
         If Asc(e.KeyChar) = 39 Then e.Handled = True Else e.Handled = False
     End Sub
 
-    Private Sub T_Price_Certificate_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Mobile_Certificate.KeyPress
+    Private Sub T_Mobile_Certificate_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Mobile_Certificate.KeyPress
         If Asc(e.KeyChar) = 39 Then e.Handled = True Else e.Handled = False
     End Sub
 
@@ -163,7 +163,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     End Sub
 
-    Private Sub T_Price_Certificate_KeyPress1(sender As Object, e As KeyPressEventArgs) Handles T_Price_Certificate.KeyPress
+    Private Sub T_Price_Certificate_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Price_Certificate.KeyPress
         If Asc(e.KeyChar) = 39 Then e.Handled = True Else e.Handled = False
 
     End Sub

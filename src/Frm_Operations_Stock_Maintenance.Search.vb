@@ -539,7 +539,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
         End If
     End Sub
 
-    Private Sub T_Company_Name_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Supplier_Name.KeyPress
+    Private Sub T_Supplier_Name_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Supplier_Name.KeyPress
 
         ' Every key is swallowed, so typing never changes the supplier name; DG_CellContentClick
         ' sets it.

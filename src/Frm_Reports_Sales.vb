@@ -71,7 +71,7 @@ Public Class Frm_Reports_Sales
         Catch
         End Try
     End Sub
-    Private Sub B_Search_Click(sender As Object, e As EventArgs) Handles B_Load_Details.Click
+    Private Sub B_Load_Details_Click(sender As Object, e As EventArgs) Handles B_Load_Details.Click
         Receiver = "Sales Details"
         B_Print.Visible = True
         ' Each branch is one UNION ALL of sales rows and return rows. Every part must return the
@@ -617,7 +617,7 @@ and Orr.Entry_Date between @From and @To   "
         T_Total_Revenue.Visible = False
 
     End Sub
-    Private Sub RB_Diamond_Others_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Diamonds.CheckedChanged
+    Private Sub RB_Diamonds_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Diamonds.CheckedChanged
         Trigger_Include()
     End Sub
     Private Sub RB_Gold_Items_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Gold_Items.CheckedChanged

@@ -34,7 +34,7 @@ Public Class Frm_Reports_Suppliers
             CB_QTY_Greater_Zero.Checked = True
         End If
     End Sub
-    Private Sub Frm_Reports_Clients_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub Frm_Reports_Suppliers_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         If Asc(e.KeyChar) = 39 Then
             e.Handled = True
         Else

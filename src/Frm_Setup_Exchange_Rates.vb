@@ -166,7 +166,7 @@ Public Class Frm_Setup_Exchange_Rates
         End Try
     End Sub
 
-    Private Sub T_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_LBP_Selling.KeyPress
+    Private Sub T_LBP_Selling_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_LBP_Selling.KeyPress
         ' Allows digits, backspace (8) and '.' (46), with at most one '.' per box. Only typed keys
         ' are filtered, so pasted text is not checked.
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
@@ -180,7 +180,7 @@ Public Class Frm_Setup_Exchange_Rates
         End If
     End Sub
 
-    Private Sub T_EURO_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_LBP_Buying.KeyPress
+    Private Sub T_LBP_Buying_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_LBP_Buying.KeyPress
         If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_LBP_Buying.Text.IndexOf(".") > -1 Then

@@ -620,7 +620,7 @@ Public Class Frm_Setup_Funds
 
     End Sub
 
-    Private Sub RB_Stock_Cashier_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Safe_Cashier_USD.CheckedChanged
+    Private Sub RB_Safe_Cashier_USD_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Safe_Cashier_USD.CheckedChanged
 
     End Sub
 

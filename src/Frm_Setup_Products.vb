@@ -166,7 +166,7 @@ Public Class Frm_Setup_Products
         End If
     End Sub
 
-    Private Sub T_Bank_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Products.KeyPress
+    Private Sub T_Products_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Products.KeyPress
         ' Character code 39 is the apostrophe. Swallowing it here keeps it from being typed into
         ' the name.
         If Asc(e.KeyChar) = 39 Then

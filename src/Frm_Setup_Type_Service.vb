@@ -160,7 +160,7 @@ Public Class Frm_Setup_Type_Service
     End Sub
 
 
-    Private Sub T_Bank_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Type_Of_Service.KeyPress
+    Private Sub T_Type_Of_Service_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Type_Of_Service.KeyPress
         If Asc(e.KeyChar) = 39 Then ' 39 = '
             e.Handled = True
         Else
