@@ -54,7 +54,7 @@ Public Class Frm_Accounts_Banks
             Dim res, msg, Tit
             msg = "Are you sure you want to Update the Size Entry ?"
             Tit = "Confirm Update !"
-            res = MsgBox(msg, 276, Tit)
+            res = MsgBox(msg, vbYesNo + vbCritical + vbDefaultButton2, Tit)
             If res = vbYes Then
 
                 sql = "Update Setup_Accounts set Account=@Account where ID= @ID"
@@ -88,7 +88,7 @@ Public Class Frm_Accounts_Banks
             Dim res, msg, Tit
             msg = "Are you sure you want to Delete the Category Entry ?"
             Tit = "Confirm Delete !"
-            res = MsgBox(msg, 276, Tit)
+            res = MsgBox(msg, vbYesNo + vbCritical + vbDefaultButton2, Tit)
             If res = vbYes Then
 
                 ' A soft delete: the row stays in the table, flagged and stamped with the

@@ -520,7 +520,6 @@ Public Class Frm_Accounts_Client_Payment_Voucher
 
         ' Do...Loop Until runs at least once, so at least one payment line is needed;
         ' B_Save_Close_Click checks RowCount <> 1 first. The final new row is skipped, and the
-        ' Int16 counter limits this to 32767 lines.
         Dim a As Int16 = 0
         Do
             If Frm_Main.Counter = "Cashier" Then
@@ -888,12 +887,11 @@ Public Class Frm_Accounts_Client_Payment_Voucher
     Private Sub DG_PMT_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG_PMT.CellContentClick
 
         ' The empty new row is ignored. The row removed is the selected one, not necessarily the
-        ' clicked one. 276 is YesNo (4) + Critical (16) + second button default (256), so Enter
-        ' answers No.
+        ' clicked one.
         If DG_PMT.SelectedRows(0).Index <> DG_PMT.RowCount - 1 Then
             Dim MESG1 = "Are you sure you want to Delete the Payment Entry ?"
             Dim TIT = "Confirm Delete !"
-            Dim answer As Object = MsgBox(MESG1, 276, TIT)
+            Dim answer As Object = MsgBox(MESG1, vbYesNo + vbCritical + vbDefaultButton2, TIT)
             If answer = MsgBoxResult.Yes Then
                 sql = "update Client_PV_Details set delete_flag='1',delete_date =@Delete_Date, delete_user =@Delete_User where id = @ID"
                 cmd = New SqlCommand(sql, con)

@@ -425,7 +425,7 @@ Public Class Frm_Accounts_Client_Receipt_Voucher
     Private Sub DG_PMT_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG_PMT.CellContentClick
         ' Only the DELETE button of a listed line removes it.
         If e.ColumnIndex = 0 And e.RowIndex >= 0 And e.RowIndex < Lines.Rows.Count Then
-            If MsgBox("Are you sure you want to Delete the Payment Entry ?", 276, "Confirm Delete !") = MsgBoxResult.Yes Then
+            If MsgBox("Are you sure you want to Delete the Payment Entry ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Delete !") = MsgBoxResult.Yes Then
                 sql = "update Client_Payment_Details set delete_flag='1',delete_date=@Delete_Date,delete_user=@Delete_User where id=@ID"
                 cmd = New SqlCommand(sql, con)
                 Add_Parameter("@Delete_Date", CStr(Now))

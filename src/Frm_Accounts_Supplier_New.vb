@@ -204,9 +204,7 @@ Public Class Frm_Accounts_Supplier_New
     Private Sub B_Update_Click(sender As Object, e As EventArgs) Handles B_Update.Click
 
         Dim MyMessageBox As String = "Are you sure you want to Update this Account ?"
-        ' 276 = YesNo (4) + Critical (16) + DefaultButton2 (256), so No is the default button and
-        ' Enter does not confirm.
-        Dim MyButton As Integer = 276
+        Dim MyButton As Integer = vbYesNo + vbCritical + vbDefaultButton2
         Dim MyTitleBar As String = "Confirm Update !"
 
         Dim Value = MsgBox(MyMessageBox, MyButton, MyTitleBar)
@@ -262,7 +260,7 @@ Public Class Frm_Accounts_Supplier_New
     Private Sub B_Delete_Click(sender As Object, e As EventArgs) Handles B_Delete.Click
 
         Dim MyMessageBox As String = "Are you sure you want to Delete this Account ?"
-        Dim MyButton As Integer = 276
+        Dim MyButton As Integer = vbYesNo + vbCritical + vbDefaultButton2
         Dim MyTitleBar As String = "Confirm Delete !"
 
         Dim Value = MsgBox(MyMessageBox, MyButton, MyTitleBar)

@@ -63,10 +63,8 @@ Public Class Frm_Operation_Delete_Expense
     Private Sub DG_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG.CellContentClick
         ' Skips the grid's last row, which is the blank new-row placeholder.
         If e.ColumnIndex = 0 AndAlso DG.SelectedRows(0).Index <> DG.RowCount - 1 Then
-            ' 276 is YesNo (4) + Critical (16) + DefaultButton2 (256), so No is the default. A
-            ' result of 6 means Yes.
-            Dim a = MsgBox("Are you sure you want to Delete the Expense Entry ?", 276, "Confirm Delete !")
-            If a = 6 Then
+            Dim a = MsgBox("Are you sure you want to Delete the Expense Entry ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Delete !")
+            If a = vbYes Then
                 Dim C_ID As String
                 Dim Debit_Dollar As String
                 Dim Debit_Gold As String

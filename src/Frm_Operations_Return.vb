@@ -786,9 +786,7 @@ Public Class Frm_Operations_Return
                 Save_Return()
                 save = 1
                 Dim MyValue As Object
-                ' 276 is YesNo (4) + Critical (16) + DefaultButton2 (256), so No is the default
-                ' button.
-                MyValue = MsgBox("Do you want to print a mini statement?", 276, "Press Yes to Print !")
+                MyValue = MsgBox("Do you want to print a mini statement?", vbYesNo + vbCritical + vbDefaultButton2, "Press Yes to Print !")
 
                 'If Yes Generate a mini statement
                 If MyValue = MsgBoxResult.Yes Then
@@ -1258,8 +1256,7 @@ Public Class Frm_Operations_Return
     Private Sub B_Set_Price_Click(sender As Object, e As EventArgs) Handles B_Set_Price.Click
 
         Dim Response As Object
-        ' This uses the same 276 style: Yes/No with No as the default.
-        Response = MsgBox("Are you sure you want to Update the Selected Entry ?", 276, "Confirm Update !")
+        Response = MsgBox("Are you sure you want to Update the Selected Entry ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Update !")
 
         If Response = MsgBoxResult.Yes Then
 

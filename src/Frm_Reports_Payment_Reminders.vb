@@ -82,9 +82,7 @@ Public Class Frm_Reports_Payment_Reminders
             ' Set prompt.
             message = "Are you sure you want to Update the selected Entry ?"
             title = "Confirm Delete !"
-            ' 276 = 4 (Yes/No buttons) + 16 (critical icon) + 256 (second button default), so
-            ' Enter answers No.
-            defaultValue = 276
+            defaultValue = vbYesNo + vbCritical + vbDefaultButton2
             myValue = MsgBox(message, defaultValue, title)
 
             ' Use a message box.
@@ -118,7 +116,7 @@ Public Class Frm_Reports_Payment_Reminders
             ' Set prompt.
             message = "Are you sure you want to Update the selected Entry ?"
             title = "Confirm Delete !"
-            defaultValue = 276
+            defaultValue = vbYesNo + vbCritical + vbDefaultButton2
             myValue = MsgBox(message, defaultValue, title)
 
             ' Use a message box.

@@ -77,9 +77,7 @@ Public Class Frm_Setup_Email_Library
         ' The header row has index -1, and only clicks on the Delete button column go on.
         If e.RowIndex < 0 OrElse e.ColumnIndex <> Column1.Index Then Exit Sub
         Dim A1 As Object = "Are you sure you want to Delete the Email Entry ?"
-        ' 4 (Yes/No) + 16 (critical icon) + 256 (second button default) = 276, so No is
-        ' preselected.
-        Dim S1 As Object = 4 + 16 + 256
+        Dim S1 As Object = vbYesNo + vbCritical + vbDefaultButton2
         Dim D1 As Object = "Confirm Delete !"
         Dim U1 As Object
         U1 = MsgBox(A1, S1, D1)

@@ -73,9 +73,7 @@ Public Class Frm_Setup_Quality_Diamonds
 
     Private Sub B_Update_Click(sender As Object, e As EventArgs) Handles B_Update.Click
         Try
-            ' Style 276 is 256 + 16 + 4: Yes/No buttons, a critical icon, and No as the default
-            ' button.
-            Dim confirm = MsgBox("Are you sure you want to Update the Quality_Diamond Entry ?", 276, "Confirm Update !")
+            Dim confirm = MsgBox("Are you sure you want to Update the Quality_Diamond Entry ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Update !")
             If confirm = vbYes Then
                 sql = "select count(ID) FROM Setup_Quality_Diamond where Quality_Diamond=@NewQuality and Quality_Diamond<>@OldQuality"
                 cmd = New SqlCommand(sql, con)
@@ -113,7 +111,7 @@ Public Class Frm_Setup_Quality_Diamonds
 
     Private Sub B_Delete_Click(sender As Object, e As EventArgs) Handles B_Delete.Click
         Try
-            Dim confirm = MsgBox("Are you sure you want to Delete the Quality_Diamond Entry ?", 276, "Confirm Delete !")
+            Dim confirm = MsgBox("Are you sure you want to Delete the Quality_Diamond Entry ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Delete !")
             If confirm = vbYes Then
                 sql = " Delete Setup_Quality_Diamond  where Quality_Diamond=@OldQuality"
                 cmd = New SqlCommand(sql, con)

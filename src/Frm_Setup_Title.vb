@@ -69,8 +69,7 @@ Public Class Frm_Setup_Title
                 MsgBox("Title Already Exists!", MsgBoxStyle.Information, " ")
                 Exit Sub
             End If
-            ' 276 is 256 + 16 + 4: Yes/No buttons, critical icon, and No as the default button.
-            Dim S_ANS = MsgBox("Are you sure you want to Update the Title Entry ?", 276, "Confirm Update !")
+            Dim S_ANS = MsgBox("Are you sure you want to Update the Title Entry ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Update !")
             If S_ANS = vbYes Then
                 sql = "Update Setup_Title set Title=@Title where id= @ID"
                 cmd = New SqlCommand(sql, con)
@@ -92,7 +91,7 @@ Public Class Frm_Setup_Title
     End Sub
     Private Sub B_Delete_Click(sender As Object, e As EventArgs) Handles B_Delete.Click
         Try
-            Dim S_ANS = MsgBox("Are you sure you want to Delete the Title Entry ?", 276, "Confirm Delete !")
+            Dim S_ANS = MsgBox("Are you sure you want to Delete the Title Entry ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Delete !")
             If S_ANS = vbYes Then
                 sql = " update Setup_Title  set delete_flag='1', delete_user =@DeleteUser, delete_date =@DeleteDate where id= @ID"
                 cmd = New SqlCommand(sql, con)

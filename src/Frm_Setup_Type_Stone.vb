@@ -102,8 +102,7 @@ Public Class Frm_Setup_Type_Stone
                 Return
             End If
             Dim msg = "Are you sure you want to Update the Type_Stone Entry ?"
-            ' 276 = YesNo (4) + Critical (16) + DefaultButton2 (256), so No is the default button.
-            Dim style = 276
+            Dim style = vbYesNo + vbCritical + vbDefaultButton2
             Dim title = "Confirm Update !"
             Dim response As Object
             response = MsgBox(msg, style, title)
@@ -132,7 +131,7 @@ Public Class Frm_Setup_Type_Stone
     Private Sub B_Delete_Click(sender As Object, e As EventArgs) Handles B_Delete.Click
         Try
             Dim msg = "Are you sure you want to Delete the Type_Stone Entry ?"
-            Dim style = 276
+            Dim style = vbYesNo + vbCritical + vbDefaultButton2
             Dim title = "Confirm Delete !"
             Dim response As Object
             response = MsgBox(msg, style, title)
