@@ -117,8 +117,8 @@ Public Class Frm_Accounts_Client_Statement
 
             sql = "insert into Z_Statement (Client_ID,NAME,Account_Balance,Balance,date_from,date_to) values (@Client_ID,@NAME,@Account_Balance,@Balance,@date_from,@date_to)"
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Client_ID", T_Client_ID.Text.ToString)
-            cmd.Parameters.AddWithValue("@NAME", T_NAME.Text.ToString.ToUpper)
+            cmd.Parameters.AddWithValue("@Client_ID", T_Client_ID.Text)
+            cmd.Parameters.AddWithValue("@NAME", T_NAME.Text.ToUpper)
             cmd.Parameters.AddWithValue("@Account_Balance", T_Account.Text.ToUpper)
             cmd.Parameters.AddWithValue("@Balance", T_Total_Balance.Text.ToUpper)
             cmd.Parameters.AddWithValue("@date_from", DTP_From.Text.ToUpper)

@@ -107,7 +107,7 @@ Public Class Frm_Accounts_Supplier_New
 
             sql = " select count(name) from Suppliers where Name=@Name and mobile =@Mobile and delete_Flag='0' "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Name", T_Name.Text.ToString)
+            cmd.Parameters.AddWithValue("@Name", T_Name.Text)
             cmd.Parameters.AddWithValue("@Mobile", T_Mobile.Text)
             adp = New SqlDataAdapter(cmd)
             Dim dt As New DataTable
@@ -136,16 +136,16 @@ Public Class Frm_Accounts_Supplier_New
                 cmd = New SqlCommand(sql, con)
                 ' CStr(Now) stores the time as text in the current culture's format.
                 cmd.Parameters.AddWithValue("@LastTransaction", CStr(Now))
-                cmd.Parameters.AddWithValue("@Name", T_Name.Text.ToString)
+                cmd.Parameters.AddWithValue("@Name", T_Name.Text)
                 cmd.Parameters.AddWithValue("@Type", CB_Type.Text)
-                cmd.Parameters.AddWithValue("@Phone", T_Phone.Text.ToString)
-                cmd.Parameters.AddWithValue("@Mobile", T_Mobile.Text.ToString)
-                cmd.Parameters.AddWithValue("@Email", T_EMAIL.Text.ToString)
-                cmd.Parameters.AddWithValue("@Address", T_Address.Text.ToString)
+                cmd.Parameters.AddWithValue("@Phone", T_Phone.Text)
+                cmd.Parameters.AddWithValue("@Mobile", T_Mobile.Text)
+                cmd.Parameters.AddWithValue("@Email", T_EMAIL.Text)
+                cmd.Parameters.AddWithValue("@Address", T_Address.Text)
                 ' With the Short format, the picker's Text is a culture-dependent date string, not
                 ' a DateTime value.
-                cmd.Parameters.AddWithValue("@ActiveDate", DTP_Active_Date.Text.ToString)
-                cmd.Parameters.AddWithValue("@Remarks", T_Remarks.Text.ToString)
+                cmd.Parameters.AddWithValue("@ActiveDate", DTP_Active_Date.Text)
+                cmd.Parameters.AddWithValue("@Remarks", T_Remarks.Text)
                 cmd.Parameters.AddWithValue("@MOF", T_MOF.Text)
                 Try
                     con.Open()
@@ -229,17 +229,17 @@ Public Class Frm_Accounts_Supplier_New
                 cmd = New SqlCommand(sql, con)
                 cmd.Parameters.AddWithValue("@Type", CB_Type.Text)
                 cmd.Parameters.AddWithValue("@ActiveDate", DTP_Active_Date.Text)
-                cmd.Parameters.AddWithValue("@Name", T_Name.Text.ToString)
+                cmd.Parameters.AddWithValue("@Name", T_Name.Text)
                 cmd.Parameters.AddWithValue("@Phone", T_Phone.Text)
-                cmd.Parameters.AddWithValue("@Mobile", T_Mobile.Text.ToString)
-                cmd.Parameters.AddWithValue("@Email", T_EMAIL.Text.ToString)
-                cmd.Parameters.AddWithValue("@Address", T_Address.Text.ToString)
+                cmd.Parameters.AddWithValue("@Mobile", T_Mobile.Text)
+                cmd.Parameters.AddWithValue("@Email", T_EMAIL.Text)
+                cmd.Parameters.AddWithValue("@Address", T_Address.Text)
                 cmd.Parameters.AddWithValue("@Remarks", T_Remarks.Text)
                 cmd.Parameters.AddWithValue("@MOF", T_MOF.Text)
                 ' Concatenating with an empty string turns a Nothing field into "" before it
                 ' becomes a parameter value.
                 cmd.Parameters.AddWithValue("@Inventory", inventory & "")
-                cmd.Parameters.AddWithValue("@ID", T_S_ID.Text.ToString)
+                cmd.Parameters.AddWithValue("@ID", T_S_ID.Text)
                 Try
                     con.Open()
                     cmd.ExecuteNonQuery()
@@ -275,7 +275,7 @@ Public Class Frm_Accounts_Supplier_New
             ' instance.
             cmd.Parameters.AddWithValue("@DeleteUser", Frm_Login.T_USER.Text.ToUpper)
             cmd.Parameters.AddWithValue("@DeleteDate", CStr(Now))
-            cmd.Parameters.AddWithValue("@ID", T_S_ID.Text.ToString)
+            cmd.Parameters.AddWithValue("@ID", T_S_ID.Text)
             con.Open()
             cmd.ExecuteNonQuery()
             con.Close()
@@ -338,7 +338,7 @@ Public Class Frm_Accounts_Supplier_New
 
             sql = " select count(name) from Suppliers where Name=@Name and mobile =@Mobile and delete_Flag='0' "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Name", T_Name.Text.ToString)
+            cmd.Parameters.AddWithValue("@Name", T_Name.Text)
             cmd.Parameters.AddWithValue("@Mobile", T_Mobile.Text)
             adp = New SqlDataAdapter(cmd)
             Dim dt As New DataTable
@@ -360,14 +360,14 @@ Public Class Frm_Accounts_Supplier_New
                 ' and is cleared for the next entry.
                 sql = "insert into Suppliers (Name,Type,account_balance,account_balance_Gold,Phone,mobile,email,address,Active_Date,remarks,MOF,delete_flag) values (@Name,@Type,'0','0',@Phone,@Mobile,@Email,@Address,@ActiveDate,@Remarks,@MOF,'0')"
                 cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@Name", T_Name.Text.ToString)
+                cmd.Parameters.AddWithValue("@Name", T_Name.Text)
                 cmd.Parameters.AddWithValue("@Type", CB_Type.Text)
-                cmd.Parameters.AddWithValue("@Phone", T_Phone.Text.ToString)
-                cmd.Parameters.AddWithValue("@Mobile", T_Mobile.Text.ToString)
-                cmd.Parameters.AddWithValue("@Email", T_EMAIL.Text.ToString)
-                cmd.Parameters.AddWithValue("@Address", T_Address.Text.ToString)
-                cmd.Parameters.AddWithValue("@ActiveDate", DTP_Active_Date.Text.ToString)
-                cmd.Parameters.AddWithValue("@Remarks", T_Remarks.Text.ToString)
+                cmd.Parameters.AddWithValue("@Phone", T_Phone.Text)
+                cmd.Parameters.AddWithValue("@Mobile", T_Mobile.Text)
+                cmd.Parameters.AddWithValue("@Email", T_EMAIL.Text)
+                cmd.Parameters.AddWithValue("@Address", T_Address.Text)
+                cmd.Parameters.AddWithValue("@ActiveDate", DTP_Active_Date.Text)
+                cmd.Parameters.AddWithValue("@Remarks", T_Remarks.Text)
                 cmd.Parameters.AddWithValue("@MOF", T_MOF.Text)
                 con.Open()
                 cmd.ExecuteNonQuery()

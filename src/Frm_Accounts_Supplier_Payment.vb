@@ -279,7 +279,7 @@ Public Class Frm_Accounts_Supplier_Payment
         Add_Parameter("@Last_Transaction", Now())
         Add_Parameter("@Account_Balance", T_Account_USD.Text)
         cmd.Parameters.AddWithValue("@Deducted_Gold", CDbl(Deducted_Gold))
-        Add_Parameter("@ID", T_S_ID.Text.ToString)
+        Add_Parameter("@ID", T_S_ID.Text)
         con.Open()
         cmd.ExecuteNonQuery()
         con.Close()

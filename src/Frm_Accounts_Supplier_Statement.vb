@@ -205,7 +205,7 @@ Public Class Frm_Accounts_Supplier_Statement
                         @Account_Balance,@Balance,@Account_Balance_Gold,@Debit_g,@Credit_g,@Balance_g,@date_from,@date_to)"
                 cmd = New SqlCommand(sql, con)
                 cmd.Parameters.AddWithValue("@Client_ID", T_S_ID.Text)
-                cmd.Parameters.AddWithValue("@NAME", T_NAME.Text.ToString)
+                cmd.Parameters.AddWithValue("@NAME", T_NAME.Text)
                 cmd.Parameters.AddWithValue("@Account_Balance", T_Account.Text)
                 cmd.Parameters.AddWithValue("@Balance", T_Total_Balance.Text)
                 cmd.Parameters.AddWithValue("@Account_Balance_Gold", T_Account_Gold.Text)
@@ -268,7 +268,7 @@ Public Class Frm_Accounts_Supplier_Statement
                         @Account_Balance,@Balance,@Account_Balance_Gold,@Debit_g,@Credit_g,@Balance_g,@date_from,@date_to)"
                 cmd = New SqlCommand(sql, con)
                 cmd.Parameters.AddWithValue("@Client_ID", T_S_ID.Text)
-                cmd.Parameters.AddWithValue("@NAME", T_NAME.Text.ToString)
+                cmd.Parameters.AddWithValue("@NAME", T_NAME.Text)
                 cmd.Parameters.AddWithValue("@Account_Balance", T_Account.Text)
                 cmd.Parameters.AddWithValue("@Balance", T_Total_Balance.Text)
                 cmd.Parameters.AddWithValue("@Account_Balance_Gold", T_Account_Gold.Text)

@@ -21,8 +21,8 @@ Public Class Frm_End_Of_Day
         B_END_DAY.Visible = False
         sql = " update Operation_Day set status='1' where Operation_Day =@Operation_Day and order_id=@Order_ID "
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.AddWithValue("@Operation_Day", T_Entry_D.Text.ToString.ToUpper)
-        cmd.Parameters.AddWithValue("@Order_ID", T_Operation_Day_Order_ID.Text.ToString.ToUpper)
+        cmd.Parameters.AddWithValue("@Operation_Day", T_Entry_D.Text.ToUpper)
+        cmd.Parameters.AddWithValue("@Order_ID", T_Operation_Day_Order_ID.Text.ToUpper)
         con.Open()
         tr = con.BeginTransaction()
         Try

@@ -342,7 +342,7 @@ Public Class Frm_LookUp
                 ' non-deleted supplier with any of these set.
                 sql = " select id as [SUPPLIER ID],Name,Account_balance as [Balance (USD)],Account_Balance_Gold as [Balance (GOLD)],MOF,Phone,mobile,email,address,Active_Date,remarks,Type from Suppliers where (Name like N'%' + @Search + N'%'  or ID like N'%' + @Search + N'%' or MOBILE like N'%' + @Search + N'%')  and delete_flag='0' order by name asc"
                 cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text.ToString)
+                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text)
                 adp = New SqlDataAdapter(cmd)
                 Dim dt As New DataTable
                 ' Fill leaves an already open connection open, so the explicit Close below is what
@@ -382,7 +382,7 @@ Public Class Frm_LookUp
                 ' "Supplier Order To Pay" are not in this list.
                 sql = " select id as [SUPPLIER ID],Name,Account_balance as [Balance (USD)],Account_Balance_Gold as [Balance (GOLD)],MOF,Phone,mobile,email,address,Active_Date,remarks,Type from Suppliers where (Name like N'%' + @Search + N'%'  or ID like N'%' + @Search + N'%' or MOBILE like N'%' + @Search + N'%') and Type='Non-Stock' and delete_flag='0' order by name asc"
                 cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text.ToString)
+                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text)
                 adp = New SqlDataAdapter(cmd)
                 Dim dt As New DataTable
                 con.Open()
@@ -413,7 +413,7 @@ Public Class Frm_LookUp
                 ' when Type is "All".
                 sql = " select id as [SUPPLIER ID],Name,Account_balance as [Balance (USD)],Account_Balance_Gold as [Balance (GOLD)],MOF,Phone,mobile,email,address,Active_Date,remarks,Type from Suppliers where (Name like N'%' + @Search + N'%'  or ID like N'%' + @Search + N'%' or MOBILE like N'%' + @Search + N'%')  and delete_flag='0' order by name asc"
                 cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text.ToString)
+                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text)
                 adp = New SqlDataAdapter(cmd)
                 Dim dt As New DataTable
                 con.Open()
@@ -444,7 +444,7 @@ Public Class Frm_LookUp
                 ' so it always searches stock suppliers.
                 sql = " select id as [SUPPLIER ID],Name,Account_balance as [Balance (USD)],Account_Balance_Gold as [Balance (GOLD)],MOF,Phone,mobile,email,address,Active_Date,remarks,Type from Suppliers where (Name like N'%' + @Search + N'%'  or ID like N'%' + @Search + N'%' or MOBILE like N'%' + @Search + N'%') and Type='Stock' and delete_flag='0' order by name asc"
                 cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text.ToString)
+                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text)
                 adp = New SqlDataAdapter(cmd)
                 Dim dt As New DataTable
                 con.Open()
@@ -485,7 +485,7 @@ Public Class Frm_LookUp
                 cmd = New SqlCommand(sql, con)
                 ' Both parameters are always added. The query text decides which one is used, and
                 ' an unused parameter is accepted.
-                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text.ToString)
+                cmd.Parameters.AddWithValue("@Search", T_LookUp.Text)
                 cmd.Parameters.AddWithValue("@Code", T_Code.Text)
                 adp = New SqlDataAdapter(cmd)
                 Dim dt As New DataTable

@@ -111,7 +111,7 @@ Public Class Frm_New_User
         sql = " select count(User_Name) from users where User_Name=@User_Name"
         cmd = New SqlCommand(sql, con)
         ' The name is upper-cased here and on insert, so the lookup compares like with like.
-        cmd.Parameters.AddWithValue("@User_Name", T_User.Text.ToString.ToUpper)
+        cmd.Parameters.AddWithValue("@User_Name", T_User.Text.ToUpper)
         adp = New SqlDataAdapter(cmd)
 
         Dim dt As New DataTable
@@ -166,9 +166,9 @@ Public Class Frm_New_User
 
             sql = "insert into Users (User_Name,Password,Access_Right,Code,Delete_Flag) values (@User_Name,@Password,@Access_Right,@Code,'0')"
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.Add("@User_Name", SqlDbType.NVarChar).Value = T_User.Text.ToString.ToUpper
-            cmd.Parameters.Add("@Password", SqlDbType.VarChar).Value = T_Password.Text.ToString
-            cmd.Parameters.Add("@Access_Right", SqlDbType.NVarChar).Value = T_Access_Right.Text.ToString
+            cmd.Parameters.Add("@User_Name", SqlDbType.NVarChar).Value = T_User.Text.ToUpper
+            cmd.Parameters.Add("@Password", SqlDbType.VarChar).Value = T_Password.Text
+            cmd.Parameters.Add("@Access_Right", SqlDbType.NVarChar).Value = T_Access_Right.Text
             cmd.Parameters.Add("@Code", SqlDbType.VarChar).Value = T_Code.Text
             Try
                 con.Open()

@@ -106,7 +106,7 @@ Public Class Frm_Reports_Clients
 
         cmd = New SqlCommand(sql, con)
         ' Both parameters are always added, even when the query text does not use them.
-        cmd.Parameters.AddWithValue("@LookUp", Me.T_LookUp.Text.ToString())
+        cmd.Parameters.AddWithValue("@LookUp", Me.T_LookUp.Text)
         cmd.Parameters.AddWithValue("@Last_Transaction", DTP_Last_Transaction.Text)
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable

@@ -84,7 +84,7 @@ Public Class Frm_Reports_Suppliers
     End Sub
     Sub load_grid()
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.AddWithValue("@LookUp", T_LookUp.Text.ToString)
+        cmd.Parameters.AddWithValue("@LookUp", T_LookUp.Text)
         adp = New SqlDataAdapter(cmd)
         Dim tbl As New DataTable()
         con.Open()

@@ -33,7 +33,7 @@ Public Class Frm_Setup_Banks
 
             sql = " select count(ID)FROM Setup_Bank where Bank=@Bank "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Bank", T_Bank.Text.ToString)
+            cmd.Parameters.AddWithValue("@Bank", T_Bank.Text)
             adp = New SqlDataAdapter(cmd)
             Dim DT As New DataTable
             con.Open()

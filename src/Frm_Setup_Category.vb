@@ -50,7 +50,7 @@ Public Class Frm_Setup_Category
 
             sql = " select count(ID)FROM Setup_Category where Category=@Category and delete_Flag='0' "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Category", Me.T_Category.Text.ToString)
+            cmd.Parameters.AddWithValue("@Category", Me.T_Category.Text)
             adp = New SqlDataAdapter(cmd)
             Dim dt1 As DataTable = New DataTable
             con.Open()
@@ -78,7 +78,7 @@ Public Class Frm_Setup_Category
             sql = "insert into Setup_Category (Category,Prefix,Delete_Flag,Other_Flag) values (@Category,@Prefix,'0','" +
                   Other_Flag + "')"
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Category", Me.T_Category.Text.ToString)
+            cmd.Parameters.AddWithValue("@Category", Me.T_Category.Text)
             cmd.Parameters.AddWithValue("@Prefix", Me.T_Pre_Fix.Text)
             con.Open()
             cmd.ExecuteNonQuery()
@@ -119,7 +119,7 @@ Public Class Frm_Setup_Category
                 sql = "Update Setup_Category set Other_Flag='" + Other_Flag + "', Prefix=@Prefix, Category=@Category where id=@Id"
                 cmd = New SqlCommand(sql, con)
                 cmd.Parameters.AddWithValue("@Prefix", Me.T_Pre_Fix.Text)
-                cmd.Parameters.AddWithValue("@Category", Me.T_Category.Text.ToString)
+                cmd.Parameters.AddWithValue("@Category", Me.T_Category.Text)
                 ' Column 1 holds the row id. The grid uses full-row selection, so SelectedRows(0)
                 ' is the row picked with the Select Item button.
                 cmd.Parameters.AddWithValue("@Id", Me.DG.Item(1, Me.DG.SelectedRows(0).Index).Value.ToString)

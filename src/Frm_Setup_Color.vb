@@ -18,7 +18,7 @@ Public Class Frm_Setup_Color
 
             sql = " select count(ID)FROM Setup_Color where Item_Color=@Color "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Color", T_Color.Text.ToString)
+            cmd.Parameters.AddWithValue("@Color", T_Color.Text)
             adp = New SqlDataAdapter(cmd)
             Dim dt = New DataTable
             con.Open()

@@ -80,10 +80,10 @@ Public Class Frm_Setup_Configure_Printers
             sql = "Update Setup_Printers set Barcode=@Barcode ,Orders_1=@Orders_1 , Orders_2=@Orders_2 ,Cashier=@Cashier where counter =@Counter"
             cmd = New SqlCommand(sql, con)
             ' Text is used, so a name typed in rather than picked from the list is saved as it is.
-            cmd.Parameters.AddWithValue("@Barcode", CB_Barcode.Text.ToString)
-            cmd.Parameters.AddWithValue("@Orders_1", CB_Orders_1.Text.ToString)
-            cmd.Parameters.AddWithValue("@Orders_2", CB_Orders_2.Text.ToString)
-            cmd.Parameters.AddWithValue("@Cashier", CB_Cashier.Text.ToString)
+            cmd.Parameters.AddWithValue("@Barcode", CB_Barcode.Text)
+            cmd.Parameters.AddWithValue("@Orders_1", CB_Orders_1.Text)
+            cmd.Parameters.AddWithValue("@Orders_2", CB_Orders_2.Text)
+            cmd.Parameters.AddWithValue("@Cashier", CB_Cashier.Text)
             cmd.Parameters.AddWithValue("@Counter", Frm_Main.Counter & "")
             con.Open()
             Try

@@ -42,7 +42,7 @@ Public Class Frm_Setup_Expenses
             Else
                 sql = " select count(ID)FROM Setup_Expense where Expense=@Expense "
                 cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@Expense", T_Expense.Text.ToString)
+                cmd.Parameters.AddWithValue("@Expense", T_Expense.Text)
                 adp = New SqlDataAdapter(cmd)
                 Dim dt As New DataTable
                 con.Open()

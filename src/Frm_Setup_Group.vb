@@ -58,7 +58,7 @@ Public Class Frm_Setup_Group
         ' again.
         sql = " select count(ID)FROM Setup_Group where Groups=@Group and delete_flag='0'"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.AddWithValue("@Group", T_Group.Text.ToString)
+        cmd.Parameters.AddWithValue("@Group", T_Group.Text)
         adp = New SqlDataAdapter(cmd)
         Dim dt = New DataTable
         con.Open()

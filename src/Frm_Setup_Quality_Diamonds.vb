@@ -40,7 +40,7 @@ Public Class Frm_Setup_Quality_Diamonds
             End If
             sql = " select count(ID)FROM Setup_Quality_Diamond where Quality_Diamond=@Quality_Diamond "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Quality_Diamond", T_Quality_Diamond.Text.ToString())
+            cmd.Parameters.AddWithValue("@Quality_Diamond", T_Quality_Diamond.Text)
             adp = New SqlDataAdapter(cmd)
             Dim dt As New DataTable
             con.Open()

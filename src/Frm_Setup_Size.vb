@@ -38,7 +38,7 @@ Public Class Frm_Setup_Size
             ''''''''''''''''''''''''''''''''''check if already exists '''''''''''''''''''''''''''''''''''''''''''
             sql = " select count(ID)FROM Setup_Size where Item_Size=@size "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@size", T_Size.Text.ToString)
+            cmd.Parameters.AddWithValue("@size", T_Size.Text)
             adp = New SqlDataAdapter(cmd)
             Dim dt As New DataTable()
             con.Open()

@@ -25,7 +25,7 @@ Public Class Frm_Setup_Title
             ' again.
             sql = " select count(ID)FROM Setup_Title where Title=@Title and delete_flag='0' "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Title", T_Title.Text.ToString)
+            cmd.Parameters.AddWithValue("@Title", T_Title.Text)
             adp = New SqlDataAdapter(cmd)
             Dim table As New DataTable
             con.Open()
@@ -41,7 +41,7 @@ Public Class Frm_Setup_Title
             End If
             sql = "insert into Setup_Title (Title,Delete_Flag) values (@Title,'0')"
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Title", T_Title.Text.ToString)
+            cmd.Parameters.AddWithValue("@Title", T_Title.Text)
             con.Open()
             cmd.ExecuteNonQuery()
             con.Close()
@@ -60,7 +60,7 @@ Public Class Frm_Setup_Title
             End If
             sql = " select count(ID)FROM Setup_Title where Title=@Title and delete_flag='0' and id<>@ID "
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@Title", T_Title.Text.ToString)
+            cmd.Parameters.AddWithValue("@Title", T_Title.Text)
             cmd.Parameters.AddWithValue("@ID", DG(2, DG.SelectedRows(0).Index).Value.ToString)
             con.Open()
             Dim count As String = cmd.ExecuteScalar().ToString
@@ -73,7 +73,7 @@ Public Class Frm_Setup_Title
             If S_ANS = vbYes Then
                 sql = "Update Setup_Title set Title=@Title where id= @ID"
                 cmd = New SqlCommand(sql, con)
-                cmd.Parameters.AddWithValue("@Title", T_Title.Text.ToString)
+                cmd.Parameters.AddWithValue("@Title", T_Title.Text)
                 cmd.Parameters.AddWithValue("@ID", DG(2, DG.SelectedRows(0).Index).Value.ToString)
                 con.Open()
                 cmd.ExecuteNonQuery()
