@@ -66,7 +66,7 @@ Public Class Frm_Accounts_Client_New
 
     Private Sub T_Mobile_KeyPress1(sender As Object, e As KeyPressEventArgs) Handles T_Mobile.KeyPress
         ' Digits and Backspace (8) only.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -230,7 +230,7 @@ Public Class Frm_Accounts_Client_New
     ''' Digits and Backspace (8) only, as for the first mobile.
     ''' </summary>
     Private Sub T_Mobile_2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Mobile_2.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True

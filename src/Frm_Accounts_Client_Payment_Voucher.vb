@@ -911,7 +911,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
 
     Private Sub T_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_AMOUNT_usd.KeyPress
         ' Allows digits, backspace (8) and a single dot (46).
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_AMOUNT_usd.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -933,7 +933,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
     Private Sub T_Amount_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Amount_LBP.KeyPress
         ' LBP takes whole numbers only: digits and backspace, plus a minus (45) only while the box
         ' is empty.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 45 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 45 Then
             If Asc(e.KeyChar) = 45 Then
                 If T_Amount_LBP.Text = "" Then
                     e.Handled = False
@@ -1008,7 +1008,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
     End Sub
 
     Private Sub CB_Account_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -1017,7 +1017,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
 
     Private Sub CB_Bank_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Bank.KeyPress
         ' Only backspace gets through, so a bank can only be picked from the list.
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -1025,7 +1025,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
     End Sub
 
     Private Sub CB_Account_KeyPress1(sender As Object, e As KeyPressEventArgs) Handles CB_Account.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True

@@ -439,14 +439,14 @@ Public Class Frm_Accounts_Client_Receipt_Voucher
 
     Private Sub T_AMOUNT_usd_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_AMOUNT_usd.KeyPress
         ' Digits, backspace and a single dot.
-        If Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or (e.KeyChar = "." And T_AMOUNT_usd.Text.IndexOf(".") = -1)) Then
+        If Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or (e.KeyChar = "." And T_AMOUNT_usd.Text.IndexOf(".") = -1)) Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub T_Amount_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Amount_LBP.KeyPress
         ' LBP takes whole numbers only.
-        If Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8) Then
+        If Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back) Then
             e.Handled = True
         End If
     End Sub

@@ -1047,7 +1047,7 @@ Public Class Frm_Accounts_Supplier_Payment
     ''' Allows digits, backspace (8) and one decimal point (46).
     ''' </summary>
     Private Sub T_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_AMOUNT_usd.KeyPress
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_AMOUNT_usd.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -1070,7 +1070,7 @@ Public Class Frm_Accounts_Supplier_Payment
     ''' point.
     ''' </summary>
     Private Sub T_Amount_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Amount_LBP.KeyPress
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 45 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 45 Then
             If Asc(e.KeyChar) = 45 Then
                 If T_Amount_LBP.Text = "" Then
                     e.Handled = False
@@ -1153,7 +1153,7 @@ Public Class Frm_Accounts_Supplier_Payment
     ''' Same rule as the USD box: digits, backspace and one decimal point.
     ''' </summary>
     Private Sub T_Amount_Gold_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Amount_Gold.KeyPress
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Amount_Gold.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -1183,7 +1183,7 @@ Public Class Frm_Accounts_Supplier_Payment
     End Sub
 
     Private Sub CB_Account_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -1194,7 +1194,7 @@ Public Class Frm_Accounts_Supplier_Payment
     ''' Only backspace is accepted, so a bank can be picked from the list but not typed.
     ''' </summary>
     Private Sub CB_Bank_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Bank.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True

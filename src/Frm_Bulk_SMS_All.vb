@@ -59,13 +59,13 @@ Public Class Frm_Bulk_SMS_All
         If CB_Language.Text = "Arabic" Then
             ' Arabic text is capped at 70 characters and other languages at 160. Backspace (code
             ' 8) still works at the cap.
-            If (Len(T_SMS_Body.Text) >= 70) And (Asc(e.KeyChar) <> 8) Then
+            If (Len(T_SMS_Body.Text) >= 70) And (Asc(e.KeyChar) <> Keys.Back) Then
                 e.Handled = True
             Else
                 e.Handled = False
             End If
         Else
-            If (Len(T_SMS_Body.Text) >= 160) And (Asc(e.KeyChar) <> 8) Then
+            If (Len(T_SMS_Body.Text) >= 160) And (Asc(e.KeyChar) <> Keys.Back) Then
                 e.Handled = True
             Else
                 e.Handled = False

@@ -141,7 +141,7 @@ Public Class Frm_Bulk_SMS_Single_Client
     Private Sub T_SMS_Body_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_SMS_Body.KeyPress
 
         ' Once the body holds 160 characters, only Backspace (8) is accepted.
-        If Len(T_SMS_Body.Text) >= 160 And Not Asc(e.KeyChar) = 8 Then
+        If Len(T_SMS_Body.Text) >= 160 And Not Asc(e.KeyChar) = Keys.Back Then
 
             e.Handled = True
 
@@ -172,7 +172,7 @@ Public Class Frm_Bulk_SMS_Single_Client
 
     Private Sub T_Mobile_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Mobile.KeyPress
         ' Only numeric characters and Backspace are allowed.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True

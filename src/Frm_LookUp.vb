@@ -318,7 +318,7 @@ Public Class Frm_LookUp
         Else
             e.Handled = False
         End If
-        If (Asc(e.KeyChar) = 13) Then
+        If (Asc(e.KeyChar) = Keys.Enter) Then
             B_Search_Click(Nothing, Nothing)
         End If
     End Sub
@@ -591,7 +591,7 @@ Public Class Frm_LookUp
         Else
             e.Handled = False
         End If
-        If (Asc(e.KeyChar) = 13) Then
+        If (Asc(e.KeyChar) = Keys.Enter) Then
             B_Search_Click(Nothing, Nothing)
         End If
     End Sub

@@ -42,7 +42,7 @@ Public Class Frm_Lookup_Barcode
     Private Sub T_Barcode1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Barcode1.KeyPress
         ' Character 13 is Enter. The barcode is only processed when Enter arrives, not on each
         ' keystroke.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Try
                 ' A client barcode is "1000" followed by the client ID. For example, "100042"
                 ' gives C_ID "42".
@@ -114,7 +114,7 @@ Public Class Frm_Lookup_Barcode
     End Sub
 
     Private Sub T_Barcode2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Barcode2.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             ' Each branch needs both the prefix and the Receiver to match. A valid prefix under a
             ' different Receiver falls through to "Invalid Barcode".
             If T_Barcode2.Text.StartsWith("20000") And Receiver = "Client PV" Then

@@ -11,7 +11,7 @@ Partial Public Class Frm_Main
     Private Sub T_O_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_O_Number.KeyPress
         ' Reset on every keystroke, since the supplier name is later appended to this label.
         L_O_Type.Text = "Type"
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Try
                 Dim Order_ID As String = ""
                 If T_O_Number.Text.StartsWith("Ref#") Or T_O_Number.Text.StartsWith("rEF#") Then

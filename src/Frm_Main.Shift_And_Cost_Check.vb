@@ -374,7 +374,7 @@ Partial Public Class Frm_Main
         Else
             e.Handled = False
         End If
-        If (Asc(e.KeyChar) = 13) Then
+        If (Asc(e.KeyChar) = Keys.Enter) Then
 
             Check_Item_Cost_Price()
 
@@ -466,7 +466,7 @@ Partial Public Class Frm_Main
             e.Handled = False
         End If
         ' Enter here moves to the access card box, so the reference is entered before the card.
-        If (Asc(e.KeyChar) = 13) Then
+        If (Asc(e.KeyChar) = Keys.Enter) Then
             T_Access_Card.Focus()
         End If
     End Sub

@@ -82,7 +82,7 @@ Public Class Frm_Operations_Adjustments_New
 
     Private Sub T_Amount_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Amount.KeyPress
         ' Allows digits, backspace (8) and the period (46); every other key is dropped.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 ' A second period is refused, so the text keeps at most one decimal point.
                 If T_Amount.Text.IndexOf(".") > -1 Then e.Handled = True

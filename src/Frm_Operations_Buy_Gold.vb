@@ -119,7 +119,7 @@ Public Class Frm_Operations_Buy_Gold
     Private Sub T_Weight_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight.KeyPress
         ' Allows digits, backspace (8) and one decimal point (46). A second "." is refused if the
         ' text already has one.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Weight.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -452,7 +452,7 @@ Public Class Frm_Operations_Buy_Gold
     End Sub
 
     Private Sub T_Buying_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Buying_Price.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Buying_Price.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -487,7 +487,7 @@ Public Class Frm_Operations_Buy_Gold
     End Sub
 
     Private Sub CB_Quality_Diamond_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -496,7 +496,7 @@ Public Class Frm_Operations_Buy_Gold
     End Sub
 
     Private Sub CB_Type_Stone_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -504,7 +504,7 @@ Public Class Frm_Operations_Buy_Gold
     End Sub
 
     Private Sub CB_Number_Of_Stones_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True

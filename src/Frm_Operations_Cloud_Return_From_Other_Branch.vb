@@ -155,7 +155,7 @@ Public Class Frm_Operations_Cloud_Return_From_Other_Branch
     End Sub
 
     Private Sub T_New_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_New_Price.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             Check_Stop_Discount = "1"
             If Asc(e.KeyChar) = Keys.Delete Then
                 Check_Trigger = "0"

@@ -65,7 +65,7 @@ Public Class Frm_Operations_Create_Barcode_Label
     End Sub
 
     Private Sub T_Labor_Selling_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Selling.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Labor_Selling.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -75,7 +75,7 @@ Public Class Frm_Operations_Create_Barcode_Label
     End Sub
 
     Private Sub T_Qty_Print_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Qty_Print.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     Private Sub B_Print_Barcode_Click(sender As Object, e As EventArgs) Handles B_Print_Barcode.Click

@@ -61,7 +61,7 @@ Public Class Frm_Operations_Expenses_New
 
     Private Sub T_Amount_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Amount_USD.KeyPress, T_Amount_LBP.KeyPress, T_Rate.KeyPress, T_Gold_Amount.KeyPress
         ' Digits, backspace (8) and one period (46) only.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." And CType(sender, TextBox).Text.IndexOf(".") > -1 Then e.Handled = True
         Else
             e.Handled = True

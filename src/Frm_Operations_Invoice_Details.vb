@@ -9,13 +9,13 @@ Public Class Frm_Operations_Invoice_Details
     Private Sub T_Invoice_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Invoice_Number.KeyPress
         ' Only digits and backspace (8) reach the box; Enter (13) is swallowed here but still
         ' triggers the lookup below.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
         End If
 
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Load_Invoice_Details()
         End If
     End Sub

@@ -248,7 +248,7 @@ end_line:
     Private Sub T_Item_Cost_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Item_Cost_Price.KeyPress
         ' Only digits, backspace (8) and one decimal point (46) are accepted. A second "." is
         ' rejected once the text already contains one.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Item_Cost_Price.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -259,7 +259,7 @@ end_line:
         End If
     End Sub
     Private Sub T_Supplier_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Supplier_USD.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Supplier_USD.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -270,7 +270,7 @@ end_line:
         End If
     End Sub
     Private Sub T_Supplier_Gold_24_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Supplier_Gold_24.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Supplier_Gold_24.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -281,7 +281,7 @@ end_line:
         End If
     End Sub
     Private Sub T_Weight_Before_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight_Before.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Weight_Before.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -295,7 +295,7 @@ end_line:
     Private Sub CB_Type_Of_Service_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Type_Of_Service.KeyPress
         ' Only backspace gets through. The service type must be picked from the list so that its
         ' price lookup matches.
-        If Asc(e.KeyChar) <> 8 Then
+        If Asc(e.KeyChar) <> Keys.Back Then
             e.Handled = True
         Else
 
@@ -304,7 +304,7 @@ end_line:
     End Sub
 
     Private Sub T_Weight_After_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight_After.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Weight_After.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -366,7 +366,7 @@ end_line:
     Private Sub T_Total_Selling_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Total_Selling_Price.KeyPress
         ' The selling price also accepts "-" (45). A minus is refused once the text is longer than
         ' one character or already holds a minus.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 45 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 45 Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Total_Selling_Price.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -383,7 +383,7 @@ end_line:
         End If
     End Sub
     Private Sub T_Supplier_Gold_18_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Supplier_Gold_18.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Supplier_Gold_18.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -438,7 +438,7 @@ end_line:
 
     Private Sub T_Item_Selling_Price_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Item_Selling_Price_USD.KeyPress
 
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Item_Selling_Price_USD.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -592,7 +592,7 @@ end_line:
             e.Handled = False
         End If
         ' Enter (13) runs the search. The apostrophe check above does not affect it.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             B_Search_Click(Nothing, Nothing)
         End If
     End Sub
@@ -605,7 +605,7 @@ end_line:
 
             e.Handled = False
         End If
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             B_Search_Click(Nothing, Nothing)
         End If
     End Sub

@@ -294,7 +294,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
     End Sub
 
     Private Sub CB_Set_Pieces_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -371,7 +371,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
         End Try
     End Sub
     Private Sub T_Qty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Qty.KeyPress
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -381,7 +381,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
     Private Sub T_Loss_Percentage_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Loss_Percentage.KeyPress
         ' Allows digits, backspace (8) and one decimal point (46). A second "." is rejected once
         ' the text already holds one.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or (Asc(e.KeyChar) = 46) Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or (Asc(e.KeyChar) = 46) Then
             If CStr(e.KeyChar) = "." Then
                 If T_Loss_Percentage.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -393,7 +393,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
     End Sub
 
     Private Sub T_Labor_Cost_Price_Fixed_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Cost_Price_Fixed.KeyPress
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or (Asc(e.KeyChar) = 46) Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or (Asc(e.KeyChar) = 46) Then
             If CStr(e.KeyChar) = "." Then
                 If T_Labor_Cost_Price_Fixed.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -405,7 +405,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
 
     End Sub
     Private Sub T_Labor_Selling_Price_Fixed_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Selling_Price_Fixed.KeyPress
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or (Asc(e.KeyChar) = 46) Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or (Asc(e.KeyChar) = 46) Then
             If CStr(e.KeyChar) = "." Then
                 If T_Labor_Selling_Price_Fixed.Text.IndexOf(".") > -1 Then
                     e.Handled = True

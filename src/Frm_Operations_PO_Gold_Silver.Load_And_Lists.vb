@@ -203,7 +203,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
 
     Private Sub T_Weight_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight.KeyPress
         ' Only digits, Backspace (8) and a single '.' (46) are let through.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Weight.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -225,7 +225,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
     Private Sub T_Labor_Cost_Price_Usd_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Cost_Price_Usd.KeyPress
         ' A '-' (45) is also allowed here, so negative amounts can be typed, and the minus can
         ' appear at any position.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 45 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 45 Then
             If e.KeyChar = "." Then
                 If T_Labor_Cost_Price_Usd.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -239,7 +239,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
     End Sub
 
     Private Sub T_Labor_Selling_Price_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Selling_Price_USD.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 45 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 45 Then
             If e.KeyChar = "." Then
                 If T_Labor_Selling_Price_USD.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -252,7 +252,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
 
     Private Sub CB_Status_KeyPress(sender As Object, e As KeyPressEventArgs)
         ' Only Backspace is accepted.
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True

@@ -132,7 +132,7 @@ Public Class Frm_Operations_Return
         Else
             e.Handled = False
         End If
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Check_Manager_Access()
 
         End If
@@ -1054,7 +1054,7 @@ Public Class Frm_Operations_Return
 
     Private Sub T_Item_Qty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Item_Qty.KeyPress
         ' Only digits, backspace (8) and a single dot (46) are accepted.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Item_Qty.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -1122,7 +1122,7 @@ Public Class Frm_Operations_Return
 
     Private Sub T_New_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_New_Price.KeyPress
 
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
 
             'If the field is changing trigger the auto change of the other price
             Check_Stop_Discount = "1"

@@ -373,7 +373,7 @@ Public Class Frm_Operations_Revoke_Invoice
     Private Sub T_Invoice_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Invoice_Number.KeyPress
         Try
             ' Backspace always passes. Every other non-digit, Enter included, is suppressed.
-            If Asc(e.KeyChar) <> 8 Then
+            If Asc(e.KeyChar) <> Keys.Back Then
                 If Char.IsNumber(e.KeyChar) Then
                     e.Handled = False
                 Else
@@ -382,7 +382,7 @@ Public Class Frm_Operations_Revoke_Invoice
             End If
             ' B_Search_Click ignores its arguments. Any error raised by the search ends in the
             ' empty Catch.
-            If Asc(e.KeyChar) = 13 Then B_Search_Click(Nothing, Nothing)
+            If Asc(e.KeyChar) = Keys.Enter Then B_Search_Click(Nothing, Nothing)
         Catch
         End Try
     End Sub
@@ -405,7 +405,7 @@ Public Class Frm_Operations_Revoke_Invoice
 
             End If
 
-            If Asc(e.KeyChar) = 13 Then B_Search_Click(Nothing, Nothing)
+            If Asc(e.KeyChar) = Keys.Enter Then B_Search_Click(Nothing, Nothing)
         Catch
         End Try
     End Sub

@@ -145,7 +145,7 @@ Public Class Frm_Operations_Sales_Action
     Private Sub T_Transfer_Qty_Gold_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Transfer_Qty_Gold.KeyPress
         ' Only digits and backspace (8) get through when typing, so the quantity has no sign or
         ' decimal point for the CInt calls in the transfer.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -154,7 +154,7 @@ Public Class Frm_Operations_Sales_Action
     Private Sub T_Transfer_Gold_Weight_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Transfer_Gold_Weight.KeyPress
         ' Digits, backspace (8) and the decimal point (46) are allowed, with the point refused
         ' once the text already holds one.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
 
                 If T_Transfer_Gold_Weight.Text.IndexOf(".") > -1 Then

@@ -155,7 +155,7 @@ Partial Public Class Frm_Operations_Sales_Order
     Private Sub T_Access_Card_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Access_Card.KeyPress
         ' Character 39 is the apostrophe, which is blocked; 13 is Enter, which submits the code.
         If Asc(e.KeyChar) = 39 Then e.Handled = True Else e.Handled = False
-        If Asc(e.KeyChar) = 13 Then Check_Manager_Access()
+        If Asc(e.KeyChar) = Keys.Enter Then Check_Manager_Access()
     End Sub
 
     ''' <summary>

@@ -259,7 +259,7 @@ Partial Public Class Frm_Operations_Sales_Order
         End Try
     End Sub
     Private Sub T_New_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_New_Price.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or (Asc(e.KeyChar) = 46 And T_New_Price.Text.IndexOf(".") = -1) Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or (Asc(e.KeyChar) = 46 And T_New_Price.Text.IndexOf(".") = -1) Then
             ' Typing in the new price box stops discount changes from rewriting the price.
             Check_Stop_Discount = "1"
             If Asc(e.KeyChar) = 46 Then

@@ -247,14 +247,14 @@ Partial Public Class Frm_Operations_Sales_Order
     Private Sub CB_S_SubCategory_KeyPress(sender As Object, e As KeyPressEventArgs)
         ' This only allows backspace. It has no Handles clause, so it runs only if attached with
         ' AddHandler.
-        If Not (Asc(e.KeyChar) = 8) Then e.Handled = True Else e.Handled = False
+        If Not (Asc(e.KeyChar) = Keys.Back) Then e.Handled = True Else e.Handled = False
 
 
     End Sub
     Private Sub T_S_REF_NUMBER_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_S_REF_NUMBER.KeyPress
         If Asc(e.KeyChar) = 39 Then e.Handled = True Else e.Handled = False
         ' Enter runs the search as if the button were clicked.
-        If Asc(e.KeyChar) = 13 Then Call B_Search_Click(Nothing, Nothing)
+        If Asc(e.KeyChar) = Keys.Enter Then Call B_Search_Click(Nothing, Nothing)
     End Sub
     Private Sub T_S_Description_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_S_Description.KeyPress
         If Asc(e.KeyChar) = 39 Then e.Handled = True Else e.Handled = False
@@ -275,7 +275,7 @@ Partial Public Class Frm_Operations_Sales_Order
     End Sub
     Private Sub T_Gold_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Gold_Price.KeyPress
         ' This allows digits, backspace and a single decimal point.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Gold_Price.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -284,7 +284,7 @@ Partial Public Class Frm_Operations_Sales_Order
         End If
     End Sub
     Private Sub T_Gold_Weight_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Gold_Weight.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Gold_Weight.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -294,7 +294,7 @@ Partial Public Class Frm_Operations_Sales_Order
     End Sub
     Private Sub T_Gold_Qty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Gold_Qty.KeyPress
         ' Quantity accepts whole numbers only, with no decimal point.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
     Private Sub T_Set_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_S_Set_Number.KeyPress
         If Asc(e.KeyChar) = 39 Then e.Handled = True Else e.Handled = False

@@ -149,7 +149,7 @@ Partial Public Class Frm_Operations_Sales_Order
 
     Private Sub T_Selling_labor_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_labor.KeyPress
         ' Only digits, backspace (8) and a single period (46) are accepted.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             ' Check if it's a period 
             If e.KeyChar = "." Then
                 ' If there is one there already don't allow another

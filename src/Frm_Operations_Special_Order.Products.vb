@@ -497,7 +497,7 @@ Partial Public Class Frm_Operations_Special_Order
     Private Sub Decimal_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Additional_Cost.KeyPress, T_Cost_Price_Diamonds.KeyPress, T_Cost_Price_Labor.KeyPress,
             T_Cost_Price_Stones.KeyPress, T_Down_Payment.KeyPress, T_Estimated_Selling_Price.KeyPress, T_Estimated_Weight.KeyPress, T_Item_Cost_Price.KeyPress,
             T_Supplier_Gold.KeyPress, T_Supplier_USD.KeyPress, T_Weight_After.KeyPress, T_Weight_Before.KeyPress, T_Weight_Diamonds.KeyPress, T_Weight_Gold.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." And CType(sender, TextBox).Text.IndexOf(".") > -1 Then e.Handled = True
         Else
             e.Handled = True
@@ -506,7 +506,7 @@ Partial Public Class Frm_Operations_Special_Order
 
     ''' <summary>The selling price may also start with a minus.</summary>
     Private Sub T_Total_Selling_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Total_Selling_Price.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 45 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 45 Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Total_Selling_Price.Text.IndexOf(".") > -1 Then e.Handled = True
             ElseIf e.KeyChar = "-" Then
@@ -519,7 +519,7 @@ Partial Public Class Frm_Operations_Special_Order
 
     ''' <summary>The quantity takes whole numbers only.</summary>
     Private Sub T_QTY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_QTY.KeyPress
-        e.Handled = Not (Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8)
+        e.Handled = Not (Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back)
     End Sub
 
     ''' <summary>Free text refuses the apostrophe (39).</summary>
@@ -532,7 +532,7 @@ Partial Public Class Frm_Operations_Special_Order
     ''' through; the status is only picked.
     ''' </summary>
     Private Sub List_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Product.KeyPress, CB_Type_Of_Service.KeyPress, CB_Product_Status.KeyPress
-        e.Handled = sender Is CB_Product_Status Or Asc(e.KeyChar) <> 8
+        e.Handled = sender Is CB_Product_Status Or Asc(e.KeyChar) <> Keys.Back
     End Sub
 
 End Class

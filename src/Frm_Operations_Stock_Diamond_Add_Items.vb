@@ -66,12 +66,12 @@ Public Class Frm_Operations_Stock_Diamond_Add_Items
 
     Private Sub T_Ref_Number_Search_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Ref_Number_Search.KeyPress
         ' Enter (13) runs the search by reference number.
-        If Asc(e.KeyChar) = 13 Then B_Check_By_Ref_Click(Nothing, Nothing)
+        If Asc(e.KeyChar) = Keys.Enter Then B_Check_By_Ref_Click(Nothing, Nothing)
     End Sub
 
     Private Sub Add_Qty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Add_Qty.KeyPress, T_Add_Qty_Showroom.KeyPress
         ' Digits and Backspace (8) only, so the added quantity stays a whole number for CInt.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     ''' <summary>

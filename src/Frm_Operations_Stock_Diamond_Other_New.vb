@@ -125,14 +125,14 @@ Public Class Frm_Operations_Stock_Diamond_Other_New
     End Sub
 
     Private Sub Whole_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_QTY.KeyPress, T_Qty_Show_Room.KeyPress, T_Qty_Print.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     ''' <summary>
     ''' Digits, backspace and at most one decimal point.
     ''' </summary>
     Private Sub Decimal_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight_Gold.KeyPress, T_Weight_Show_Room.KeyPress, T_Weight_Diamonds.KeyPress, T_Cost_Price_Usd.KeyPress, T_Selling_Price_USD.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If CType(sender, TextBox).Text.IndexOf(".") > -1 Then e.Handled = True
             End If

@@ -219,7 +219,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
     Private Sub CB_SubCategory_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_SubCategory.KeyPress
         ' Only Backspace (8) is accepted, so a sub-category can be picked from the list or deleted
         ' but not typed.
-        If Not Asc(e.KeyChar) = 8 Then
+        If Not Asc(e.KeyChar) = Keys.Back Then
             e.Handled = True
         Else
             e.Handled = False
@@ -283,7 +283,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
 
     Private Sub T_Add_Qty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Add_Qty.KeyPress
         ' Digits and Backspace (8) only, so the added quantity stays a whole number for CInt.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -291,7 +291,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
     End Sub
 
     Private Sub T_Add_Qty_Showroom_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Add_Qty_Showroom.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -300,7 +300,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
 
     Private Sub T_Add_Weight_Gold_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Add_Weight_Gold.KeyPress
         ' Digits, Backspace (8) and one '.' (46); a second '.' is dropped by the IndexOf check.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Add_Weight_Gold.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -312,7 +312,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
     End Sub
 
     Private Sub T_Add_Weight_Show_Room_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Add_Weight_Show_Room.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Add_Weight_Show_Room.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -778,7 +778,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
     End Sub
 
     Private Sub T_Labor_Selling_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Selling.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Labor_Selling.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -804,7 +804,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
 
 
     Private Sub T_Qty_Print_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Qty_Print.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -846,7 +846,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
             e.Handled = False
         End If
         ' Enter (13) runs the search by reference number.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             B_Check_By_Ref_Click(Nothing, Nothing)
         End If
     End Sub

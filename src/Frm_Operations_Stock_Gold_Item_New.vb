@@ -305,7 +305,7 @@ Public Class Frm_Operations_Stock_Gold_Item_New
     Private Sub CB_SubCategory_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_SubCategory.KeyPress
         ' Only backspace gets through, so the sub-category must be picked from the list rather
         ' than typed.
-        If Asc(e.KeyChar) <> 8 Then e.Handled = True Else e.Handled = False
+        If Asc(e.KeyChar) <> Keys.Back Then e.Handled = True Else e.Handled = False
     End Sub
 
     Private Sub T_Ref_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Ref_Number.KeyPress
@@ -316,13 +316,13 @@ Public Class Frm_Operations_Stock_Gold_Item_New
 
     Private Sub T_QTY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_QTY.KeyPress
         ' Whole numbers only, because the save code runs CInt on this value.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     Private Sub T_Weight_Gold_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight_Gold.KeyPress
         ' Digits, backspace and at most one decimal point. The same pattern is used for the other
         ' decimal boxes.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Weight_Gold.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -335,7 +335,7 @@ Public Class Frm_Operations_Stock_Gold_Item_New
     Private Sub T_Cost_Price_Usd_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Cost_Price_Usd.KeyPress
         ' This box also accepts the minus sign (45) at any position, so a negative USD labor cost
         ' can be typed.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 45 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 45 Then
             If e.KeyChar = "." Then
                 If T_Cost_Price_Usd.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -348,15 +348,15 @@ Public Class Frm_Operations_Stock_Gold_Item_New
     ''' LBP labor cost takes whole numbers only.
     ''' </summary>
     Private Sub T_Cost_Price_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Cost_Price_LBP.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     Private Sub T_Percentage_Inc_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Percentage_Inc.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     Private Sub T_Selling_Price_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_Price_USD.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Selling_Price_USD.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -366,11 +366,11 @@ Public Class Frm_Operations_Stock_Gold_Item_New
     End Sub
 
     Private Sub T_Selling_Price_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_Price_LBP.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     Private Sub T_Cost_Price_EUR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Cost_Price_EUR.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Cost_Price_EUR.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -380,7 +380,7 @@ Public Class Frm_Operations_Stock_Gold_Item_New
     End Sub
 
     Private Sub T_Selling_Price_EUR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_Price_EUR.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Selling_Price_EUR.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -408,11 +408,11 @@ Public Class Frm_Operations_Stock_Gold_Item_New
     End Sub
 
     Private Sub T_Qty_Show_Room_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Qty_Show_Room.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     Private Sub T_Weight_Show_Room_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight_Show_Room.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Weight_Show_Room.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -994,7 +994,7 @@ Public Class Frm_Operations_Stock_Gold_Item_New
         PrintJobStatusMonitor.Show()
     End Sub
     Private Sub T_Labor_Selling_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Labor_Selling.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Labor_Selling.Text.IndexOf(".") > -1 Then e.Handled = True
             End If
@@ -1014,7 +1014,7 @@ Public Class Frm_Operations_Stock_Gold_Item_New
     End Sub
 
     Private Sub T_Qty_Print_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Qty_Print.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
 
     End Sub
 

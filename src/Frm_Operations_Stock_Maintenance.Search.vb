@@ -352,7 +352,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     Private Sub CB_Category_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Category.KeyPress
         ' Only backspace passes, so the category text can come only from the list or be shortened.
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -382,7 +382,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
         ' numerals of other scripts. Other control keys such as Enter or Ctrl+V are refused. A
         ' period is refused while the text already holds one, even if that one is selected for
         ' replacement.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Cost_Price_Usd.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -396,7 +396,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
     Private Sub T_Cost_Price_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Cost_Price_LBP.KeyPress
 
         ' Whole numbers only; LBP amounts take no period.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -404,7 +404,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
     End Sub
 
     Private Sub T_Percentage_Inc_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Percentage_Inc.KeyPress
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -413,7 +413,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     Private Sub T_Selling_Price_USD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_Price_USD.KeyPress
         ' Same rule as T_Cost_Price_Usd_KeyPress.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Selling_Price_USD.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -426,7 +426,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     Private Sub T_Selling_Price_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_Price_LBP.KeyPress
         ' Whole numbers only, as for the LBP cost price.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -434,7 +434,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
     End Sub
 
     Private Sub T_QTY_Box_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_QTY.KeyPress
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -443,7 +443,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     Private Sub T_Cost_Price_EUR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Cost_Price_EUR.KeyPress
         ' Same rule as T_Cost_Price_Usd_KeyPress.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Cost_Price_EUR.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -456,7 +456,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     Private Sub T_Selling_Price_EUR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_Price_EUR.KeyPress
         ' Same rule as T_Cost_Price_Usd_KeyPress.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Selling_Price_EUR.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -469,7 +469,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     Private Sub CB_Stone_Type_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Type_Stone.KeyPress
         ' Only backspace passes, as for CB_Category.
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -479,7 +479,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     Private Sub T_Weight_Gold_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight_Gold.KeyPress
         ' Same rule as T_Cost_Price_Usd_KeyPress.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Weight_Gold.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -493,7 +493,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     Private Sub CB_Diamond_Quality_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Quality_Diamond.KeyPress
         ' Only backspace passes, as for CB_Category.
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -503,7 +503,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
 
     Private Sub T_Weight_Diamonds_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight_Diamonds.KeyPress
         ' Same rule as T_Cost_Price_Usd_KeyPress.
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Weight_Diamonds.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -515,7 +515,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
     End Sub
 
     Private Sub CB_Number_Of_Stones_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Number_Of_Stones.KeyPress
-        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) = True Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True

@@ -329,14 +329,14 @@ Partial Public Class Frm_Operations_Stock_Maintenance
     End Sub
 
     Private Sub T_Qty_Print_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Qty_Print.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then e.Handled = False Else e.Handled = True
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     ''' <summary>
     ''' Digits, backspace and at most one decimal point, as T_Weight_Diamonds_KeyPress.
     ''' </summary>
     Private Sub Decimal_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Weight_Diamonds_A.KeyPress, T_Weight_Diamonds_B.KeyPress, T_Weight_Gold_Show.KeyPress, T_Allowed_Discount_Percentage.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If CType(sender, TextBox).Text.IndexOf(".") > -1 Then e.Handled = True
             End If

@@ -24,7 +24,7 @@ Public Class Frm_Operations_Stock_Transfer
 
     Private Sub T_Ref_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Ref_Number.KeyPress
         ' The barcode scanner ends its input with Enter.
-        If Asc(e.KeyChar) = 13 Then B_Search.PerformClick()
+        If Asc(e.KeyChar) = Keys.Enter Then B_Search.PerformClick()
     End Sub
 
     Sub Load_Stock()

@@ -7,7 +7,7 @@ Public Class Frm_Other_Contacts
     Dim adp As SqlDataAdapter
     Private Sub T_Mobile_Number_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Mobile_Number.KeyPress
         ' Lets through digits and Backspace (code 8); every other key is dropped.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True

@@ -36,7 +36,7 @@ Public Class Frm_Reports_Bank_Account_History
     Private Sub CB_Account_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Account.KeyPress
         ' Only Backspace (code 8) gets through, so an account is picked from the list or cleared,
         ' never typed.
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True

@@ -61,7 +61,7 @@ Public Class Frm_Reports_Fund_Statement
     Private Sub CB_Account_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Account.KeyPress
         ' Only backspace (code 8) is let through, so typing cannot enter text that is not in the
         ' list.
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
 

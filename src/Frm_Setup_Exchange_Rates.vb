@@ -169,7 +169,7 @@ Public Class Frm_Setup_Exchange_Rates
     Private Sub T_LBP_Selling_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_LBP_Selling.KeyPress
         ' Allows digits, backspace (8) and '.' (46), with at most one '.' per box. Only typed keys
         ' are filtered, so pasted text is not checked.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_LBP_Selling.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -181,7 +181,7 @@ Public Class Frm_Setup_Exchange_Rates
     End Sub
 
     Private Sub T_LBP_Buying_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_LBP_Buying.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_LBP_Buying.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -193,7 +193,7 @@ Public Class Frm_Setup_Exchange_Rates
     End Sub
 
     Private Sub T_EUR_Selling_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_EUR_Selling.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_EUR_Selling.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -205,7 +205,7 @@ Public Class Frm_Setup_Exchange_Rates
     End Sub
 
     Private Sub T_EUR_Buying_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_EUR_Buying.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_EUR_Buying.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -218,7 +218,7 @@ Public Class Frm_Setup_Exchange_Rates
 
 
     Private Sub T_Diamond_Selling_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Diamond_Selling.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Diamond_Selling.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -231,7 +231,7 @@ Public Class Frm_Setup_Exchange_Rates
 
 
     Private Sub T_Diamond_Buying_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Diamond_Buying.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Diamond_Buying.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -244,7 +244,7 @@ Public Class Frm_Setup_Exchange_Rates
 
 
     Private Sub T_Selling_18K_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_18K.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Selling_18K.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -256,7 +256,7 @@ Public Class Frm_Setup_Exchange_Rates
     End Sub
 
     Private Sub T_Selling_21K_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_21K.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Selling_21K.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -268,7 +268,7 @@ Public Class Frm_Setup_Exchange_Rates
     End Sub
 
     Private Sub T_Selling_14K_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Selling_14K.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Selling_14K.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -284,7 +284,7 @@ Public Class Frm_Setup_Exchange_Rates
     ''' T_Buying_18K_KeyPress1.
     ''' </summary>
     Private Sub T_Buying_18K_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Buying_18K_Real.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Buying_18K_Real.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -299,7 +299,7 @@ Public Class Frm_Setup_Exchange_Rates
     ''' Handles the 21K _Real box, not the plain 21K box.
     ''' </summary>
     Private Sub T_Buying_21K_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Buying_21K_Real.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Buying_21K_Real.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -314,7 +314,7 @@ Public Class Frm_Setup_Exchange_Rates
     ''' Handles the 14K _Real box, not the plain 14K box.
     ''' </summary>
     Private Sub T_Buying_14K_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Buying_14K_Real.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Buying_14K_Real.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -329,7 +329,7 @@ Public Class Frm_Setup_Exchange_Rates
     End Sub
 
     Private Sub T_Gold_Ounce_Price_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Gold_Ounce_Price.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Gold_Ounce_Price.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -371,7 +371,7 @@ Public Class Frm_Setup_Exchange_Rates
 
 
     Private Sub T_Buying_18K_KeyPress1(sender As Object, e As KeyPressEventArgs) Handles T_Buying_18K.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Buying_18K.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -383,7 +383,7 @@ Public Class Frm_Setup_Exchange_Rates
     End Sub
 
     Private Sub T_Buying_21K_KeyPress1(sender As Object, e As KeyPressEventArgs) Handles T_Buying_21K.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Buying_21K.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -395,7 +395,7 @@ Public Class Frm_Setup_Exchange_Rates
     End Sub
 
     Private Sub T_Buying_14K_KeyPress1(sender As Object, e As KeyPressEventArgs) Handles T_Buying_14K.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If Me.T_Buying_14K.Text.IndexOf(".") > -1 Then
                     e.Handled = True

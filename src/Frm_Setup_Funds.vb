@@ -337,7 +337,7 @@ Public Class Frm_Setup_Funds
         ' Lets through digits, backspace (8) and '.' (46); a second '.' is blocked while the text
         ' already has one. No minus sign can be typed, so amounts entered from the keyboard are
         ' never negative.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If CStr(e.KeyChar) = "." Then
 
                 If T_Adjustment_Amount.Text.IndexOf(".") > -1 Then
@@ -362,7 +362,7 @@ Public Class Frm_Setup_Funds
     End Sub
 
     Private Sub T_Transfer_Amount_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Transfer_Amount.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If CStr(e.KeyChar) = "." Then
 
                 If T_Transfer_Amount.Text.IndexOf(".") > -1 Then
@@ -810,7 +810,7 @@ Public Class Frm_Setup_Funds
     ''' Only backspace passes, so an account can be picked from the list but not typed.
     ''' </summary>
     Private Sub CB_Account_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Account.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -846,7 +846,7 @@ Public Class Frm_Setup_Funds
     ''' Same filter as T_Adjustment_Amount_KeyPress: digits, backspace and a single '.'.
     ''' </summary>
     Private Sub T_CA_Transfer_Amount_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_CA_Transfer_Amount.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If CStr(e.KeyChar) = "." Then
 
                 If T_CA_Transfer_Amount.Text.IndexOf(".") > -1 Then

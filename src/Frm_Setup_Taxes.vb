@@ -106,7 +106,7 @@ Public Class Frm_Setup_Taxes
 
     Private Sub T_State_Tax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T_State_Tax.KeyPress
         ' Key code 8 is Backspace and 46 is the period; any other non-digit key is rejected.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 ' A second period is blocked, so a field holds at most one decimal point.
                 If T_State_Tax.Text.IndexOf(".") > -1 Then
@@ -120,7 +120,7 @@ Public Class Frm_Setup_Taxes
     End Sub
 
     Private Sub T_Excise_Tax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T_Excise_Tax.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Excise_Tax.Text.IndexOf(".") > -1 Then
                     e.Handled = True
@@ -132,7 +132,7 @@ Public Class Frm_Setup_Taxes
     End Sub
 
     Private Sub T_Additional_Tax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T_Additional_Tax.KeyPress
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 46 Then
             If e.KeyChar = "." Then
                 If T_Additional_Tax.Text.IndexOf(".") > -1 Then
                     e.Handled = True

@@ -171,7 +171,7 @@ Public Class Frm_Setup_Type_Service
     Private Sub T_Price_LBP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Price_LBP.KeyPress
         ' Allows digits, backspace (8) and minus (45), with minus only when the box is empty.
         ' Typing "-500" is accepted, but in "5-" the minus is dropped.
-        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 45 Then
+        If Char.IsNumber(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or Asc(e.KeyChar) = 45 Then
             If Asc(e.KeyChar) = 45 Then
                 If T_Price_LBP.Text = "" Then
                     e.Handled = False
