@@ -889,9 +889,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
         ' The empty new row is ignored. The row removed is the selected one, not necessarily the
         ' clicked one.
         If DG_PMT.SelectedRows(0).Index <> DG_PMT.RowCount - 1 Then
-            Dim MESG1 = "Are you sure you want to Delete the Payment Entry ?"
-            Dim TIT = "Confirm Delete !"
-            Dim answer As Object = MsgBox(MESG1, vbYesNo + vbCritical + vbDefaultButton2, TIT)
+            Dim answer As Object = MsgBox("Are you sure you want to Delete the Payment Entry ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Delete !")
             If answer = MsgBoxResult.Yes Then
                 sql = "update Client_PV_Details set delete_flag='1',delete_date =@Delete_Date, delete_user =@Delete_User where id = @ID"
                 cmd = New SqlCommand(sql, con)

@@ -461,8 +461,6 @@ Public Class Frm_Accounts_Supplier_Payment
         cmd.ExecuteNonQuery()
         con.Close()
 
-        Dim t As String
-        t = T_Receipt_Number.Text
         ' From here T_Total_USD holds cash plus cheques, which is the total printed.
         T_Total_USD.Text = CDbl(T_Total_USD.Text) + CDbl(T_Total_Cheque.Text)
 
@@ -474,7 +472,7 @@ Public Class Frm_Accounts_Supplier_Payment
         ' In PRINT mode Entry_Date is never set, so an empty string is sent.
         Add_Parameter("@Entry_Date", Entry_Date)
         Add_Parameter("@Value_Date", DTP_Entry_Date.Text)
-        Add_Parameter("@PV_ID", t)
+        Add_Parameter("@PV_ID", T_Receipt_Number.Text)
         Add_Parameter("@Total_USD", T_Total_USD.Text)
         Add_Parameter("@Total_Gold", T_Total_Gold.Text)
         Add_Parameter("@S_ID", T_S_ID.Text)

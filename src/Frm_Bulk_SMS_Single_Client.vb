@@ -99,13 +99,11 @@ Public Class Frm_Bulk_SMS_Single_Client
             Mob = "961" + Mob
         End If
 
-        Dim Z As String
-
         If CB_Language.Text = "Arabic" Then
             ' Only the Arabic send is caught and logged; an exception from the other sender
             ' propagates out of the handler.
             Try
-                Z = Cls_Send_2SMS_Arabic.FnSendSMS(Bulk_ID, Mob, T_SMS_Body.Text, CB_Sender_ID.Text)
+                Cls_Send_2SMS_Arabic.FnSendSMS(Bulk_ID, Mob, T_SMS_Body.Text, CB_Sender_ID.Text)
             Catch
                 Dim Now_Date_Time As String = Now
                 sql = "insert into Bulk_SMS_Failure (Entry_Date,Bulk_ID,Mobile,Body,Sender_ID,Status) values ( @Entry_Date,@Bulk_ID,@Mobile,@Body,@Sender_ID,'0' )"
@@ -122,7 +120,7 @@ Public Class Frm_Bulk_SMS_Single_Client
                 Exit Sub
             End Try
         Else
-            Z = Cls_Send_SMS_Broadnet.FnSendSMSType3(Bulk_ID, Mob, T_SMS_Body.Text, CB_Sender_ID.Text)
+            Cls_Send_SMS_Broadnet.FnSendSMSType3(Bulk_ID, Mob, T_SMS_Body.Text, CB_Sender_ID.Text)
         End If
 
 

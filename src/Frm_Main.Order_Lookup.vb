@@ -15,13 +15,13 @@ Partial Public Class Frm_Main
             Try
                 Dim Order_ID As String = ""
                 If T_O_Number.Text.StartsWith("Ref#") Or T_O_Number.Text.StartsWith("rEF#") Then
-                    Order_ID = T_O_Number.Text.Substring(4).ToString
+                    Order_ID = T_O_Number.Text.Substring(4)
                     sql = "Select status,C.Name,C.Account_Balance,Type,Total_Selling_Price,Delivery_Status,Delivered_To,Delivered_By,Delivered_Time,Delivery_Notes,Paid_Amount  FROM   Product o, Clients C  where Client_ID = C.ID and O.ID =@ID "
                 ElseIf (T_O_Number.Text.StartsWith("400") Or T_O_Number.Text.StartsWith("600")) And Len(T_O_Number.Text) > 3 Then
-                    Order_ID = T_O_Number.Text.Substring(3).ToString
+                    Order_ID = T_O_Number.Text.Substring(3)
                     sql = "Select status,C.Name,C.Account_Balance,Type,Total_Selling_Price,Delivery_Status,Delivered_To,Delivered_By,Delivered_Time,Delivery_Notes,Paid_Amount  FROM   Product o, Clients C  where Client_ID = C.ID and O.ID =@ID "
                 ElseIf (T_O_Number.Text.StartsWith("300") Or T_O_Number.Text.StartsWith("350")) And Len(T_O_Number.Text) > 3 Then
-                    Order_ID = T_O_Number.Text.Substring(3).ToString
+                    Order_ID = T_O_Number.Text.Substring(3)
                     ' The literals 'Finished' and 'Sales Order', and Rem_Amount in the total slot,
                     ' keep the same eleven column positions as the Product query. The label code
                     ' below depends on that order.
@@ -96,10 +96,10 @@ Partial Public Class Frm_Main
                 ' already shown stay on screen.
                 Try
                     If T_O_Number.Text.StartsWith("Ref#") Or T_O_Number.Text.StartsWith("rEF#") Then
-                        Order_ID = T_O_Number.Text.Substring(4).ToString
+                        Order_ID = T_O_Number.Text.Substring(4)
                         sql = "Select S.Name from product_Details pd, Suppliers S where S.ID=pd.S_ID and P_ID= @ID order by pd.id asc"
                     ElseIf (T_O_Number.Text.StartsWith("400") Or T_O_Number.Text.StartsWith("600")) And Len(T_O_Number.Text) > 3 Then
-                        Order_ID = T_O_Number.Text.Substring(3).ToString
+                        Order_ID = T_O_Number.Text.Substring(3)
                         sql = "Select S.Name from product_Details pd, Suppliers S where S.ID=pd.S_ID and P_ID= @ID order by pd.id asc"
                     End If
 
@@ -159,7 +159,7 @@ Partial Public Class Frm_Main
                 ' Stored as text in the current culture's date/time format, not as a typed date.
                 cmd.Parameters.AddWithValue("@Delivered_Time", CStr(Now))
                 cmd.Parameters.AddWithValue("@Delivery_Notes", T_O_D_Notes.Text)
-                cmd.Parameters.AddWithValue("@ID", Temp_ID.Substring(3).ToString)
+                cmd.Parameters.AddWithValue("@ID", Temp_ID.Substring(3))
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()

@@ -24,7 +24,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             Dim ms As New System.IO.MemoryStream()
             Dim bmp As New Bitmap(PB_Gallery1.BackgroundImage)
             ' Resized to a fixed 500×400 whatever the aspect ratio, then stored as JPEG.
-            Dim bmp_min As Bitmap = New Bitmap(CType(bmp, System.Drawing.Image), 500, 400)
+            Dim bmp_min As Bitmap = New Bitmap(bmp, 500, 400)
             bmp_min.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
             bmp_min.Dispose()
             bmp.Dispose()
@@ -51,7 +51,7 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
 
             Dim ms As New System.IO.MemoryStream()
             Dim bmp As New Bitmap(PB_Gallery1.BackgroundImage)
-            Dim bmp_min As Bitmap = New Bitmap(CType(bmp, System.Drawing.Image), 500, 400)
+            Dim bmp_min As Bitmap = New Bitmap(bmp, 500, 400)
             bmp_min.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
             bmp_min.Dispose()
             bmp.Dispose()

@@ -76,12 +76,7 @@ Public Class Frm_Setup_Email_Library
     Private Sub DG_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG.CellContentClick
         ' The header row has index -1, and only clicks on the Delete button column go on.
         If e.RowIndex < 0 OrElse e.ColumnIndex <> Column1.Index Then Exit Sub
-        Dim A1 As Object = "Are you sure you want to Delete the Email Entry ?"
-        Dim S1 As Object = vbYesNo + vbCritical + vbDefaultButton2
-        Dim D1 As Object = "Confirm Delete !"
-        Dim U1 As Object
-        U1 = MsgBox(A1, S1, D1)
-        If U1 = vbYes Then
+        If MsgBox("Are you sure you want to Delete the Email Entry ?", vbYesNo + vbCritical + vbDefaultButton2, "Confirm Delete !") = vbYes Then
             sql = "Delete email_library  where ID= @ID"
             cmd = New SqlCommand(sql, con)
             ' Column 1 holds the hidden ID of the selected row.

@@ -48,10 +48,8 @@ Public Class Frm_Setup_Size
             ' The hidden grid DG1 holds the one-cell count result, which is read back from cell
             ' (0, 0).
             DG1.DataSource = dt
-            Dim var As String
-            var = DG1.Item(0, 0).Value.ToString()
             ' Any nonzero count stops the insert.
-            If var <> "0" Then
+            If DG1.Item(0, 0).Value.ToString() <> "0" Then
                 MsgBox("Size Already Exists!", MsgBoxStyle.Information, "")
                 Exit Sub
             End If
