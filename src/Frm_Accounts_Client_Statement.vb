@@ -33,10 +33,10 @@ Public Class Frm_Accounts_Client_Statement
         sql = " select  Entry_date ,Reference,R_ID as [REF#],DEBIT,CREDIT,BALANCE_BEFORE,BALANCE_AFTER,REMARKS from CLIENT_STATEMENT where  c_id =@C_ID and Entry_DATE between @DATE_FROM and @DATE_TO ORDER BY ID ASC "
         cmd = New SqlCommand(sql, con)
         cmd.Parameters.AddWithValue("@C_ID", T_Client_ID.Text)
-        cmd.Parameters.AddWithValue("@DATE_FROM", DTP_From.Text & " 00:00:00 AM")
-        ' The time suffixes make both dates whole days, so entries late on the TO date are still
+        cmd.Parameters.AddWithValue("@DATE_FROM", DTP_From.Value.Date)
+        ' The bounds make both dates whole days, so entries late on the TO date are still
         ' included.
-        cmd.Parameters.AddWithValue("@DATE_TO", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@DATE_TO", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
 
         adp = New SqlDataAdapter(cmd)
         Dim dt As DataTable = New DataTable()

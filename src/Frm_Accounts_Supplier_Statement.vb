@@ -70,11 +70,10 @@ Public Class Frm_Accounts_Supplier_Statement
 
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@S_ID", T_S_ID.Text)
-            ' The range is sent as text and includes the whole To day through 11:59:59 PM, because
-            ' BETWEEN includes both ends. The short date text has to be something the server can
-            ' parse.
-            cmd.Parameters.AddWithValue("@DateFrom", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@DateTo", DTP_TO.Text & " 11:59:59 PM")
+            ' The range is sent as dates and includes the whole To day through 11:59:59 PM, because
+            ' BETWEEN includes both ends.
+            cmd.Parameters.AddWithValue("@DateFrom", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@DateTo", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlDataAdapter(cmd)
             Dim dt As New DataTable
             Try
@@ -134,8 +133,8 @@ Public Class Frm_Accounts_Supplier_Statement
 
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@S_ID", T_S_ID.Text)
-            cmd.Parameters.AddWithValue("@DateFrom", DTP_From.Text & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@DateTo", DTP_TO.Text & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@DateFrom", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@DateTo", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlDataAdapter(cmd)
             Dim dt As New DataTable
             con.Open()

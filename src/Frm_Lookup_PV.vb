@@ -48,8 +48,8 @@ Public Class Frm_Lookup_PV
         ' All three parameters are always added, so whichever query text was chosen finds the ones
         ' it names.
         cmd.Parameters.AddWithValue("@Receipt_Number", T_Payment_Number.Text)
-        cmd.Parameters.AddWithValue("@From_Date", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To_Date", DTP_To.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From_Date", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To_Date", DTP_To.Value.Date.Add(New TimeSpan(23, 59, 59)))
         adp = New SqlDataAdapter(cmd)
         Dim dta As New DataTable
         con.Open()

@@ -107,12 +107,10 @@ Public Class Frm_Operations_Adjustment_RV_PV
             sql = "Select p.ID,C.Name,p.Entry_Date, Total_Amount,Payment_Source,Payment_Type ,C_ID,Receipt_Number,A_ID from Client_PV_Details P, Clients C  where 1=1 and  c.id=p.C_ID and c.Name like '%' + @Name + '%' and p.delete_flag='0' and cancel_Flag is null  and Entry_Date between @From and @To order by p.id asc"
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Name", T_Name.Text)
-            ' The picker's short-date text with a time appended is sent as a string, and SQL
-            ' Server parses it. So the client's short-date format must be one the server's date
-            ' settings accept. The upper bound of 11:59:59 PM takes in the whole last day down to
-            ' the second.
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text + " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text + " 11:59:59 PM")
+            ' The picker's dates are sent as dates. The upper bound of 11:59:59 PM takes in the
+            ' whole last day down to the second.
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlDataAdapter(cmd)
             Dim temp = New DataTable
             con.Open()
@@ -135,8 +133,8 @@ Public Class Frm_Operations_Adjustment_RV_PV
             sql = "Select p.ID,C.Name,p.Entry_Date, Total_Amount,Payment_Source,Payment_Type,C_ID,Receipt_Number  from Client_Payment_Details P, Clients C  where c.id=p.C_ID and c.Name like '%' + @Name + '%' and p.delete_flag='0'  and cancel_Flag is null  and p.Entry_Date between @From and @To order by p.id asc"
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Name", T_Name.Text)
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text + " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text + " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlDataAdapter(cmd)
             Dim temp = New DataTable
             con.Open()
@@ -153,8 +151,8 @@ Public Class Frm_Operations_Adjustment_RV_PV
             sql = "Select p.ID,C.Name,p.Entry_Date, Total_Amount,Payment_Source,Payment_Type,S_ID,Receipt_Number,A_ID,Amount_Gold  from Supplier_Payment_Details P, Suppliers C  where 1=1 and  c.id=p.S_ID and c.Name like '%' + @Name + '%' and p.delete_flag='0'  and cancel_Flag is null  and Entry_Date between @From and @To order by p.id asc"
             cmd = New SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Name", T_Name.Text)
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text + " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text + " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlDataAdapter(cmd)
             Dim temp = New DataTable
             con.Open()
@@ -174,8 +172,8 @@ Public Class Frm_Operations_Adjustment_RV_PV
             ' divides by Buying_Price, and is left empty for a row with a price of 0.
             sql = "select  GPP.ID,GPP.Entry_Date,  GPP.Value_Date, C.Name, GPP.Purchase_Type,  GPP.Description,  GPP.Stock_Type,  GPP.Buying_Price_Grams_Real,Buying_Price_Grams,  GPP.Weight,  GPP.Buying_Price,GPP.Revenue,(GPP.Revenue/NULLIF(GPP.Buying_price,0)*100)as [Revenue%], gpp.Remarks,gp.modified_by as [Employee],gpp.C_ID FROM Clients C, Gold_Purchase_Details GPP , Gold_Purchase GP where 1=1 and GP.ID = GPP.GP_ID and GPP.C_ID = C.ID and  GPP.value_date between @From and @To and  gpp.delete_flag='0'"
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@From", DTP_From.Text + " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", DTP_TO.Text + " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlDataAdapter(cmd)
             Dim temp = New DataTable
             con.Open()

@@ -49,8 +49,8 @@ Public Class Frm_Operations_Maintenance_Orders_Management
 
         cmd = New SqlCommand(sql, con)
         ' Adds times to the date text so both whole end days are included.
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         ' Always bound. With an empty filter, the Special Order LIKE '%%' still matches any
         ' non-null status.
         cmd.Parameters.AddWithValue("@Status", CB_Status_Filter.Text)

@@ -28,11 +28,9 @@ Public Class Frm_Operations_Sales_Action
             sql = " select CT_ID,SC_ID,ct.Category,SCT.Sub_Category,sum(od.qty) as [QTY],sum(Od.Weight_Gold) AS [Weight],Stock_ID,Ref_Number from Order_Details OD, Setup_Category CT, Setup_Sub_Category SCT where  Stock_Type='GOLD STOCK' and ct.id= od.Ct_ID and sct.id=od.SC_ID and od.delete_flag='0' and Od.Entry_Date between @FromDate and @ToDate group by CT_ID,SC_ID,ct.Category,SCT.Sub_Category, Stock_id,Ref_Number "
 
             cmd = New SqlCommand(sql, con)
-            ' The picker's short-date text is sent as a string, so the server must read it in the
-            ' same day and month order; the range runs from the start of the From day to 11:59:59
-            ' PM on the To day.
-            cmd.Parameters.AddWithValue("@FromDate", DTP_From.Text + " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@ToDate", DTP_TO.Text + " 11:59:59 PM")
+            ' The range runs from the start of the From day to 11:59:59 PM on the To day.
+            cmd.Parameters.AddWithValue("@FromDate", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@ToDate", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
 
             adp = New SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable
@@ -50,8 +48,8 @@ Public Class Frm_Operations_Sales_Action
             sql = " select Stock_ID,ref_number, sum(od.qty) as [QTY], Od.Weight_Gold  AS [Weight],Ct.Category from Order_Details OD, Setup_Category CT  where  Stock_Type='STOCK' and ct.id= od.Ct_ID and od.delete_flag='0' and Od.Entry_Date between @FromDate and @ToDate  group by ref_number,ct.Category,Stock_id,Weight_Gold "
 
             cmd = New SqlCommand(sql, con)
-            cmd.Parameters.AddWithValue("@FromDate", DTP_From.Text + " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@ToDate", DTP_TO.Text + " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@FromDate", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@ToDate", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
 
             adp = New SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable

@@ -115,11 +115,10 @@ Public Class Frm_Report_Client_Details
         ' An empty filter turns the pattern into '%%', which matches every non-null value. The
         ' same holds for Description and Include.
         cmd.Parameters.AddWithValue("@Employee", CB_Employee.Text)
-        ' The bounds are strings that SQL Server converts itself, so the picker's short-date text
-        ' must be a form the server reads. BETWEEN is inclusive, so the range runs from the start
-        ' of the From day to 11:59:59 PM of the To day.
-        cmd.Parameters.AddWithValue("@FromDate", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@ToDate", DTP_TO.Text & " 11:59:59 PM")
+        ' BETWEEN is inclusive, so the range runs from the start of the From day to 11:59:59 PM of
+        ' the To day.
+        cmd.Parameters.AddWithValue("@FromDate", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@ToDate", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         cmd.Parameters.AddWithValue("@Description", T_Description.Text)
         cmd.Parameters.AddWithValue("@Include", T_Include.Text)
         cmd.Parameters.AddWithValue("@Exclude", T_Exclude.Text)

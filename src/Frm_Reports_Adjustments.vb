@@ -26,10 +26,10 @@ Public Class Frm_Reports_Adjustments
         sql = "Select  A_ID as [Adjustment#], Entry_Date as [Adjustment Date], Adjustment_Type as [Type],Name as [Name], Debit, Credit, Reason as [Adjustment Reason], Modified_By as [Adjusted by], Last_Modified as [Last Modified] from Adjustments A, Clients C where C.id=Ref_Id and ref='Client' and entry_date between @From and @To  Union All Select  A_ID, Entry_Date, Adjustment_Type,s.Name, Debit, Credit, Reason, Modified_By, Last_Modified from Adjustments A, Suppliers S where S.id=Ref_Id and ref='Supplier' and entry_date between @From and @To union all Select  A_ID, Entry_Date, Adjustment_Type,S.Account, Debit, Credit, Reason, Modified_By, Last_Modified from Adjustments A, Setup_Accounts S where S.id=Ref_Id and ref='Bank Account' and entry_date between @From and @To"
 
         cmd = New SqlCommand(sql, con)
-        ' Times are appended to the picker text so both end days are included whole. For example,
+        ' The bounds take in both end days whole. For example,
         ' entries late on the To day still match.
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         adp = New SqlDataAdapter(cmd)
         Dim dt As DataTable = New DataTable
         con.Open()

@@ -57,8 +57,8 @@ Public Class Frm_Reports_Bank_Account_History
         cmd = New SqlCommand(sql, con)
         ' From starts at midnight and To ends at 11:59:59 PM, so BETWEEN covers the whole last
         ' day.
-        cmd.Parameters.AddWithValue("@From", DTP_From.Text & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", DTP_TO.Text & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         cmd.Parameters.AddWithValue("@Account", CB_Account.Text)
         If A_ID <> "" Then
             cmd.Parameters.AddWithValue("@A_ID", A_ID)

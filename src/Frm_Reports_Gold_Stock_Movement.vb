@@ -130,11 +130,10 @@ Public Class Frm_Reports_Gold_Stock_Movement
         cmd.Parameters.AddWithValue("@Ref", T_S_REF_NUMBER.Text)
         cmd.Parameters.AddWithValue("@Category", CB_S_Category.Text)
         cmd.Parameters.AddWithValue("@SubCategory", CB_S_SubCategory.Text)
-        ' The dates are sent as text: the picker's short date plus a time, which SQL Server parses
-        ' under its own date settings. BETWEEN is inclusive, so the range runs from the start of
+        ' The dates are sent as dates. BETWEEN is inclusive, so the range runs from the start of
         ' the From day to 23:59:59 of the To day.
-        cmd.Parameters.AddWithValue("@From", (DTP_From.Text) & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", (DTP_TO.Text) & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         adp = New SqlClient.SqlDataAdapter(cmd)
         Dim dt As DataTable = New DataTable
         con.Open()
@@ -373,8 +372,8 @@ Public Class Frm_Reports_Gold_Stock_Movement
             sql = "SELECT  Image_File_Directory,Ref_Number, Description, Category,  Source, Qty_B as [Qty Show Room], Weight_Gold_B as [Weight Show Room],Last_Modified as [Modified_Date],Last_Modified_By,Qty_B_Stock as [Stock Qty],Reason FROM  Stock_Trace  where 1=1  and  ref_number =@Ref   and qty_B<>'0'  And Last_Modified between  @From and @To  order by id asc"
             cmd = New SqlClient.SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Ref", T_S_REF_NUMBER.Text)
-            cmd.Parameters.AddWithValue("@From", (DTP_From.Text) & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", (DTP_TO.Text) & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlClient.SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable
             con.Open()
@@ -425,8 +424,8 @@ Public Class Frm_Reports_Gold_Stock_Movement
             sql = "SELECT  Image_File_Directory,Ref_Number, Description, Category, Sub_Category,  Source, Cost_Price_USD,  Qty_B as [Qty Show Room], Weight_Gold_B as [Weight Show Room],Last_Modified as [Modified_Date],Last_Modified_By,Qty_B_Stock as [Stock Qty],Weight_Gold_B_Stock as [Stock Weight],Reason FROM  Stock_Trace  where sub_category is not null  and  ref_number =@Ref   and Sub_Category is not Null and Sub_Category <>'' and qty_B<>'0' and Weight_Gold_B <>'0' And Last_Modified between  @From and @To  order by id asc"
             cmd = New SqlClient.SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Ref", T_S_REF_NUMBER.Text)
-            cmd.Parameters.AddWithValue("@From", (DTP_From.Text) & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", (DTP_TO.Text) & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlClient.SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable
             con.Open()
@@ -488,8 +487,8 @@ Public Class Frm_Reports_Gold_Stock_Movement
             sql = "SELECT  Image_File_Directory,Ref_Number, Description, Category,  Source, Qty as [Qty], Weight_Gold as [Weight],Last_Modified as [Modified_Date],Last_Modified_By,Qty_Stock as [Stock Qty],Reason  FROM  Stock_Trace  where 1=1  and  ref_number =@Ref  and qty<>'0'  And Last_Modified between  @From and @To Order by id asc"
             cmd = New SqlClient.SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Ref", T_S_REF_NUMBER.Text)
-            cmd.Parameters.AddWithValue("@From", (DTP_From.Text) & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", (DTP_TO.Text) & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlClient.SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable
             con.Open()
@@ -532,8 +531,8 @@ Public Class Frm_Reports_Gold_Stock_Movement
             sql = " SELECT  Image_File_Directory,Ref_Number, Description, Category, Sub_Category,  Source, Cost_Price_USD,  Qty as [Qty Safe], Weight_Gold as [Weight Safe],Last_Modified as [Modified_Date],Last_Modified_By,Qty_Stock,Weight_Gold_Stock,Reason  FROM  Stock_Trace  where sub_category is not null  and  ref_number =@Ref  and Sub_Category is not Null and Sub_Category <>'' and qty<>'0' and Weight_Gold <>'0' And Last_Modified between  @From and @To Order by id asc"
             cmd = New SqlClient.SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Ref", T_S_REF_NUMBER.Text)
-            cmd.Parameters.AddWithValue("@From", (DTP_From.Text) & " 00:00:00 AM")
-            cmd.Parameters.AddWithValue("@To", (DTP_TO.Text) & " 11:59:59 PM")
+            cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+            cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
             adp = New SqlClient.SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable
             con.Open()
@@ -609,8 +608,8 @@ Public Class Frm_Reports_Gold_Stock_Movement
         End If
         sql += " Order by id Asc"
         cmd = New SqlClient.SqlCommand(sql, con)
-        cmd.Parameters.AddWithValue("@From", (DTP_From.Text) & " 00:00:00 AM")
-        cmd.Parameters.AddWithValue("@To", (DTP_TO.Text) & " 11:59:59 PM")
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         cmd.Parameters.AddWithValue("@Ref", T_S_REF_NUMBER.Text)
         adp = New SqlClient.SqlDataAdapter(cmd)
         dt = New DataTable
