@@ -368,11 +368,9 @@ and Orr.Entry_Date between @From and @To   "
         ' Every parameter is added whether or not the branch's text uses it, so any branch can
         ' append any filter without changing this block.
         cmd = New SqlCommand(sql, con)
-        ' Dates go as text in the pickers' short format and SQL Server converts them, so that
-        ' format must be one the server parses. The two times make BETWEEN cover both end days in
-        ' full.
-        cmd.Parameters.Add("@From", SqlDbType.VarChar).Value = DTP_From.Text & " 00:00:00 AM"
-        cmd.Parameters.Add("@To", SqlDbType.VarChar).Value = DTP_TO.Text & " 11:59:59 PM"
+        ' The two bounds make BETWEEN cover both end days in full.
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         ' The value is wrapped in % for a contains match, so "Ali" also matches "Alia".
         cmd.Parameters.Add("@Employee", SqlDbType.VarChar).Value = "%" & CB_Employee.Text & "%"
         ' Gives "" when no category has been resolved yet.
@@ -523,8 +521,8 @@ and Orr.Entry_Date between @From and @To   "
         sql = "select  o.I_ID as [Invoice#],O.O_Date as [Date],o.O_ID as [Order#],Total,Counter,Employee ,C_ID   from Order_Main O where " & _
 "O.O_Date between @From and @To order by O.I_ID asc"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.Add("@From", SqlDbType.VarChar).Value = DTP_From.Text & " 00:00:00 AM"
-        cmd.Parameters.Add("@To", SqlDbType.VarChar).Value = DTP_TO.Text & " 11:59:59 PM"
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         adp = New SqlDataAdapter(cmd)
         cmd.CommandTimeout = 450
         Dim dt As New DataTable
@@ -584,8 +582,8 @@ and Orr.Entry_Date between @From and @To   "
                              "  group by od.description, od.Stock_Type"
         End If
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.Add("@From", SqlDbType.VarChar).Value = DTP_From.Text & " 00:00:00 AM"
-        cmd.Parameters.Add("@To", SqlDbType.VarChar).Value = DTP_TO.Text & " 11:59:59 PM"
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         cmd.Parameters.Add("@Description", SqlDbType.VarChar).Value = "%" & T_Description.Text & "%"
         adp = New SqlDataAdapter(cmd)
         cmd.CommandTimeout = 450
@@ -694,8 +692,8 @@ and Orr.Entry_Date between @From and @To   "
 " and od.Employee like @Employee and o.delete_flag='0' group by sc.Category ) as Temp " + _
           " group by temp.Category"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.Add("@From", SqlDbType.VarChar).Value = DTP_From.Text & " 00:00:00 AM"
-        cmd.Parameters.Add("@To", SqlDbType.VarChar).Value = DTP_TO.Text & " 11:59:59 PM"
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         ' An empty box gives '%%', which matches every non-NULL Employee; rows with a NULL
         ' Employee never appear.
         cmd.Parameters.Add("@Employee", SqlDbType.VarChar).Value = "%" & CB_Employee.Text & "%"
@@ -732,8 +730,8 @@ and Orr.Entry_Date between @From and @To   "
 "O.O_Date between @From and @To " + _
             "order by O.I_ID asc"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.Add("@From", SqlDbType.VarChar).Value = DTP_From.Text & " 00:00:00 AM"
-        cmd.Parameters.Add("@To", SqlDbType.VarChar).Value = DTP_TO.Text & " 11:59:59 PM"
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         adp = New SqlDataAdapter(cmd)
         cmd.CommandTimeout = 450
         Dim dt As New DataTable
@@ -792,8 +790,8 @@ and Orr.Entry_Date between @From and @To   "
         ' keeps the default 30-second timeout.
         sql = " Insert into Z_Sales_Summary " & X
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.Add("@From", SqlDbType.VarChar).Value = DTP_From.Text & " 00:00:00 AM"
-        cmd.Parameters.Add("@To", SqlDbType.VarChar).Value = DTP_TO.Text & " 11:59:59 PM"
+        cmd.Parameters.AddWithValue("@From", DTP_From.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_TO.Value.Date.Add(New TimeSpan(23, 59, 59)))
         con.Open()
         cmd.ExecuteNonQuery()
         con.Close()

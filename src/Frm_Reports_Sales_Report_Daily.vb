@@ -29,8 +29,8 @@ Public Class Frm_Reports_Sales_Report_Daily
 "from Order_Return_Details ord, Clients C, Order_Return Orr, Order_Details OD where Ord.OD_ID=od.ID and orr.return_number=ord.return_number and orr.return_number <>0 and C.ID=Orr.C_ID and Orr.Entry_Date between @From and @To and ord.delete_Flag='0' and orr.branch <> '' " &
 ") temp group by temp.Counter, temp.Employee order by temp.Counter, temp.Employee"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.Add("@From", SqlDbType.VarChar).Value = DTP_Date.Text & " 00:00:00 AM"
-        cmd.Parameters.Add("@To", SqlDbType.VarChar).Value = DTP_Date.Text & " 11:59:59 PM"
+        cmd.Parameters.AddWithValue("@From", DTP_Date.Value.Date)
+        cmd.Parameters.AddWithValue("@To", DTP_Date.Value.Date.Add(New TimeSpan(23, 59, 59)))
         adp = New SqlDataAdapter(cmd)
         Dim dt As New DataTable
         adp.Fill(dt)
