@@ -520,6 +520,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
 
         ' Do...Loop Until runs at least once, so at least one payment line is needed;
         ' B_Save_Close_Click checks RowCount <> 1 first. The final new row is skipped, and the
+        ' Int16 counter limits this to 32767 lines.
         Dim a As Int16 = 0
         Do
             If Frm_Main.Counter = "Cashier" Then
