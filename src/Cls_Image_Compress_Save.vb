@@ -15,4 +15,11 @@ Public Module Cls_Image_Compress_Save
         End Using
     End Sub
 
+    ''' <summary>A copy of the image at File_Path, so the file is not kept locked while it shows.</summary>
+    Public Function Load_Image(File_Path As String) As Image
+        Using Img As Image = Image.FromFile(File_Path)
+            Return New Bitmap(Img)
+        End Using
+    End Function
+
 End Module

@@ -182,9 +182,7 @@ Partial Public Class Frm_Operations_Maintenance_Order
             ' X:\Orders\15\ring.jpg.
             Store_Directory = ConfigurationManager.AppSettings.Get("Maintenance_Order_Directory")
             Dim Old_Image As Image = PB_Gallery1.BackgroundImage
-            Using Img As Image = Image.FromFile(Store_Directory & P_ID & "\" & File_Name)
-                PB_Gallery1.BackgroundImage = New Bitmap(Img)
-            End Using
+            PB_Gallery1.BackgroundImage = Load_Image(Store_Directory & P_ID & "\" & File_Name)
             If Old_Image IsNot Nothing Then Old_Image.Dispose()
             ' The full path is kept in Directory, as it is after an upload.
             Directory = Store_Directory & P_ID & "\" & File_Name

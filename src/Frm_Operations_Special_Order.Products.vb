@@ -85,9 +85,7 @@ Partial Public Class Frm_Operations_Special_Order
             ' The image sits in the order's own folder, e.g. the setting plus "312\ring.jpg".
             Directory = ConfigurationManager.AppSettings.Get("Special_Order_Directory") & P_ID & "\" & File_Name
             Dim Old_Image As Image = PB_Gallery1.BackgroundImage
-            Using Img As Image = Image.FromFile(Directory)
-                PB_Gallery1.BackgroundImage = New Bitmap(Img)
-            End Using
+            PB_Gallery1.BackgroundImage = Load_Image(Directory)
             If Old_Image IsNot Nothing Then Old_Image.Dispose()
             PB_Gallery1.BackgroundImageLayout = ImageLayout.Stretch
         Else

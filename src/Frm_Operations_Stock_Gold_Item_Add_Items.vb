@@ -540,9 +540,7 @@ Public Class Frm_Operations_Stock_Gold_Item_Add_Items
 
     Private Sub Show_Image(File_Path As String)
         Dim Old_Image As Image = PB_Gallery1.BackgroundImage
-        Using Loaded As Image = Image.FromFile(File_Path)
-            PB_Gallery1.BackgroundImage = New Bitmap(Loaded)
-        End Using
+        PB_Gallery1.BackgroundImage = Load_Image(File_Path)
         If Old_Image IsNot Nothing Then Old_Image.Dispose()
     End Sub
     ''' <summary>

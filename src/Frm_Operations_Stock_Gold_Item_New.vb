@@ -67,12 +67,6 @@ Public Class Frm_Operations_Stock_Gold_Item_New
         cmd.Parameters.AddWithValue(Parameter_Name, If(Parameter_Value, ""))
     End Sub
 
-    Private Function Load_Image(File_Path As String) As Image
-        Using Img As Image = Image.FromFile(File_Path)
-            Return New Bitmap(Img)
-        End Using
-    End Function
-
     Private Sub CB_Category_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CB_Category.KeyPress
         ' Rejects the apostrophe (39). The same rule is applied to description, reason and ref
         ' search.

@@ -187,10 +187,7 @@ Partial Public Class Frm_Operations_Stock_Maintenance
         ' Directory and File_Name are set only once the chosen image has loaded. An unreadable
         ' choice leaves them and the picture as they were, and the error is shown.
         Try
-            Dim Loaded As Image
-            Using Img As Image = Image.FromFile(OpenFileDialog1.FileName)
-                Loaded = New Bitmap(Img)
-            End Using
+            Dim Loaded As Image = Load_Image(OpenFileDialog1.FileName)
             Directory = OpenFileDialog1.FileName
             File_Name = OpenFileDialog1.SafeFileName
 
