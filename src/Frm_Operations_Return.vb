@@ -95,9 +95,9 @@ Public Class Frm_Operations_Return
         End If
 
 
-        If Skip_Close_Confirmation <> 1 Then
-            ' Answering Yes also closes Frm_Main, with Switch_User_Flag set to 1 and the login
-            ' fields cleared.
+        ' Asked only when the form does close. Answering Yes also closes Frm_Main, with
+        ' Switch_User_Flag set to 1 and the login fields cleared.
+        If Skip_Close_Confirmation <> 1 And Not e.Cancel Then
             If MessageBox.Show("Do you want to switch off the user?", "Exit Confirmaiton", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                 Frm_Main.Switch_User_Flag = 1
                 Frm_Login.T_USER.Text = ""
@@ -225,8 +225,8 @@ Public Class Frm_Operations_Return
 
         save = 0
 
-        ' "PRINT" mode only displays an existing return. No header is inserted, and save is set to
-        ' 1 so closing does not demand a save.
+        ' "PRINT" mode only displays an existing return, the one whose Entry_Date the opener set. No
+        ' header is inserted, and save is set to 1 so closing does not demand a save.
         If Receiver <> "PRINT" Then
             ' Save_Date is the key for this whole return. The header row, every
             ' Order_Return_Details row and the numbering in Save_Return are all matched on
@@ -248,6 +248,7 @@ Public Class Frm_Operations_Return
         Else
             B_Save_Mini_Statement.Text = "Print Invoice Return"
             save = 1
+            Save_Date = Entry_Date
             load_Order_Return_Details()
             Load_Return_Sum()
         End If

@@ -27,6 +27,32 @@ Public Class ReturnsAndOrdersTests
     End Sub
 
     <Fact>
+    Public Sub Keeping_a_return_open_does_not_switch_off_the_user()
+        New_Sale("Closing Client", 74, "CL-1", Today.AddHours(9))
+        Forms.Frm_Main.OrdersReturnToolStripMenuItem.PerformClick()
+        Forms.Frm_lookUp_Invoice.T_Invoice_Number.Text = "74"
+        Forms.Frm_lookUp_Invoice.B_Search.PerformClick()
+        Using Box As New MessageBoxAnswerer(DialogResult.No, DialogResult.Yes)
+            Forms.Frm_Operations_Return.Close()
+            Assert.Contains("Are you Sure you want to Close?", Box.Texts.Single())
+        End Using
+        Assert.True(Forms.Frm_Operations_Return.Visible)
+        Assert.True(Forms.Frm_Main.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub A_return_opened_to_print_shows_its_lines_and_total()
+        Dim Returned = Today.AddHours(11)
+        Scalar("insert into Order_Return_Details (Delete_Flag,Return_Number,Invoice_Number,Entry_Date,Description,Price,Qty,Total_Price,Item_Discount,Final_Price) values ('0',3,73,@P0,'Ring',120,1,120,0,120)", Returned)
+        Dim Form = Forms.Frm_Operations_Return
+        Form.Receiver = "PRINT"
+        Form.Entry_Date = CStr(Returned)
+        Form.Show()
+        Assert.Equal("Ring", Form.DG_Return_Details(2, 0).Value.ToString())
+        Assert.Equal("120", Form.T_Total.Text)
+    End Sub
+
+    <Fact>
     Public Sub The_barcode_searches_find_todays_sales()
         New_Sale("Barcode Client", 72, "BC1", Date.Now)
         Forms.Frm_Main.RevokeClientInvoiceToolStripMenuItem.PerformClick()
