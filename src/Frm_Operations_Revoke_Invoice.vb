@@ -46,17 +46,17 @@ Public Class Frm_Operations_Revoke_Invoice
 
             ' The barcode search also applies the date range, so a barcode sold outside From/To is
             ' not found. Details link to orders by Entry_Date = O_Date.
-            sql = " select I_ID as [INVOICE#],OD.Entry_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email from Clients c, Order_Main O, Order_Details OD, Stock S where S.id=od.Stock_ID and od.ref_number =@Ref_Number  and C.ID = o.C_ID and od.Entry_Date=o.O_Date and  o.O_Date between @From_Date + ' 00:00:00 AM' and @To_Date + ' 11:59:59 PM'    order by  I_ID Desc"
+            sql = " select I_ID as [INVOICE#],OD.Entry_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email from Clients c, Order_Main O, Order_Details OD, Stock S where S.id=od.Stock_ID and od.ref_number =@Ref_Number  and C.ID = o.C_ID and od.Entry_Date=o.O_Date and o.O_Status='1' and  o.O_Date between @From_Date + ' 00:00:00 AM' and @To_Date + ' 11:59:59 PM'    order by  I_ID Desc"
 
 
         ElseIf T_Invoice_Number.Text <> "" Then
 
-            sql = " select I_ID as [INVOICE#],O_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email from Clients c, Order_Main S where  C.ID = S.C_ID and I_ID=@Invoice_Number and S.Delete_Flag='0' "
+            sql = " select I_ID as [INVOICE#],O_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email from Clients c, Order_Main S where  C.ID = S.C_ID and I_ID=@Invoice_Number and S.Delete_Flag='0' and S.O_Status='1' "
 
         Else
             ' Dates are sent as the pickers' short-date text. Appending the times widens the range
             ' to the whole of the To day.
-            sql = " select I_ID as [INVOICE#],O_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email from Clients c, Order_Main S where  C.ID = S.C_ID and O_Date between @From_Date + ' 00:00:00 AM' and @To_Date + ' 11:59:59 PM' and S.Delete_Flag='0' order by  I_ID Desc"
+            sql = " select I_ID as [INVOICE#],O_Date as [DATE],c.Name as [CLIENT],C.id,C.Mobile,C.address,account_balance,Total,Email from Clients c, Order_Main S where  C.ID = S.C_ID and O_Date between @From_Date + ' 00:00:00 AM' and @To_Date + ' 11:59:59 PM' and S.Delete_Flag='0' and S.O_Status='1' order by  I_ID Desc"
 
         End If
 
@@ -134,7 +134,8 @@ Public Class Frm_Operations_Revoke_Invoice
             Amount = DG.Item(8, DG.SelectedRows(0).Index).Value.ToString
 
 
-            ' O_status '0' marks the order revoked. The order row itself is kept.
+            ' O_status '0' marks the order revoked, and the searches above list only '1'. The
+            ' order row itself is kept.
             sql = " Update Order_Main set O_status ='0' where  I_ID =@Invoice_Number"
 
             cmd = New SqlCommand(sql, con)

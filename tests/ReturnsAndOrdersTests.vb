@@ -53,6 +53,27 @@ Public Class ReturnsAndOrdersTests
     End Sub
 
     <Fact>
+    Public Sub A_revoked_invoice_is_not_found_to_revoke_again()
+        New_Sale("Revoke Client", 75, "RV-1", Today.AddHours(9))
+        Scalar("insert into Setup_Category (Category,Delete_Flag) values ('Bracelets','0')")
+        Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Plain',ID,'0' from Setup_Category where Category='Bracelets'")
+        Scalar("update Stock set C_ID=(select ID from Setup_Category where Category='Bracelets'),Sub_Category=(select ID from Setup_Sub_Category where Sub_Category='Plain') where Ref_Number='RV-1'")
+        For Each Revoke In {True, False}
+            Forms.Frm_Main.RevokeClientInvoiceToolStripMenuItem.PerformClick()
+            Forms.Frm_Operations_Revoke_Invoice.T_Invoice_Number.Text = "75"
+            Forms.Frm_Operations_Revoke_Invoice.B_Search.PerformClick()
+            Assert.Equal(If(Revoke, 2, 1), Forms.Frm_Operations_Revoke_Invoice.DG.RowCount)
+            If Revoke Then
+                Using Box As New MessageBoxAnswerer(DialogResult.Yes, DialogResult.OK)
+                    Click_Row(Forms.Frm_Operations_Revoke_Invoice.DG)
+                    Assert.Contains("Invoice revoked successfully", Box.Texts.Last())
+                End Using
+            End If
+        Next
+        Assert.Equal("-100", Scalar("select Account_Balance from Clients where Name='Revoke Client'"))
+    End Sub
+
+    <Fact>
     Public Sub The_barcode_searches_find_todays_sales()
         New_Sale("Barcode Client", 72, "BC1", Date.Now)
         Forms.Frm_Main.RevokeClientInvoiceToolStripMenuItem.PerformClick()
@@ -124,7 +145,7 @@ Public Class ReturnsAndOrdersTests
     Private Shared Function New_Sale(Client As String, Invoice As Integer, Ref_Number As String, Sold As Date) As String
         Dim Client_ID = New_Client(Client)
         Scalar("insert into Stock (Stock_Type,Ref_Number,Description,Qty,Qty_B,Delete_Flag) values ('STOCK',@P0,'Bracelet',5,0,'0')", Ref_Number)
-        Scalar("insert into Order_Main (O_ID,I_ID,C_ID,O_Date,Total,Delete_Flag) values (@P0,@P0,@P1,@P2,100,'0')", Invoice, Client_ID, Sold)
+        Scalar("insert into Order_Main (O_ID,I_ID,C_ID,O_Date,O_Status,Total,Delete_Flag) values (@P0,@P0,@P1,@P2,'1',100,'0')", Invoice, Client_ID, Sold)
         Scalar("insert into Order_Details (O_ID,Entry_Date,Stock_ID,Ref_Number,Description,Price,Qty,Qty_R,Total_Price,Item_Discount,Final_Price,Cost_Price,Stock_Type,Weight_Gold,Delete_Flag) " &
                "select @P0,@P1,ID,Ref_Number,'Bracelet',100,1,1,100,0,100,50,'STOCK',0,'0' from Stock where Ref_Number=@P2", Invoice, Sold, Ref_Number)
         Return Scalar("select ID from Order_Details where Ref_Number=@P0", Ref_Number)
