@@ -60,7 +60,7 @@ Public Class Frm_End_Of_Day
     ''' </summary>
     Sub Move_Funds_To_Safe()
         ' Taken once so all five rows carry the same time stamp.
-        Dim Da As String = Now
+        Dim Da As Date = Now
         Dim Cashier_USD, Safe_USD, Safe_Cheques, Cashier_Cheques, Safe_Gold_18K, Safe_Gold_21K, Safe_Gold_14K, Safe_Gold_24K, Safe_Gold_995 As String
         sql = "Select top 5  Safe_Usd,Cashier_Usd,Safe_Cheques,Cashier_Cheques,Safe_Gold_18K,Safe_Gold_21K,Safe_Gold_14K,Safe_Gold_24K,Safe_Gold_995 from funds order by id desc"
         cmd = New SqlCommand(sql, con)
@@ -81,25 +81,45 @@ Public Class Frm_End_Of_Day
         Safe_Gold_14K = DG_Temp.Item(6, 0).Value.ToString
         Safe_Gold_24K = DG_Temp.Item(7, 0).Value.ToString
         Safe_Gold_995 = DG_Temp.Item(8, 0).Value.ToString
-        sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (N'" & Da & "','0','" & Cashier_USD & "','" & Cashier_USD & "','0','Cashier','Transfer Cashier to Safe',N'USD','End OF Day','1')"
+        sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (@Entry_Date,'0',@Amount,@Amount,'0','Cashier','Transfer Cashier to Safe',N'USD','End OF Day','1')"
         cmd = New SqlCommand(sql, con)
+        cmd.Parameters.AddWithValue("@Entry_Date", Da)
+        cmd.Parameters.AddWithValue("@Amount", CDbl(Cashier_USD))
         cmd.Transaction = tr
         cmd.ExecuteNonQuery()
-        sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (N'" & Da & "','" & Cashier_USD & "','0','" & Safe_USD & "','" & CDbl(Safe_USD) + CDbl(Cashier_USD) & "','Safe','Transfer Cashier to Safe',N'USD','End OF Day','2')"
+        sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (@Entry_Date,@Amount,'0',@Balance_Before,@Balance_After,'Safe','Transfer Cashier to Safe',N'USD','End OF Day','2')"
         cmd = New SqlCommand(sql, con)
+        cmd.Parameters.AddWithValue("@Entry_Date", Da)
+        cmd.Parameters.AddWithValue("@Amount", CDbl(Cashier_USD))
+        cmd.Parameters.AddWithValue("@Balance_Before", CDbl(Safe_USD))
+        cmd.Parameters.AddWithValue("@Balance_After", CDbl(Safe_USD) + CDbl(Cashier_USD))
         cmd.Transaction = tr
         cmd.ExecuteNonQuery()
-        sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (N'" & Da & "','0','" & Cashier_Cheques & "','" & Cashier_Cheques & "','0','Cashier','Transfer Cashier to Safe',N'CHEQUES','End OF Day','1')"
+        sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (@Entry_Date,'0',@Amount,@Amount,'0','Cashier','Transfer Cashier to Safe',N'CHEQUES','End OF Day','1')"
         cmd = New SqlCommand(sql, con)
+        cmd.Parameters.AddWithValue("@Entry_Date", Da)
+        cmd.Parameters.AddWithValue("@Amount", CDbl(Cashier_Cheques))
         cmd.Transaction = tr
         cmd.ExecuteNonQuery()
-        sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (N'" & Da & "','" & Cashier_Cheques & "','0','" & Safe_Cheques & "','" & CDbl(Safe_Cheques) + CDbl(Cashier_Cheques) & "','Safe','Transfer Cashier to Safe',N'CHEQUES','End OF Day','2')"
+        sql = " Insert Into Fund_Statement ( Entry_date,Debit,Credit,balance_before,balance_after,Source,Action,Account,Notes,Priority) values (@Entry_Date,@Amount,'0',@Balance_Before,@Balance_After,'Safe','Transfer Cashier to Safe',N'CHEQUES','End OF Day','2')"
         cmd = New SqlCommand(sql, con)
+        cmd.Parameters.AddWithValue("@Entry_Date", Da)
+        cmd.Parameters.AddWithValue("@Amount", CDbl(Cashier_Cheques))
+        cmd.Parameters.AddWithValue("@Balance_Before", CDbl(Safe_Cheques))
+        cmd.Parameters.AddWithValue("@Balance_After", CDbl(Safe_Cheques) + CDbl(Cashier_Cheques))
         cmd.Transaction = tr
         cmd.ExecuteNonQuery()
         ' Gold balances are copied unchanged; only cash and cheques move.
-        sql = "Insert into funds(Safe_Usd,  Safe_Gold_18K, Safe_Gold_21K, Safe_Gold_14K,Safe_Gold_24K,Safe_Gold_995, Cashier_Usd,Safe_Cheques,Cashier_Cheques,Last_modified,Modified_By) values ('" & CDbl(Safe_USD) + CDbl(Cashier_USD) & "','" & Safe_Gold_18K & "','" & Safe_Gold_21K & "','" & Safe_Gold_14K & "','" & Safe_Gold_24K & "','" & Safe_Gold_995 & "','0','" & CDbl(Safe_Cheques) + CDbl(Cashier_Cheques) & "','0','" & Da & "',@Modified_By)"
+        sql = "Insert into funds(Safe_Usd,  Safe_Gold_18K, Safe_Gold_21K, Safe_Gold_14K,Safe_Gold_24K,Safe_Gold_995, Cashier_Usd,Safe_Cheques,Cashier_Cheques,Last_modified,Modified_By) values (@Safe_Usd,@Safe_Gold_18K,@Safe_Gold_21K,@Safe_Gold_14K,@Safe_Gold_24K,@Safe_Gold_995,'0',@Safe_Cheques,'0',@Last_Modified,@Modified_By)"
         cmd = New SqlCommand(sql, con)
+        cmd.Parameters.AddWithValue("@Safe_Usd", CDbl(Safe_USD) + CDbl(Cashier_USD))
+        cmd.Parameters.AddWithValue("@Safe_Gold_18K", CDbl(Safe_Gold_18K))
+        cmd.Parameters.AddWithValue("@Safe_Gold_21K", CDbl(Safe_Gold_21K))
+        cmd.Parameters.AddWithValue("@Safe_Gold_14K", CDbl(Safe_Gold_14K))
+        cmd.Parameters.AddWithValue("@Safe_Gold_24K", CDbl(Safe_Gold_24K))
+        cmd.Parameters.AddWithValue("@Safe_Gold_995", CDbl(Safe_Gold_995))
+        cmd.Parameters.AddWithValue("@Safe_Cheques", CDbl(Safe_Cheques) + CDbl(Cashier_Cheques))
+        cmd.Parameters.AddWithValue("@Last_Modified", Da)
         cmd.Parameters.AddWithValue("@Modified_By", Frm_Login.T_USER.Text.ToUpper)
         cmd.Transaction = tr
         cmd.ExecuteNonQuery()
