@@ -71,8 +71,50 @@ Public Class Frm_Accounts_Supplier_Payment
     End Sub
 
     ''' <summary>
+    ''' Gives back to its bank account the amount of a listed row charged to one at Add time, with a
+    ''' matching Bank_History entry. Rows with A_ID "0" or none are left alone.
+    ''' </summary>
+    Private Sub Reverse_Bank_Line(ByVal Row As Integer)
+        Dim Line_A_ID As String = DG_PMT.Item(11, Row).Value.ToString
+        If Line_A_ID = "0" Or Line_A_ID = "" Then Exit Sub
+        Dim Line_Amount As String = DG_PMT.Item(6, Row).Value.ToString
+
+        sql = " Select Balance from Setup_accounts where ID =@A_ID"
+        cmd = New SqlClient.SqlCommand(sql, con)
+        Add_Parameter("@A_ID", Line_A_ID)
+        adp = New SqlClient.SqlDataAdapter(cmd)
+        Dim dt As DataTable = New DataTable
+        con.Open()
+        adp.Fill(dt)
+        con.Close()
+        Dim Line_Balance_Before As String = dt.Rows(0)(0).ToString
+        Dim Line_Balance_After As String = CDbl(Line_Balance_Before) + CDbl(Line_Amount)
+
+        sql = " Insert Into Bank_History ( Entry_date,Debit,Credit,balance_before,balance_after,Reference,S_ID,R_ID,A_ID) values (@Entry_Date,@Debit,'0',@Balance_Before,@Balance_After,'Supplier PV',@S_ID,@R_ID,@A_ID)"
+        cmd = New SqlClient.SqlCommand(sql, con)
+        Add_Parameter("@Entry_Date", DTP_Entry_Date.Text)
+        Add_Parameter("@Debit", Line_Amount)
+        Add_Parameter("@Balance_Before", Line_Balance_Before)
+        Add_Parameter("@Balance_After", Line_Balance_After)
+        Add_Parameter("@S_ID", T_S_ID.Text)
+        Add_Parameter("@R_ID", T_Receipt_Number.Text)
+        Add_Parameter("@A_ID", Line_A_ID)
+        con.Open()
+        cmd.ExecuteNonQuery()
+        con.Close()
+
+        sql = " Update Setup_accounts set Balance = @Balance where ID =@A_ID"
+        cmd = New SqlClient.SqlCommand(sql, con)
+        Add_Parameter("@Balance", Line_Balance_After)
+        Add_Parameter("@A_ID", Line_A_ID)
+        con.Open()
+        cmd.ExecuteNonQuery()
+        con.Close()
+    End Sub
+
+    ''' <summary>
     ''' Closing an unsaved voucher soft-deletes every row already inserted by Add, so those rows
-    ''' never get a receipt number. Bank account charges made at Add time are not reversed here.
+    ''' never get a receipt number, and gives bank account charges made at Add time back.
     ''' </summary>
     Private Sub Frm_Accounts_Supplier_Payment_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If save <> 1 Then
@@ -94,6 +136,7 @@ Public Class Frm_Accounts_Supplier_Payment
                     con.Open()
                     cmd.ExecuteNonQuery()
                     con.Close()
+                    Reverse_Bank_Line(Counter)
 
                     ' Example: three payment rows give RowCount 4, so IDs are read from rows 0 to
                     ' 2 and the empty new row is skipped.
@@ -641,7 +684,7 @@ Public Class Frm_Accounts_Supplier_Payment
             MsgBox("Gold Amount Deducted, and Payment amount is mandatory", vbInformation, "")
         ElseIf (RB_Cheque.Checked = True Or RB_Gold_Cheque.Checked = True) And (T_ChequeNum.Text = "" Or CB_Bank.Text = "") Then
             MsgBox("Checque details are mandatory", vbInformation, "")
-        ElseIf RB_Bank_Account.Checked = True And CB_Account.Text = "" And RB_Cheque.Checked = True Then
+        ElseIf RB_Bank_Account.Checked = True And CB_Account.Text = "" And (RB_Cheque.Checked = True Or RB_Gold_Cheque.Checked = True) Then
             MsgBox("Bank Account is mandatory", vbInformation, "")
         Else
 
@@ -752,9 +795,9 @@ Public Class Frm_Accounts_Supplier_Payment
                         '@ Retreive DATA
                         sql = " Select Balance from Setup_accounts where ID =@A_ID"
                         ' The bank account is charged when the row is added, not at Save. A later
-                        ' soft delete, on close or from the grid, changes only
-                        ' Supplier_Payment_Details. Example: a balance of 5,000 and a cheque of
-                        ' 150 leave 4,850.
+                        ' soft delete, on close or from the grid, gives it back through
+                        ' Reverse_Bank_Line. Example: a balance of 5,000 and a cheque of 150 leave
+                        ' 4,850.
                         cmd = New SqlClient.SqlCommand(sql, con)
                         ' A_ID was set when the account was picked in CB_Account.
                         Add_Parameter("@A_ID", A_ID)
@@ -1007,8 +1050,8 @@ Public Class Frm_Accounts_Supplier_Payment
 
     ''' <summary>
     ''' Any content click on a data row, not only on the DELETE button, asks for confirmation; the
-    ''' empty new row is ignored. The delete is a soft delete, and load_grid then recomputes the
-    ''' totals.
+    ''' empty new row is ignored. The delete is a soft delete that gives a bank account charge back,
+    ''' and load_grid then recomputes the totals.
     ''' </summary>
     Private Sub DG_PMT_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DG_PMT.CellContentClick
         If DG_PMT.SelectedRows(0).Index <> DG_PMT.RowCount - 1 Then
@@ -1029,6 +1072,7 @@ Public Class Frm_Accounts_Supplier_Payment
                     con.Open()
                     cmd.ExecuteNonQuery()
                     con.Close()
+                    Reverse_Bank_Line(DG_PMT.SelectedRows(0).Index)
                     load_grid()
 
                 Catch

@@ -185,6 +185,44 @@ Public Class PaymentVoucherTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub A_supplier_PV_bank_line_needs_its_account_and_goes_back_to_it_when_taken_off_or_left_unsaved()
+        New_Supplier("Bank House")
+        Scalar("insert into Setup_Accounts (Account,Balance,Delete_Flag) values ('Supplier Bank',500,'0')")
+        Dim Bank = "select Balance from Setup_Accounts where Account='Supplier Bank'"
+        Sign_In()
+
+        Dim Voucher = Open_Supplier_PV("Bank House")
+        Voucher.RB_Bank_Account.Checked = True
+        Voucher.RB_Gold_Cheque.Checked = True
+        Voucher.T_AMOUNT_usd.Text = "100"
+        Voucher.T_Amount_Gold.Text = "2"
+        Voucher.T_ChequeNum.Text = "5566"
+        Voucher.CB_Bank.Text = "Test Bank"
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Voucher.B_Add.PerformClick()
+            Assert.Contains("Bank Account is mandatory", Box.Texts.Single())
+        End Using
+        Assert.Equal(1, Voucher.DG_PMT.RowCount)
+        Voucher.CB_Account.SelectedItem = "Supplier Bank"
+        Voucher.B_Add.PerformClick()
+        Voucher.RB_Cheque.Checked = True
+        Voucher.T_AMOUNT_usd.Text = "50"
+        Voucher.T_ChequeNum.Text = "5567"
+        Voucher.CB_Bank.Text = "Test Bank"
+        Voucher.B_Add.PerformClick()
+        Assert.Equal(350.0, CDbl(Scalar(Bank)))
+
+        ' The 100 line is taken off, then the voucher is closed unsaved: both go back to the bank.
+        Using Box As New MessageBoxAnswerer(DialogResult.Yes)
+            Click(Voucher.DG_PMT)
+        End Using
+        Assert.Equal(2, Voucher.DG_PMT.RowCount)
+        Assert.Equal(450.0, CDbl(Scalar(Bank)))
+        Voucher.Close()
+        Assert.Equal(500.0, CDbl(Scalar(Bank)))
+    End Sub
+
     Friend Shared Function New_Client(Name As String, Balance As Double) As String
         Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr',@P0,@P1,'70111222','Beirut','0','0')", Name, Balance)
         Scalar("update Exchange_Rates set LBP_Rate_Buy=90000, LBP_Rate_Sell=90000, Gold_Buying_18K=60, Gold_Buying_18K_Real=65")
@@ -230,11 +268,7 @@ Public Class PaymentVoucherTests
 
     ''' <summary>Suppliers > New Payment Voucher in cash from the cashier; returns its number.</summary>
     Friend Shared Function Supplier_PV(Supplier As String, Amount As Double) As String
-        Next_Second()
-        Forms.Frm_Main.NewPaymentVoucherToolStripMenuItem.PerformClick()
-        Forms.Frm_LookUp.T_LookUp.Text = Supplier
-        Forms.Frm_LookUp.B_Search.PerformClick()
-        Dim Voucher = Forms.Frm_Accounts_Supplier_Payment
+        Dim Voucher = Open_Supplier_PV(Supplier)
         Voucher.RB_Cashier.Checked = True
         Voucher.RB_Cash.Checked = True
         Voucher.T_AMOUNT_usd.Text = CStr(Amount)
@@ -243,6 +277,15 @@ Public Class PaymentVoucherTests
             Voucher.B_Save_Close.PerformClick()
         End Using
         Return Scalar("select max(Receipt_Number) from Supplier_Payment_Details")
+    End Function
+
+    ''' <summary>Suppliers > New Payment Voucher for the supplier named.</summary>
+    Private Shared Function Open_Supplier_PV(Supplier As String) As Global.SyriLix.Frm_Accounts_Supplier_Payment
+        Next_Second()
+        Forms.Frm_Main.NewPaymentVoucherToolStripMenuItem.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = Supplier
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Return Forms.Frm_Accounts_Supplier_Payment
     End Function
 
     ''' <summary>The Buy toolbar button: 10 g of 18K for 600, printed.</summary>
