@@ -871,6 +871,9 @@ Public Class Frm_Accounts_Client_Payment_Voucher
         Else
             B_Save_Close.Visible = False
         End If
+        ' Save_Payment stamps every line with the one Source and pays from it, so the source stays
+        ' as it is while lines are listed.
+        GB_Payment_Source.Enabled = DG_PMT.Rows.Count = 1 And Frm_Login.T_Access_Right.Text <> "0"
 
     End Sub
     Sub Clear_Boxes()

@@ -1028,6 +1028,9 @@ Public Class Frm_Accounts_Supplier_Payment
         temp = T_Total_USD.Text
 
         If DG_PMT.Rows.Count <> 1 Then B_Save_Close.Visible = True Else B_Save_Close.Visible = False
+        ' Save_Payment stamps every row with the one Source and pays from it, so the source stays
+        ' as it is while rows are listed.
+        GB_Payment_Source.Enabled = DG_PMT.Rows.Count = 1 And Frm_Login.T_Access_Right.Text <> "0"
     End Sub
     Public Sub Clear_Boxes()
         '@ Clear Text Boxes After Adding new Raw until Save or Close

@@ -223,6 +223,42 @@ Public Class PaymentVoucherTests
         Assert.Equal(500.0, CDbl(Scalar(Bank)))
     End Sub
 
+    <Fact>
+    Public Sub A_supplier_or_client_PV_keeps_the_source_of_its_listed_lines_and_pays_them_from_it()
+        New_Supplier("Safe House")
+        New_Client("Safe Client", 0)
+        Scalar("update Funds set Safe_Usd=1000")
+        Dim Safe = "select top 1 Safe_Usd from Funds order by ID desc"
+        Sign_In()
+
+        Dim Voucher = Open_Supplier_PV("Safe House")
+        Voucher.RB_Safe.Checked = True
+        Voucher.RB_Cash.Checked = True
+        Voucher.T_AMOUNT_usd.Text = "200"
+        Voucher.B_Add.PerformClick()
+        ' A listed line fixes the source, so the bank account cannot be picked for it.
+        Assert.False(Voucher.GB_Payment_Source.Enabled)
+        Using Box As New MessageBoxAnswerer(DialogResult.No)
+            Voucher.B_Save_Close.PerformClick()
+        End Using
+        Assert.Equal(800.0, CDbl(Scalar(Safe)))
+
+        Next_Second()
+        Forms.Frm_Main.NewPaymentVoucherToolStripMenuItem1.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = "Safe Client"
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Dim Client_Voucher = Forms.Frm_Accounts_Client_Payment_Voucher
+        Client_Voucher.RB_Safe.Checked = True
+        Client_Voucher.RB_Cash.Checked = True
+        Client_Voucher.T_AMOUNT_usd.Text = "300"
+        Client_Voucher.B_Add.PerformClick()
+        Assert.False(Client_Voucher.GB_Payment_Source.Enabled)
+        Using Box As New MessageBoxAnswerer(DialogResult.No)
+            Client_Voucher.B_Save_Close.PerformClick()
+        End Using
+        Assert.Equal(500.0, CDbl(Scalar(Safe)))
+    End Sub
+
     Friend Shared Function New_Client(Name As String, Balance As Double) As String
         Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr',@P0,@P1,'70111222','Beirut','0','0')", Name, Balance)
         Scalar("update Exchange_Rates set LBP_Rate_Buy=90000, LBP_Rate_Sell=90000, Gold_Buying_18K=60, Gold_Buying_18K_Real=65")
