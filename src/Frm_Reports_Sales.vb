@@ -476,7 +476,7 @@ and Orr.Entry_Date between @From and @To   "
                 cmd.Parameters.Add("@Cost_Price", SqlDbType.NVarChar).Value = DG.Item(13, i).Value.ToString
                 cmd.Parameters.Add("@Selling_Price", SqlDbType.NVarChar).Value = DG.Item(11, i).Value.ToString
                 cmd.Parameters.Add("@Revenue", SqlDbType.NVarChar).Value = DG.Item(14, i).Value.ToString
-                cmd.Parameters.Add("@Employee", SqlDbType.NVarChar).Value = DG.Item(18, i).Value.ToString
+                cmd.Parameters.Add("@Employee", SqlDbType.NVarChar).Value = DG.Item(17, i).Value.ToString
             ElseIf Receiver = "Sales Groups" Then
                 cmd.Parameters.Add("@Description", SqlDbType.NVarChar).Value = DG.Item(1, i).Value.ToString
                 cmd.Parameters.Add("@Qty", SqlDbType.NVarChar).Value = DG.Item(2, i).Value.ToString
@@ -642,7 +642,7 @@ and Orr.Entry_Date between @From and @To   "
         End If
         Try
             If Receiver = "Sales Details" Then
-                C_ID = DG.Item(19, DG.SelectedRows(0).Index).Value.ToString
+                C_ID = DG.Item(18, DG.SelectedRows(0).Index).Value.ToString
                 P_Option.Visible = True
             End If
         Catch
@@ -654,12 +654,12 @@ and Orr.Entry_Date between @From and @To   "
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Frm_Accounts_Client_Statement.Receiver = "Sales Report"
-        Frm_Accounts_Client_Statement.T_Client_ID.Text = DG.Item(19, DG.SelectedRows(0).Index).Value.ToString
+        Frm_Accounts_Client_Statement.T_Client_ID.Text = DG.Item(18, DG.SelectedRows(0).Index).Value.ToString
         Frm_Accounts_Client_Statement.T_NAME.Text = DG.Item(2, DG.SelectedRows(0).Index).Value.ToString
         ' The balance is read through DG_Drop; a client ID with no row makes Item(0, 0) fail.
         sql = "Select Account_Balance from Clients C where Id=@ID"
         cmd = New SqlCommand(sql, con)
-        cmd.Parameters.Add("@ID", SqlDbType.VarChar).Value = DG.Item(19, DG.SelectedRows(0).Index).Value.ToString
+        cmd.Parameters.Add("@ID", SqlDbType.VarChar).Value = DG.Item(18, DG.SelectedRows(0).Index).Value.ToString
         adp = New SqlDataAdapter(cmd)
         Dim dt2 As New DataTable
         con.Open()

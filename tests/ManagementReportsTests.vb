@@ -1,6 +1,7 @@
 ''' <summary>
-''' The Adjustments Report, Gold Stock Movement's two prints, the Gold Stock Summary's print and
-''' the Sales Summary, opened from Frm_Main's menus against the SQL Server stand-in.
+''' The Adjustments Report, Gold Stock Movement's two prints, the Gold Stock Summary's print, the
+''' Sales Report's views and the Client Details report, opened from Frm_Main's menus against the
+''' SQL Server stand-in.
 ''' </summary>
 Public Class ManagementReportsTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
@@ -97,6 +98,29 @@ Public Class ManagementReportsTests
         Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
         Forms.Frm_Reports_Sales.B_Load_Sales_Summary.PerformClick()
         Assert.Equal(Format(2000, "Standard"), Forms.Frm_Reports_Sales.T_Total_Sales.Text)
+    End Sub
+
+    <Fact>
+    Public Sub A_sales_detail_row_opens_its_clients_statement_and_prints_its_employee()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Detail Client',250,'70111222','Beirut','0','0')")
+        Dim Client = Scalar("select ID from Clients where Name='Detail Client'")
+        Dim Sold = Now.AddDays(-10)
+        Scalar("insert into Order_Main (O_ID,I_ID,O_Date,C_ID,Employee,Delete_Flag) values (1,1,@P0,@P1,'ALI','0')", Sold, Client)
+        Scalar("insert into Order_Details (O_ID,Entry_Date,Ref_Number,Description,Price,Qty,Total_Price,Item_Discount,Final_Price,Cost_Price,Cost_Price_Gram,Weight_Gold,Stock_Type,Employee,Delete_Flag) values (1,@P0,'R1','Ring',500,1,500,0,500,2,40,10,'GOLD STOCK','ALI','0')", Sold)
+        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Reports_Sales
+        Form.DTP_From.Value = Sold
+        Form.DTP_TO.Value = Sold
+        Form.B_Load_Details.PerformClick()
+        Form.DG.CurrentCell = Form.DG(0, 0)
+        Form.DG.Rows(0).Selected = True
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.DG, {New DataGridViewCellEventArgs(0, 0)})
+        Assert.True(Form.P_Option.Visible)
+        Form.Button1.PerformClick()
+        Assert.Equal({Client, "Detail Client"}, {Forms.Frm_Accounts_Client_Statement.T_Client_ID.Text, Forms.Frm_Accounts_Client_Statement.T_NAME.Text})
+
+        Form.B_Print.PerformClick()
+        Assert.Equal("Ring ALI", Scalar("select Description+' '+Employee from Z_Sales"))
     End Sub
 
     ''' <summary>Z_Stock's rows as the prints read them: ref, description, sub-category, source, quantities, weights and user, each dated today.</summary>
