@@ -678,16 +678,16 @@ and Orr.Entry_Date between @From and @To   "
         sql = "select temp.Category,Sum(Temp.Price) as [Price],Sum(Temp.Gold) as [Gold] from " + _
             "(select  sc.Category,'Gold' as [Type], Sum(od.Final_Price) as [Price],Sum(Weight_Gold) as [Gold]" + _
             " from Order_Main O, Order_Details OD,Clients C, Setup_Category SC where Sc.id=od.CT_ID and C.ID=O.C_ID and  " + _
-            "OD.Entry_Date=O.O_Date  and od.Employee like @Employee and Od.Entry_Date between @From and @To and Stock_Type='GOLD STOCK' " + _
+            "OD.Entry_Date=O.O_Date and od.O_ID=o.O_ID and od.Employee like @Employee and Od.Entry_Date between @From and @To and Stock_Type='GOLD STOCK' " + _
     "and od.delete_flag='0' and o.delete_flag='0' group by sc.Category" + _
            " Union All select  Category,'Diamond' , Sum(od.Final_Price),Sum(od.Weight_Gold)   " + _
-           "from Order_Main O, Order_Details OD,Clients C , Setup_Category SC where Sc.id=od.CT_ID and  C.ID=O.C_ID and  OD.Entry_Date=O.O_Date " + _
+           "from Order_Main O, Order_Details OD,Clients C , Setup_Category SC where Sc.id=od.CT_ID and  C.ID=O.C_ID and  OD.Entry_Date=O.O_Date and od.O_ID=o.O_ID " + _
 "and od.delete_flag='0' and Od.Entry_Date between @From and @To and Stock_Type='STOCK' " + _
 "and od.Employee like @Employee and o.delete_flag='0' group by sc.Category" + _
                  " UNION ALL  Select Category, 'Return' , Sum(ord.Final_Price)*-1,Sum(od.Weight_Gold)*-1  from Order_Main O,Order_Return_Details ord, Order_Details OD,Clients C,Order_Return Orr , Setup_Category SC" + _
             " where ord.delete_flag='0' and Sc.id=od.CT_ID and " + _
 " orr.return_number=ord.return_number and orr.return_number <>0 and ord.OD_ID=od.id and C.ID=O.C_ID" + _
-" and  OD.Entry_Date=O.O_Date and od.delete_flag='0' " + _
+" and  OD.Entry_Date=O.O_Date and od.O_ID=o.O_ID and od.delete_flag='0' " + _
 " and Orr.Entry_Date between @From and @To  " + _
 " and od.Employee like @Employee and o.delete_flag='0' group by sc.Category ) as Temp " + _
           " group by temp.Category"

@@ -123,6 +123,25 @@ Public Class ManagementReportsTests
         Assert.Equal("Ring ALI", Scalar("select Description+' '+Employee from Z_Sales"))
     End Sub
 
+    <Fact>
+    Public Sub The_sales_category_view_counts_each_line_once_when_orders_share_a_date()
+        Scalar("insert into Clients (Name,Account_Balance,Delete_Flag) values ('Category Client',0,'0')")
+        Scalar("insert into Setup_Category (Category,Other_Flag,Delete_Flag) values ('Bracelets','0','0')")
+        Dim Sold = Now.AddDays(-11)
+        ' Two orders of the same moment, a 500 and a 300 bracelet.
+        For Each Order In {1, 2}
+            Scalar("insert into Order_Main (O_ID,I_ID,O_Date,C_ID,Delete_Flag) select @P0,@P0,@P1,ID,'0' from Clients where Name='Category Client'", Order, Sold)
+            Scalar("insert into Order_Details (O_ID,Entry_Date,Description,Qty,Final_Price,Weight_Gold,CT_ID,Stock_Type,Employee,Delete_Flag) select @P0,@P1,'Bracelet',1,@P2,@P3,ID,'GOLD STOCK','ALI','0' from Setup_Category where Category='Bracelets'", Order, Sold, {500, 300}(Order - 1), {5, 3}(Order - 1))
+        Next
+        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Reports_Sales
+        Form.DTP_From.Value = Sold
+        Form.DTP_TO.Value = Sold
+        Form.Button2.PerformClick()
+        Dim Row = CType(Form.DG.DataSource, DataTable).Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"Bracelets", "800", "8"}, {Row("Category"), Row("Price"), Row("Gold")}.Select(Function(Value) Value.ToString()))
+    End Sub
+
     ''' <summary>Z_Stock's rows as the prints read them: ref, description, sub-category, source, quantities, weights and user, each dated today.</summary>
     Private Shared Function Printed() As IEnumerable(Of String)
         Dim Rows = Table("select * from Z_Stock").Rows.Cast(Of DataRow).ToList()
