@@ -142,6 +142,29 @@ Public Class ManagementReportsTests
         Assert.Equal({"Bracelets", "800", "8"}, {Row("Category"), Row("Price"), Row("Gold")}.Select(Function(Value) Value.ToString()))
     End Sub
 
+    <Fact>
+    Public Sub A_clients_gold_line_of_two_pieces_costs_its_weight_once_when_a_description_is_given()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Pair Client',0,'70333444','Beirut','0','0')")
+        Dim Sold = Now.AddDays(-12)
+        ' A pair of earrings of 10 g in all, sold for 500 at 2 + 40 of cost a gram: cost 420, revenue 80.
+        Scalar("insert into Order_Main (O_ID,I_ID,O_Date,C_ID,Employee,Delete_Flag) select 1,1,@P0,ID,'ALI','0' from Clients where Name='Pair Client'", Sold)
+        Scalar("insert into Order_Details (O_ID,Entry_Date,Ref_Number,Description,Price,Qty,Total_Price,Item_Discount,Final_Price,Cost_Price,Cost_Price_Gram,Weight_Gold,Stock_Type,Employee,Delete_Flag) values (1,@P0,'E1','Earrings',500,2,500,0,500,2,40,10,'GOLD STOCK','ALI','0')", Sold)
+        Forms.Frm_Main.ClientDetailsToolStripMenuItem.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = "Pair Client"
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Dim Form = Forms.Frm_Report_Client_Details
+        Form.DTP_From.Value = Sold
+        Form.DTP_TO.Value = Sold
+        Form.T_Description.Text = "Earring"
+        For Each Choice In {Form.RB_All_Stock, Form.RB_Gold_Items}
+            Choice.Checked = True
+            Form.B_Load_Details.PerformClick()
+            Dim Row = CType(Form.DG.DataSource, DataTable).Rows.Cast(Of DataRow).Single()
+            Assert.Equal({"420", "80"}, {Row("CostPrice"), Row("Revenue")}.Select(Function(Value) Value.ToString()))
+            Assert.Equal({"420.00", "80"}, {Form.T_Total_Costs.Text, Form.T_Total_Revenue.Text})
+        Next
+    End Sub
+
     ''' <summary>Z_Stock's rows as the prints read them: ref, description, sub-category, source, quantities, weights and user, each dated today.</summary>
     Private Shared Function Printed() As IEnumerable(Of String)
         Dim Rows = Table("select * from Z_Stock").Rows.Cast(Of DataRow).ToList()
