@@ -143,6 +143,46 @@ Public Class ManagementReportsTests
     End Sub
 
     <Fact>
+    Public Sub The_sales_others_view_finds_a_gold_sale_by_its_category()
+        Scalar("insert into Clients (Name,Account_Balance,Delete_Flag) values ('Charm Client',0,'0')")
+        Scalar("insert into Setup_Category (Category,Other_Flag,Delete_Flag) values ('Pendants','0','0'), ('Charms','1','0')")
+        Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Charm',ID,'0' from Setup_Category where Category='Charms'")
+        Dim Sold = Now.AddDays(-13)
+        Scalar("insert into Order_Main (O_ID,I_ID,O_Date,C_ID,Delete_Flag) select 41,41,@P0,ID,'0' from Clients where Name='Charm Client'", Sold)
+        Scalar("insert into Order_Details (O_ID,Entry_Date,Description,Price,Qty,Total_Price,Item_Discount,Final_Price,Cost_Price,Cost_Price_Gram,Weight_Gold,CT_ID,SC_ID,Stock_Type,Delete_Flag) " &
+               "select 41,@P0,'Charm',200,1,200,0,200,1,10,4,SSC.C_ID,SSC.ID,'GOLD STOCK','0' from Setup_Sub_Category SSC where Sub_Category='Charm'", Sold)
+        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Reports_Sales
+        Form.DTP_From.Value = Sold
+        Form.DTP_TO.Value = Sold
+        Form.RB_Others.Checked = True
+        Form.B_Load_Details.PerformClick()
+        Assert.Equal("Charm", CType(Form.DG.DataSource, DataTable).Rows.Cast(Of DataRow).Single()("Description"))
+        Assert.Equal("200.00", Form.T_Total_Sales.Text)
+    End Sub
+
+    <Fact>
+    Public Sub The_sales_per_month_view_nets_a_stock_return_out_of_its_month()
+        Scalar("insert into Clients (Name,Account_Balance,Delete_Flag) values ('Month Client',0,'0')")
+        Scalar("insert into Setup_Category (Category,Other_Flag,Delete_Flag) values ('Anklets','0','0'), ('Brooches','1','0')")
+        Dim Sold = Now.AddDays(-14)
+        Scalar("insert into Order_Main (O_ID,I_ID,O_Date,C_ID,Delete_Flag) select 51,51,@P0,ID,'0' from Clients where Name='Month Client'", Sold)
+        ' Gold, stock and other sales of one day; the stock piece of 300 comes back the same day.
+        For Each Line In {({"Anklets", "GOLD STOCK", "500"}), ({"Anklets", "STOCK", "300"}), ({"Brooches", "GOLD STOCK", "200"})}
+            Scalar("insert into Order_Details (O_ID,Entry_Date,Description,Qty,Final_Price,Cost_Price,Cost_Price_Gram,Weight_Gold,CT_ID,SC_ID,Stock_Type,Delete_Flag) select 51,@P0,@P1,1,@P3,100,0,1,ID,0,@P2,'0' from Setup_Category where Category=@P1", Sold, Line(0), Line(1), Line(2))
+        Next
+        Scalar("insert into Order_Return (Return_Number,Invoice_Number,Entry_Date,Branch) values (1,51,@P0,'')", Sold)
+        Scalar("insert into Order_Return_Details (Return_Number,Invoice_Number,Qty,Final_Price,Total_Cost,OD_ID,Branch,Delete_Flag) select 1,51,1,300,100,ID,'','0' from Order_Details where O_ID=51 and Stock_Type='STOCK'")
+        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Reports_Sales
+        Form.DTP_From.Value = Sold
+        Form.DTP_TO.Value = Sold
+        Form.Button4.PerformClick()
+        Dim Row = CType(Form.DG.DataSource, DataTable).Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"500", "0", "200"}, {Row("Gold Sales"), Row("Diamonds Sales"), Row("Other Sales")}.Select(Function(Value) Value.ToString()))
+    End Sub
+
+    <Fact>
     Public Sub A_clients_gold_line_of_two_pieces_costs_its_weight_once_when_a_description_is_given()
         Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Pair Client',0,'70333444','Beirut','0','0')")
         Dim Sold = Now.AddDays(-12)
