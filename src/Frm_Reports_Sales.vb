@@ -443,9 +443,10 @@ and Orr.Entry_Date between @From and @To   "
         con.Open()
         cmd.ExecuteNonQuery()
         con.Close()
-        ' The loop stops before the last row, which is the grid's blank new row.
+        ' The loop stops before the last row, which is the grid's blank new row, so an empty view
+        ' writes no row.
         Dim i As Short = 0
-        Do
+        Do While i < DG.Rows.Count - 1
             If Receiver = "Sales Details" Then
                 ' Each row repeats the four totals alongside its own values, so the report can
                 ' read them from any row.
@@ -496,7 +497,7 @@ and Orr.Entry_Date between @From and @To   "
             cmd.ExecuteNonQuery()
             con.Close()
             i = i + 1
-        Loop Until i = DG.Rows.Count - 1
+        Loop
         ' Only Sales Details opens a print form, and it is also the only loader that makes B_Print
         ' visible.
         If Receiver = "Sales Details" Then

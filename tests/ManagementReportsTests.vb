@@ -124,6 +124,18 @@ Public Class ManagementReportsTests
     End Sub
 
     <Fact>
+    Public Sub Printing_the_sales_details_of_a_period_without_sales_prints_an_empty_report()
+        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Reports_Sales
+        Form.DTP_From.Value = New Date(2001, 1, 1)
+        Form.DTP_TO.Value = New Date(2001, 1, 31)
+        Form.B_Load_Details.PerformClick()
+        Form.B_Print.PerformClick()
+        Assert.True(Forms.Frm_Print_Sales_Report.Visible)
+        Assert.Equal("0", Scalar("select count(*) from Z_Sales"))
+    End Sub
+
+    <Fact>
     Public Sub The_sales_category_view_counts_each_line_once_when_orders_share_a_date()
         Scalar("insert into Clients (Name,Account_Balance,Delete_Flag) values ('Category Client',0,'0')")
         Scalar("insert into Setup_Category (Category,Other_Flag,Delete_Flag) values ('Bracelets','0','0')")
