@@ -144,18 +144,19 @@ Public Class Frm_Reports_Gold_Stock_Movement
         ' The placeholder row always exists, so Rows(0) is there even for an empty result. This
         ' line only clears the default selection of the first row.
         DG.Rows(0).Selected = False
-        ' A RowCount of 1 means only the placeholder row is present. Returning here leaves the
-        ' totals from the previous load on screen.
-        If DG.RowCount = 1 Then
-            Return
-        End If
-        Dim i As Integer = 0
         ' The totals restart at zero on each load and are kept as text, and each pass parses them
         ' back with CDbl.
         T_QTY.Text = "0"
         T_Qty_B.Text = "0"
         T_Weight_Gold.Text = "0"
         T_Weight_Gold_B.Text = "0"
+        T_Qty_Total.Text = "0"
+        T_Weight_Gold_Total.Text = "0"
+        ' A RowCount of 1 means only the placeholder row is present, so the totals stay at zero.
+        If DG.RowCount = 1 Then
+            Return
+        End If
+        Dim i As Integer = 0
 
 
         ' Column 0 is the designer's image column, so the bound columns start at 1: 1 is
@@ -304,7 +305,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
             If Temp = "" Then
 
                 Dim j As Int16 = 0
-                Do
+                Do While j < DG.Rows.Count - 1
 
                     ' Each @V name carries a grid column index, so @V8 is column 8 of row j: the
                     ' image column and Image_File_Directory come first, so Ref_Number is column 2.
@@ -325,12 +326,12 @@ Public Class Frm_Reports_Gold_Stock_Movement
                     cmd.ExecuteNonQuery()
                     con.Close()
                     j += 1
-                Loop Until j = DG.Rows.Count - 1
+                Loop
                 Frm_Print_Stock_Gold_Movement_Showroom.Show()
 
             Else
                 Dim j As Int16 = 0
-                Do
+                Do While j < DG.Rows.Count - 1
 
                     ' This branch binds the same grid columns as the other one, but Qty_B and
                     ' Weight_Gold_B come before Entry_Date and Employee in the column list, as the
@@ -351,7 +352,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
                     cmd.ExecuteNonQuery()
                     con.Close()
                     j += 1
-                Loop Until j = DG.Rows.Count - 1
+                Loop
                 Frm_Print_Gold_Stock_Movement.Show()
             End If
         ElseIf RB_Diamond.Checked = True Then
@@ -383,6 +384,13 @@ Public Class Frm_Reports_Gold_Stock_Movement
             DG.DataSource = dt
             DG.Rows(0).Selected = False
             DG.Columns(0).Width = 150
+            ' The diamond view resets the boxes to zero and adds nothing to them.
+            T_QTY.Text = "0"
+            T_Qty_B.Text = "0"
+            T_Weight_Gold.Text = "0"
+            T_Weight_Gold_B.Text = "0"
+            T_Qty_Total.Text = "0"
+            T_Weight_Gold_Total.Text = "0"
 
 
             If DG.RowCount = 1 Then
@@ -406,11 +414,6 @@ Public Class Frm_Reports_Gold_Stock_Movement
 
             Dim Column As DataGridViewImageColumn = DG.Columns(0)
             Column.ImageLayout = DataGridViewImageCellLayout.Stretch
-            ' The diamond view resets the boxes to zero and adds nothing to them.
-            T_QTY.Text = "0"
-            T_Qty_B.Text = "0"
-            T_Weight_Gold.Text = "0"
-            T_Weight_Gold_B.Text = "0"
         Else
 
             'CLicked on showroom
@@ -437,14 +440,16 @@ Public Class Frm_Reports_Gold_Stock_Movement
             DG.Columns(0).Width = 150
 
 
-            If DG.RowCount = 1 Then
-                Return
-            End If
             Dim i As Integer = 0
             T_QTY.Text = "0"
             T_Qty_B.Text = "0"
             T_Weight_Gold.Text = "0"
             T_Weight_Gold_B.Text = "0"
+            T_Qty_Total.Text = "0"
+            T_Weight_Gold_Total.Text = "0"
+            If DG.RowCount = 1 Then
+                Return
+            End If
 
             Do
 
@@ -457,7 +462,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
                 ' In this layout column 8 is Qty Show Room and column 9 is Weight Show Room,
                 ' because the query has no safe columns.
                 T_Weight_Gold_B.Text = CDbl(T_Weight_Gold_B.Text) + CDbl(DG(9, i).Value.ToString)
-                T_QTY.Text = CDbl(T_QTY.Text) + CDbl(DG(8, i).Value.ToString)
+                T_Qty_B.Text = CDbl(T_Qty_B.Text) + CDbl(DG(8, i).Value.ToString)
                 i += 1
             Loop Until i = DG.RowCount - 1
             T_Qty_Total.Text = CDbl(T_QTY.Text) + CDbl(T_Qty_B.Text)
@@ -498,6 +503,13 @@ Public Class Frm_Reports_Gold_Stock_Movement
             DG.DataSource = dt
             DG.Rows(0).Selected = False
             DG.Columns(0).Width = 150
+            ' As in the diamond showroom view, the boxes are reset to zero and nothing is added.
+            T_QTY.Text = "0"
+            T_Qty_B.Text = "0"
+            T_Weight_Gold.Text = "0"
+            T_Weight_Gold_B.Text = "0"
+            T_Qty_Total.Text = "0"
+            T_Weight_Gold_Total.Text = "0"
 
             Dim i As Integer = 0
             Try
@@ -543,14 +555,16 @@ Public Class Frm_Reports_Gold_Stock_Movement
             DG.Rows(0).Selected = False
             DG.Columns(0).Width = 150
 
-            If DG.RowCount = 1 Then
-                Return
-            End If
             Dim i As Integer = 0
             T_QTY.Text = "0"
             T_Qty_B.Text = "0"
             T_Weight_Gold.Text = "0"
             T_Weight_Gold_B.Text = "0"
+            T_Qty_Total.Text = "0"
+            T_Weight_Gold_Total.Text = "0"
+            If DG.RowCount = 1 Then
+                Return
+            End If
             Do
 
                 Try

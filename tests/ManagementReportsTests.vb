@@ -217,6 +217,32 @@ Public Class ManagementReportsTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub Gold_stock_movements_totals_are_the_loaded_views_own()
+        ' Two rings of 20 g enter the safe; one of 10 g goes on to the showroom.
+        Scalar("insert into Stock_Trace (Image_File_Directory,Ref_Number,Description,Category,Sub_Category,Source,Cost_Price_USD,Qty,Weight_Gold,Qty_B,Weight_Gold_B,Last_Modified,Last_Modified_By,Qty_B_Stock,Weight_Gold_B_Stock) values " &
+               "('','GR1','Ring GR1','Rings','Gold Ring','NEW',100,2,20,0,0,@P0,'SUPPORT',0,0), ('','GR1','Ring GR1','Rings','Gold Ring','TRANSFER',100,0,0,1,10,@P1,'MANAGER',1,10)", Date.Now.AddMinutes(-2), Date.Now.AddMinutes(-1))
+        Forms.Frm_Main.GoldStockMovementToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Reports_Gold_Stock_Movement
+        Dim Totals = {Form.T_QTY, Form.T_Weight_Gold, Form.T_Qty_B, Form.T_Weight_Gold_B, Form.T_Qty_Total, Form.T_Weight_Gold_Total}
+        Form.T_S_REF_NUMBER.Text = "GR1"
+        Form.Button3.PerformClick()
+        Assert.Equal(New Double() {0, 0, 1, 10, 1, 10}, Totals.Select(Function(Box) CDbl(Box.Text)))
+
+        ' A load that finds nothing, after each view that found the rings, shows no stock.
+        For Each Load In {Form.B_Load_Report, Form.Button3, Form.Button4}
+            Form.T_S_REF_NUMBER.Text = "GR1"
+            Load.PerformClick()
+            Form.T_S_REF_NUMBER.Text = "GR2"
+            Load.PerformClick()
+            Assert.Equal(New Double() {0, 0, 0, 0, 0, 0}, Totals.Select(Function(Box) CDbl(Box.Text)))
+        Next
+        ' And prints as an empty report.
+        Form.Button1.PerformClick()
+        Assert.True(Forms.Frm_Print_Stock_Gold_Movement_Showroom.Visible)
+        Assert.Empty(Printed())
+    End Sub
+
     ''' <summary>Z_Stock's rows as the prints read them: ref, description, sub-category, source, quantities, weights and user, each dated today.</summary>
     Private Shared Function Printed() As IEnumerable(Of String)
         Dim Rows = Table("select * from Z_Stock").Rows.Cast(Of DataRow).ToList()
