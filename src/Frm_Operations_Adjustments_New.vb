@@ -36,7 +36,8 @@ Public Class Frm_Operations_Adjustments_New
     End Sub
 
     ''' <summary>
-    ''' Opens no connection for the life of the form; each query opens and closes con around itself.
+    ''' Opens no connection for the life of the form; this query opens and closes con around itself,
+    ''' and a save holds it open for its one transaction.
     ''' </summary>
     Private Sub Frm_Operations_Adjustments_New_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         con = New SqlConnection
@@ -59,8 +60,8 @@ Public Class Frm_Operations_Adjustments_New
         If A_ID = "" Then
             A_ID = "1"
         Else
-            ' Example: a max of 41 gives "42". This number is fixed at load and reused as R_ID or
-            ' A_ID in every row written on save.
+            ' Example: a max of 41 gives "42". A save takes the number again in the same way and
+            ' reuses it as R_ID or A_ID in every row it writes.
             A_ID = CInt(A_ID) + 1
         End If
     End Sub
@@ -145,37 +146,43 @@ Public Class Frm_Operations_Adjustments_New
         ElseIf T_Reason.Text = "" Then
             MsgBox(" Adjustment Reason is mandatory", MsgBoxStyle.Information, "")
         Else
+            ' The balance reads, their updates and every row written under A_ID run in one
+            ' transaction: the locks make another user's save wait for this one, and a write that
+            ' fails undoes the others.
+            con.Open()
+            Dim tran As SqlTransaction = con.BeginTransaction()
+            Try
+            ' The number is taken again here, as another user may have saved one since the form
+            ' opened.
+            cmd = New SqlCommand(" select isnull(max(A_ID), 0) + 1 FROM Adjustments with (updlock, holdlock) ", con, tran)
+            A_ID = cmd.ExecuteScalar().ToString
             If CB_Type.Text = "Client - USD" Then
                 Ref = "Client"
                 ' For clients a debit adds to the balance and a credit subtracts, matching the
                 ' on-screen legend.
                 If RB_DR.Checked = True Then
-                    sql = "Select Account_balance from clients where id =@Ref_ID"
-                    cmd = New SqlCommand(sql, con)
+                    sql = "Select Account_balance from clients with (updlock) where id =@Ref_ID"
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
                     adp = New SqlDataAdapter(cmd)
                     Dim dt As New DataTable
-                    con.Open()
                     adp.SelectCommand.ExecuteNonQuery()
                     adp.Fill(dt)
-                    con.Close()
                     DG_DROP.DataSource = dt
                     Balance_Before = DG_DROP(0, 0).Value.ToString
                     ' CDbl is needed because + on two strings concatenates: "100" + "25" would
                     ' give "10025", not 125.
                     Balance_After = CDbl(Balance_Before) + CDbl(T_Amount.Text)
                     sql = "Update Clients Set Last_Transaction =@Now ,  account_balance= @Balance_After where id= @Ref_ID"
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     ' Client rows take the current time as their date, not the date picker.
                     cmd.Parameters.AddWithValue("@Now", CStr(Now))
                     cmd.Parameters.AddWithValue("@Balance_After", Balance_After)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
 
                     sql = " Insert Into Client_Statement ( Remarks,Entry_date,Debit,Credit,balance_before,balance_after,Reference,C_ID,R_ID,Priority) values (@Reason,@Now,@Amount,'0',@Balance_Before,@Balance_After,'Adjustment',@Ref_ID,@A_ID,'5')"
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Reason", T_Reason.Text)
                     cmd.Parameters.AddWithValue("@Now", CStr(Now))
                     cmd.Parameters.AddWithValue("@Amount", T_Amount.Text)
@@ -183,35 +190,29 @@ Public Class Frm_Operations_Adjustments_New
                     cmd.Parameters.AddWithValue("@Balance_After", Balance_After)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
                     cmd.Parameters.AddWithValue("@A_ID", A_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
                 ElseIf RB_CR.Checked = True Then
-                    sql = "Select Account_balance from clients where id =@Ref_ID"
-                    cmd = New SqlCommand(sql, con)
+                    sql = "Select Account_balance from clients with (updlock) where id =@Ref_ID"
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
                     adp = New SqlDataAdapter(cmd)
                     Dim dt As New DataTable
-                    con.Open()
                     adp.SelectCommand.ExecuteNonQuery()
                     adp.Fill(dt)
-                    con.Close()
                     DG_DROP.DataSource = dt
                     Balance_Before = DG_DROP(0, 0).Value.ToString
                     ' Subtracting strings converts both to numbers under late binding: "100" -
                     ' "25" stores "75".
                     Balance_After = Balance_Before - T_Amount.Text
                     sql = "Update Clients Set Last_Transaction =@Now ,  account_balance= @Balance_After where id= @Ref_ID"
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Now", CStr(Now))
                     cmd.Parameters.AddWithValue("@Balance_After", Balance_After)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
 
                     sql = " Insert Into Client_Statement (Remarks, Entry_date,Debit,Credit,balance_before,balance_after,Reference,C_ID,R_ID,Priority) values (@Reason,@Now,'0',@Amount,@Balance_Before,@Balance_After,'Adjustment',@Ref_ID,@A_ID,'5')"
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Reason", T_Reason.Text)
                     cmd.Parameters.AddWithValue("@Now", CStr(Now))
                     cmd.Parameters.AddWithValue("@Amount", T_Amount.Text)
@@ -219,24 +220,20 @@ Public Class Frm_Operations_Adjustments_New
                     cmd.Parameters.AddWithValue("@Balance_After", Balance_After)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
                     cmd.Parameters.AddWithValue("@A_ID", A_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
                 End If
             ElseIf CB_Type.Text = "Supplier - USD" Or CB_Type.Text = "Supplier - Gold" Then
                 Ref = "Supplier"
                 ' For suppliers the sense is reversed: a debit subtracts and a credit adds, in
                 ' either USD or Gold.
                 If RB_DR.Checked = True Then
-                    sql = "Select Account_balance,account_balance_Gold from Suppliers where id =@Ref_ID"
-                    cmd = New SqlCommand(sql, con)
+                    sql = "Select Account_balance,account_balance_Gold from Suppliers with (updlock) where id =@Ref_ID"
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
                     adp = New SqlDataAdapter(cmd)
                     Dim dt As New DataTable
-                    con.Open()
                     adp.SelectCommand.ExecuteNonQuery()
                     adp.Fill(dt)
-                    con.Close()
                     DG_DROP.DataSource = dt
                     Balance_Before = DG_DROP(0, 0).Value.ToString
                     ' Column 1 is account_balance_Gold; both balances are read so the statement
@@ -257,14 +254,12 @@ Public Class Frm_Operations_Adjustments_New
 
                     ' Both balance parameters are always added; the chosen UPDATE text references
                     ' only one of them.
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Now", CStr(Now))
                     cmd.Parameters.AddWithValue("@Balance_After", Balance_After)
                     cmd.Parameters.AddWithValue("@Balance_After_Gold", Balance_After_Gold)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
 
                     ' The amount goes to the Dollar or Grams debit column depending on type; the
                     ' other debit column and both credit columns get 0.
@@ -273,7 +268,7 @@ Public Class Frm_Operations_Adjustments_New
                     Else
                         sql = " Insert Into Supplier_Statement ( Remarks,Entry_date,Debit_Dollar,Credit_Dollar,balance_before_Dollar,balance_after_Dollar,Debit_Grams,Credit_Grams,balance_before_Grams,balance_after_Grams,Reference,S_ID,R_ID,Priority) values (@Reason,@Entry_Date,'0','0',@Balance_Before,@Balance_After,@Amount,'0',@Balance_Before_Gold,@Balance_After_Gold,'Adjustment',@Ref_ID,@A_ID,'5')"
                     End If
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Reason", T_Reason.Text)
                     ' Supplier and bank rows use the picker date, while Last_Transaction takes the
                     ' current time.
@@ -285,19 +280,15 @@ Public Class Frm_Operations_Adjustments_New
                     cmd.Parameters.AddWithValue("@Balance_After_Gold", Balance_After_Gold)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
                     cmd.Parameters.AddWithValue("@A_ID", A_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
                 ElseIf RB_CR.Checked = True Then
-                    sql = "Select Account_balance,account_balance_Gold from Suppliers where id =@Ref_ID"
-                    cmd = New SqlCommand(sql, con)
+                    sql = "Select Account_balance,account_balance_Gold from Suppliers with (updlock) where id =@Ref_ID"
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
                     adp = New SqlDataAdapter(cmd)
                     Dim dt As New DataTable
-                    con.Open()
                     adp.SelectCommand.ExecuteNonQuery()
                     adp.Fill(dt)
-                    con.Close()
                     DG_DROP.DataSource = dt
                     Balance_Before = DG_DROP(0, 0).Value.ToString
                     Balance_Before_Gold = DG_DROP(1, 0).Value.ToString
@@ -311,14 +302,12 @@ Public Class Frm_Operations_Adjustments_New
                         sql = "Update Suppliers set last_Transaction=@Now,  account_balance_Gold= @Balance_After_Gold where id= @Ref_ID"
                     End If
 
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Now", CStr(Now))
                     cmd.Parameters.AddWithValue("@Balance_After", Balance_After)
                     cmd.Parameters.AddWithValue("@Balance_After_Gold", Balance_After_Gold)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
 
                     ' Same layout as the debit branch, with the amount placed in the matching
                     ' credit column instead.
@@ -327,7 +316,7 @@ Public Class Frm_Operations_Adjustments_New
                     Else
                         sql = " Insert Into Supplier_Statement (Remarks, Entry_date,Debit_Dollar,Credit_Dollar,balance_before_Dollar,balance_after_Dollar,Debit_Grams,Credit_Grams,balance_before_Grams,balance_after_Grams,Reference,S_ID,R_ID,Priority) values (@Reason,@Entry_Date,'0','0',@Balance_Before,@Balance_After,'0',@Amount,@Balance_Before_Gold,@Balance_After_Gold,'Adjustment',@Ref_ID,@A_ID,'5')"
                     End If
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Reason", T_Reason.Text)
                     cmd.Parameters.AddWithValue("@Entry_Date", DTP_Entry_Date.Text)
                     cmd.Parameters.AddWithValue("@Amount", T_Amount.Text)
@@ -337,29 +326,28 @@ Public Class Frm_Operations_Adjustments_New
                     cmd.Parameters.AddWithValue("@Balance_After_Gold", Balance_After_Gold)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
                     cmd.Parameters.AddWithValue("@A_ID", A_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
                 End If
             ElseIf CB_Type.Text = "Bank Account" Then
                 Ref = "Bank Account"
+                ' The balance that the lookup showed is read again, as another user may have changed
+                ' it since.
+                cmd = New SqlCommand("Select balance from Setup_Accounts with (updlock) where id =@Ref_ID", con, tran)
+                cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
+                Balance_Before = cmd.ExecuteScalar().ToString
                 ' Bank accounts follow the client sense: a debit adds and a credit subtracts.
                 If RB_DR.Checked = True Then
-                    ' This branch does not read Setup_Accounts; it uses the public Balance_Before
-                    ' exactly as it stands on this form.
                     Balance_After = CDbl(Balance_Before) + CDbl(T_Amount.Text)
                     sql = "Update Setup_Accounts set balance= @Balance_After where id= @Ref_ID"
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Balance_After", Balance_After)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
 
                     ' The adjustment number goes into R_ID, while S_ID and A_ID both receive the
                     ' account id.
                     sql = " Insert Into Bank_History ( Entry_date,Debit,Credit,balance_before,balance_after,Reference,S_ID,R_ID,A_ID,Modified_By ) values (@Entry_Date,@Amount,'0',@Balance_Before,@Balance_After,'Adjustment',@Ref_ID,@A_ID,@Ref_ID,@Modified_By)"
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Entry_Date", DTP_Entry_Date.Text)
                     cmd.Parameters.AddWithValue("@Amount", T_Amount.Text)
                     ' If Balance_Before is Nothing, an empty string is written as the balance
@@ -370,21 +358,17 @@ Public Class Frm_Operations_Adjustments_New
                     cmd.Parameters.AddWithValue("@A_ID", A_ID)
                     ' The user is recorded in upper case, taken from the login form's user box.
                     cmd.Parameters.AddWithValue("@Modified_By", Frm_Login.T_USER.Text.ToUpper)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
                 ElseIf RB_CR.Checked = True Then
                     Balance_After = Balance_Before - T_Amount.Text
                     sql = "Update Setup_Accounts set balance= @Balance_After where id= @Ref_ID"
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Balance_After", Balance_After)
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
 
                     sql = " Insert Into Bank_History ( Entry_date,Debit,Credit,balance_before,balance_after,Reference,S_ID,R_ID,A_ID,Modified_By) values (@Entry_Date,'0',@Amount,@Balance_Before,@Balance_After,'Adjustment',@Ref_ID,@A_ID,@Ref_ID,@Modified_By)"
-                    cmd = New SqlCommand(sql, con)
+                    cmd = New SqlCommand(sql, con, tran)
                     cmd.Parameters.AddWithValue("@Entry_Date", DTP_Entry_Date.Text)
                     cmd.Parameters.AddWithValue("@Amount", T_Amount.Text)
                     cmd.Parameters.AddWithValue("@Balance_Before", If(Balance_Before, ""))
@@ -392,9 +376,7 @@ Public Class Frm_Operations_Adjustments_New
                     cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
                     cmd.Parameters.AddWithValue("@A_ID", A_ID)
                     cmd.Parameters.AddWithValue("@Modified_By", Frm_Login.T_USER.Text.ToUpper)
-                    con.Open()
                     cmd.ExecuteNonQuery()
-                    con.Close()
                 End If
 
             End If
@@ -411,7 +393,7 @@ Public Class Frm_Operations_Adjustments_New
             ' Runs for every type after its balance and statement writes, using the same A_ID as
             ' those rows.
             sql = " Insert Into Adjustments (  A_ID, Entry_Date, Adjustment_Type, Debit, Credit, Reason, Ref, Ref_Id,Last_Modified,Modified_By) values (@A_ID,@Entry_Date,@Adjustment_Type,@DR,@CR,@Reason,@Ref,@Ref_ID,@Now,@Modified_By)"
-            cmd = New SqlCommand(sql, con)
+            cmd = New SqlCommand(sql, con, tran)
             cmd.Parameters.AddWithValue("@A_ID", A_ID)
             cmd.Parameters.AddWithValue("@Entry_Date", DTP_Entry_Date.Text)
             cmd.Parameters.AddWithValue("@Adjustment_Type", CB_Type.Text)
@@ -422,9 +404,14 @@ Public Class Frm_Operations_Adjustments_New
             cmd.Parameters.AddWithValue("@Ref_ID", Ref_ID)
             cmd.Parameters.AddWithValue("@Now", CStr(Now))
             cmd.Parameters.AddWithValue("@Modified_By", Frm_Login.T_USER.Text.ToUpper)
-            con.Open()
             cmd.ExecuteNonQuery()
+            tran.Commit()
+            Catch
+            tran.Rollback()
+            Throw
+            Finally
             con.Close()
+            End Try
 
 
             MsgBox("Adjustment Saved Successfully", MsgBoxStyle.Information, "")

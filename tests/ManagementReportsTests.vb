@@ -54,6 +54,46 @@ Public Class ManagementReportsTests
     End Sub
 
     <Fact>
+    Public Sub An_adjustment_takes_its_number_and_bank_balance_as_they_stand_at_save()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Late Client',100,'70777555','Beirut','0','0')")
+        Forms.Frm_Main.AdjustmentNewToolStripMenuItem.PerformClick()
+        Dim Adjustment = Forms.Frm_Operations_Adjustments_New
+        ' Another user saves an adjustment under the number that this form saw when it opened.
+        Scalar("insert into Adjustments (A_ID,Adjustment_Type,Debit,Credit,Reason) values (@P0,'Client - USD',5,0,'Other user')", Adjustment.A_ID)
+        Adjustment.CB_Type.SelectedItem = "Client - USD"
+        Adjustment.B_Load.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = "Late Client"
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Adjustment.RB_DR.Checked = True
+        Adjustment.T_Amount.Text = "25"
+        Adjustment.T_Reason.Text = "Late save"
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Adjustment.B_Save_Close.PerformClick()
+        End Using
+        Dim Number = Scalar("select A_ID from Adjustments where Reason='Late save'")
+        Assert.Equal("1", Scalar("select count(*) from Adjustments where A_ID=@P0", Number))
+        Assert.Equal(Number, Scalar("select R_ID from Client_Statement where Remarks='Late save'"))
+
+        ' Another user moves the bank account's balance from 100 to 150 after it was picked here.
+        Scalar("insert into Setup_Accounts (Account,Balance,Delete_Flag) values ('Adjusted Bank',100,'0')")
+        Forms.Frm_Main.AdjustmentNewToolStripMenuItem.PerformClick()
+        Adjustment = Forms.Frm_Operations_Adjustments_New
+        Adjustment.CB_Type.SelectedItem = "Bank Account"
+        Adjustment.B_Load.PerformClick()
+        Forms.Frm_Lookup_Bank_Account.B_Search.PerformClick()
+        PaymentVoucherTests.Click(Forms.Frm_Lookup_Bank_Account.DG, Scalar("select ID from Setup_Accounts where Account='Adjusted Bank'"))
+        Scalar("update Setup_Accounts set Balance=150 where Account='Adjusted Bank'")
+        Adjustment.RB_DR.Checked = True
+        Adjustment.T_Amount.Text = "10"
+        Adjustment.T_Reason.Text = "Bank fee back"
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Adjustment.B_Save_Close.PerformClick()
+        End Using
+        Assert.Equal("160", Scalar("select Balance from Setup_Accounts where Account='Adjusted Bank'"))
+        Assert.Equal("150", Scalar("select Balance_Before from Bank_History where Reference='Adjustment'"))
+    End Sub
+
+    <Fact>
     Public Sub Gold_stock_movements_prints_hold_each_movements_fields()
         Scalar("insert into Setup_Category (Category,Delete_Flag) values ('Chains','0')")
         Scalar("insert into Setup_Sub_Category (Sub_Category,C_ID,Delete_Flag) select 'Gold Chain',ID,'0' from Setup_Category where Category='Chains'")
