@@ -118,6 +118,7 @@ Partial Public Class Frm_Main
                     DG_Temp.DataSource = dt_30
                     L_O_Type.Text += " - " & DG_Temp.Item(0, 0).Value.ToString
                 Catch
+                    con.Close()
                 End Try
 
                 ' The result controls are revealed only after a successful lookup. Button14 hides
@@ -135,6 +136,8 @@ Partial Public Class Frm_Main
                 T_O_Number.Clear()
                 B_O_Close.Focus()
             Catch
+                ' A query that failed has left the connection open.
+                con.Close()
                 MsgBox("Order doesn't exist", vbInformation, "")
             End Try
         End If

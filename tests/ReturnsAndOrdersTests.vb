@@ -104,6 +104,23 @@ Public Class ReturnsAndOrdersTests
     End Sub
 
     <Fact>
+    Public Sub After_a_number_that_is_not_found_the_next_order_is_looked_up()
+        Dim Client_ID = New_Client("Lookup Client")
+        Scalar("insert into Order_Main (O_ID,I_ID,C_ID,Total,Delete_Flag,Delivery_Status) values (73,73,@P0,100,'0','Pending')", Client_ID)
+        Scalar("insert into Product (Type,Ref_Number,Client_ID,Status,Delete_Flag,Delivery_Status) values ('Special Order','L2',@P0,'Finished','0','Pending')", Client_ID)
+        Deliver("30073", "Alice")
+        Forms.Frm_Main.Button3.PerformClick()
+        For Each Number In {"12345", "400" & Scalar("select ID from Product where Ref_Number='L2'")}
+            Forms.Frm_Main.T_O_Number.Text = Number
+            Using Box As New MessageBoxAnswerer(DialogResult.OK)
+                GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Frm_Main.T_O_Number, {New KeyPressEventArgs(ChrW(13))})
+                Assert.Equal(If(Number = "12345", 1, 0), Box.Texts.Count)
+            End Using
+        Next
+        Assert.Equal("Client: Lookup Client", Forms.Frm_Main.L_O_Client.Text)
+    End Sub
+
+    <Fact>
     Public Sub A_status_set_in_orders_management_is_stored_shown_and_printed()
         Dim Client_ID = New_Client("Management Client")
         Scalar("insert into Suppliers (Name,Type,Account_Balance,Account_Balance_Gold,Delete_Flag) values ('Polisher','Non-Stock',0,0,'0')")
