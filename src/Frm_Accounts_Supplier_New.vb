@@ -225,7 +225,7 @@ Public Class Frm_Accounts_Supplier_New
 
             Else
 
-                sql = " Update Suppliers set Type=@Type, Active_Date=@ActiveDate, Name =  @Name,Phone=@Phone,mobile =  @Mobile,email = @Email,address = @Address,remarks=@Remarks, MOF=@MOF, Inventory=@Inventory   where id= @ID"
+                sql = " Update Suppliers set Type=@Type, Active_Date=@ActiveDate, Name =  @Name,Phone=@Phone,mobile =  @Mobile,email = @Email,address = @Address,remarks=@Remarks, MOF=@MOF, Inventory=isnull(@Inventory, Inventory)   where id= @ID"
                 cmd = New SqlCommand(sql, con)
                 cmd.Parameters.AddWithValue("@Type", CB_Type.Text)
                 cmd.Parameters.AddWithValue("@ActiveDate", DTP_Active_Date.Text)
@@ -236,9 +236,8 @@ Public Class Frm_Accounts_Supplier_New
                 cmd.Parameters.AddWithValue("@Address", T_Address.Text)
                 cmd.Parameters.AddWithValue("@Remarks", T_Remarks.Text)
                 cmd.Parameters.AddWithValue("@MOF", T_MOF.Text)
-                ' Concatenating with an empty string turns a Nothing field into "" before it
-                ' becomes a parameter value.
-                cmd.Parameters.AddWithValue("@Inventory", inventory & "")
+                ' A field that holds nothing goes as NULL, which keeps the stored Inventory.
+                cmd.Parameters.AddWithValue("@Inventory", If(CObj(inventory), DBNull.Value))
                 cmd.Parameters.AddWithValue("@ID", T_S_ID.Text)
                 Try
                     con.Open()

@@ -95,7 +95,7 @@ Public Class PaymentVoucherTests
     <Fact>
     Public Sub Update_Account_Information_opens_the_picked_account_and_saves_a_change()
         Dim Supplier_ID = New_Supplier("Profile House")
-        Scalar("update Suppliers set Active_Date=@P0 where ID=@P1", New Date(2024, 3, 15, 10, 30, 0), Supplier_ID)
+        Scalar("update Suppliers set Active_Date=@P0, Inventory='Main safe' where ID=@P1", New Date(2024, 3, 15, 10, 30, 0), Supplier_ID)
         Sign_In()
 
         Forms.Frm_Main.UpdateSupplierInformationToolStripMenuItem.PerformClick()
@@ -110,6 +110,7 @@ Public Class PaymentVoucherTests
         End Using
         Assert.Equal("Pays on Fridays", Scalar("select Remarks from Suppliers where ID=@P0", Supplier_ID))
         Assert.Equal(New Date(2024, 3, 15), CDate(Scalar("select Active_Date from Suppliers where ID=@P0", Supplier_ID)).Date)
+        Assert.Equal("Main safe", Scalar("select Inventory from Suppliers where ID=@P0", Supplier_ID))
     End Sub
 
     <Fact>
