@@ -118,7 +118,8 @@ Public Class Frm_Setup_Type_Stone
                 cmd.ExecuteNonQuery()
                 con.Close()
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         Finally
             con.Close()
         End Try
@@ -144,7 +145,8 @@ Public Class Frm_Setup_Type_Stone
                 cmd.ExecuteNonQuery()
                 con.Close()
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         Finally
             con.Close()
         End Try

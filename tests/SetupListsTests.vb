@@ -1,0 +1,43 @@
+''' <summary>
+''' The setup lists of stone types, expense types and other contacts, each opened from Frm_Main's
+''' menus against the SQL Server stand-in.
+''' </summary>
+Public Class SetupListsTests
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
+
+    Public Sub New(Database As SqlServerFixture)
+        Sign_In()
+    End Sub
+
+    <Fact>
+    Public Sub A_stone_type_update_or_delete_with_no_row_selected_says_so_and_changes_nothing()
+        Scalar("insert into Setup_Type_Stone (Type_Stone) values ('Brilliant')")
+        Forms.Frm_Main.StockItemStoneTypeToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Setup_Type_Stone
+        Click_Row(Form.DG, 0)
+        Form.T_Type_Stone.Text = "Round"
+        Form.DG.ClearSelection()
+        Using Box As New MessageBoxAnswerer(DialogResult.Yes, DialogResult.OK)
+            Form.B_Update.PerformClick()
+            Assert.Equal(1, Box.Texts.Count)
+        End Using
+        Click_Row(Form.DG, 0)
+        Form.DG.ClearSelection()
+        Using Box As New MessageBoxAnswerer(DialogResult.Yes, DialogResult.OK)
+            Form.B_Delete.PerformClick()
+            Assert.Equal(2, Box.Texts.Count)
+        End Using
+        Assert.Equal("Brilliant", Scalar("select Type_Stone from Setup_Type_Stone"))
+    End Sub
+
+    ''' <summary>Clicks the button cell of a row, selected as a user's click selects it.</summary>
+    Private Shared Sub Click_Row(Grid As DataGridView, Row As Integer)
+        Grid.CurrentCell = Grid(0, Row)
+        Grid.Rows(Row).Selected = True
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, Row)})
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Close_Forms()
+    End Sub
+End Class
