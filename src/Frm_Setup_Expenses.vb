@@ -77,6 +77,21 @@ Public Class Frm_Setup_Expenses
 
     Private Sub B_Update_Click(sender As Object, e As EventArgs) Handles B_Update.Click
         Try
+            If T_Expense.Text = "" Then
+                MsgBox("Expense can not be Empty", MsgBoxStyle.Information, "")
+                Return
+            End If
+            sql = " select count(ID)FROM Setup_Expense where Expense=@Expense and Expense<>@OldExpense "
+            cmd = New SqlCommand(sql, con)
+            cmd.Parameters.AddWithValue("@Expense", T_Expense.Text)
+            cmd.Parameters.AddWithValue("@OldExpense", DG.Item(1, DG.SelectedRows(0).Index).Value.ToString)
+            con.Open()
+            Dim Existing_Count As Integer = CInt(cmd.ExecuteScalar())
+            con.Close()
+            If Existing_Count > 0 Then
+                MsgBox("Expense Already Exists!", MsgBoxStyle.Information, "")
+                Return
+            End If
             Dim response1, title1, message1, style1 As Object
             message1 = "Are you sure you want to Update the Expense Entry ?"
             ' DefaultButton2 makes No the default, so pressing Enter cancels.

@@ -30,6 +30,23 @@ Public Class SetupListsTests
         Assert.Equal("Brilliant", Scalar("select Type_Stone from Setup_Type_Stone"))
     End Sub
 
+    <Fact>
+    Public Sub An_expense_type_is_not_updated_to_an_empty_or_an_existing_name()
+        Scalar("insert into Setup_Expense (Expense) values ('Rent')")
+        Scalar("insert into Setup_Expense (Expense) values ('Fuel')")
+        Forms.Frm_Main.ExpenseTypeToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Setup_Expenses
+        For Each Name In {"Rent", "", "Petrol"}
+            Click_Row(Form.DG, 0)
+            Form.T_Expense.Text = Name
+            Using Box As New MessageBoxAnswerer(DialogResult.Yes, DialogResult.OK)
+                Form.B_Update.PerformClick()
+                Assert.Contains(If(Name = "", "Expense can not be Empty", If(Name = "Rent", "Expense Already Exists!", "Are you sure")), Box.Texts.Single())
+            End Using
+        Next
+        Assert.Equal("Petrol Rent", String.Join(" ", Table("select Expense from Setup_Expense order by Expense").Rows.Cast(Of DataRow).Select(Function(Row) Row(0))))
+    End Sub
+
     ''' <summary>Clicks the button cell of a row, selected as a user's click selects it.</summary>
     Private Shared Sub Click_Row(Grid As DataGridView, Row As Integer)
         Grid.CurrentCell = Grid(0, Row)
