@@ -68,7 +68,7 @@ Public Class Frm_Other_Contacts
                 T_Mobile_Number.Clear()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbCritical, "")
         Finally
             con.Close()
         End Try

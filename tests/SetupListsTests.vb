@@ -47,6 +47,20 @@ Public Class SetupListsTests
         Assert.Equal("Petrol Rent", String.Join(" ", Table("select Expense from Setup_Expense order by Expense").Rows.Cast(Of DataRow).Select(Function(Row) Row(0))))
     End Sub
 
+    <Fact>
+    Public Sub A_contact_delete_that_fails_says_so()
+        Scalar("insert into Other_Contacts (Mobile,Delete_Flag) values ('70111222','0')")
+        Forms.Frm_Main.OtherContactsToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Other_Contacts
+        ' The blank row at the grid's end holds no contact, so its Delete fails.
+        Using Box As New MessageBoxAnswerer(DialogResult.Yes, DialogResult.OK)
+            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.DG, {New DataGridViewCellEventArgs(0, Form.DG.RowCount - 1)})
+            Assert.Equal(2, Box.Texts.Count)
+            Assert.DoesNotContain("Successfully", Box.Texts(1))
+        End Using
+        Assert.Equal("0", Scalar("select Delete_Flag from Other_Contacts where Mobile='70111222'"))
+    End Sub
+
     ''' <summary>Clicks the button cell of a row, selected as a user's click selects it.</summary>
     Private Shared Sub Click_Row(Grid As DataGridView, Row As Integer)
         Grid.CurrentCell = Grid(0, Row)
