@@ -184,8 +184,9 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             con.Close()
 
             DG_Temp.DataSource = Table_Reader
-            ' Only the first matching Stock row is used. If none matches, this throws after the
-            ' order line is already flagged and its image moved.
+            ' Only the first matching Stock row is used. If none matches (the piece was renumbered
+            ' in stock maintenance), only the order line is deleted.
+            If Table_Reader.Rows.Count = 0 Then GoTo Line_Deleted
             Inventory_ID = DG_Temp.Item(0, 0).Value.ToString
 
             Dim Barcode As String = DG_Temp.Item(1, 0).Value.ToString
@@ -227,9 +228,9 @@ Partial Public Class Frm_Operations_PO_Gold_Silver
             If ConfigurationManager.AppSettings.Get("Images Location") <> "DB" Then
                 Delete_Image_Monture_Inventory()
             End If
+Line_Deleted:
             ' Cleared so later image saves do not target the deleted stock item.
             Inventory_ID = ""
-
             MsgBox("Deleted Successfully", vbInformation, "")
             Load_Monture_Grid()
             Load_Summary()

@@ -94,11 +94,34 @@ Public Class PurchaseOrderTests
         Assert.Equal("0", Scalar("select count(*) from Supplier_Statement where R_ID=" & PO.T_PO_ID.Text))
     End Sub
 
-    ''' <summary>Fills in one piece of the category Rings, takes its picture when asked, and adds it.</summary>
-    Private Shared Sub Add_Piece(PO As Global.SyriLix.Frm_Operations_PO_Gold_Silver, Weight As String, Loss As String, Labor As String, Labor_Fixed As String, With_Picture As Boolean)
+    <Fact>
+    Public Sub A_line_whose_piece_was_renumbered_in_stock_is_still_deleted()
+        Scalar("insert into Setup_Category (Category,Prefix,Delete_Flag) values ('Bangles','B','0')")
+        Scalar("insert into Suppliers (Name,Type,Account_Balance,Account_Balance_Gold,Delete_Flag) values ('Bangle House','Stock',0,0,'0')")
+        Dim PO = Forms.Frm_Operations_PO_Gold_Silver
+        Using Box As New MessageBoxAnswerer(DialogResult.OK, DialogResult.Yes, DialogResult.OK)
+            PO.Show()
+            PO.B_Load_Client.PerformClick()
+            Forms.Frm_LookUp.T_LookUp.Text = "Bangle House"
+            Forms.Frm_LookUp.B_Search.PerformClick()
+            Add_Piece(PO, "6", "0", "2", "0", False, "Bangles")
+            ' Stock maintenance gave the piece another number, so no stock row has the line's.
+            Scalar("update Stock set Ref_Number='B900' where Ref_Number='B101'")
+            PO.DG.CurrentCell = PO.DG(0, 0)
+            PO.DG.Rows(0).Selected = True
+            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(PO.DG, {New DataGridViewCellEventArgs(0, 0)})
+            Assert.Equal("Deleted Successfully", Box.Texts.Last())
+        End Using
+        Assert.Equal("1", Scalar("select Delete_Flag from Purchase_Order_Details where Ref_Number='B101'"))
+        Assert.True(PO.DG.Enabled)
+        Assert.Equal(1, PO.DG.RowCount)
+    End Sub
+
+    ''' <summary>Fills in one piece of the category (Rings unless given), takes its picture when asked, and adds it.</summary>
+    Private Shared Sub Add_Piece(PO As Global.SyriLix.Frm_Operations_PO_Gold_Silver, Weight As String, Loss As String, Labor As String, Labor_Fixed As String, With_Picture As Boolean, Optional Category As String = "Rings")
         ' Mono's combo box keeps its selection when Clear_Fields blanks its text, as Windows' does not.
         PO.CB_Category.SelectedIndex = -1
-        PO.CB_Category.SelectedItem = "Rings"
+        PO.CB_Category.SelectedItem = Category
         PO.T_Weight.Text = Weight
         PO.T_Loss_Percentage.Text = Loss
         PO.T_Labor_Cost_Price_Usd.Text = Labor
