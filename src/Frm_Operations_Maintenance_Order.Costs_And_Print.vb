@@ -153,7 +153,7 @@ end_line:
         title = "Confirm Delete !"    ' Define title.
         response = MsgBox(msg, style, title)
         ' The product is flagged deleted before any supplier reversal. If a row fails below, the
-        ' deletion stays and the reversals already written are kept.
+        ' deletion stays, the reversals already written are kept and the error is shown.
         If response = vbYes Then
             sql = " update Product set delete_Flag='1',delete_user=@User,delete_date=@Delete_Date  where id= @ID"
             cmd = New SqlClient.SqlCommand(sql, con)
@@ -166,7 +166,8 @@ end_line:
             ' Start Update Supplier Statement
             Try
                 Dim i As Integer = 0
-                Do
+                ' Only the data rows are read, none when the product has no line.
+                Do While i < DG_Product_Details.RowCount - 1
                     ' Columns 1 and 6 to 12 of DG_Product_Details must keep this order: detail id,
                     ' status, weight after, supplier USD, supplier gold, cost price and supplier
                     ' id.
@@ -223,9 +224,10 @@ end_line:
                         con.Close()
                     End If
                     i += 1
-                Loop Until i = DG_Product_Details.RowCount - 1
-            Catch
+                Loop
+            Catch ex As Exception
                 If con.State = ConnectionState.Open Then con.Close()
+                MsgBox(ex.Message)
             End Try
             B_Back_Click(Nothing, Nothing)
         End If

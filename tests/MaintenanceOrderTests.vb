@@ -163,6 +163,48 @@ Public Class MaintenanceOrderTests
         Assert.Equal("10 3.015", Scalar("select Account_Balance from Suppliers where Name='Stone Setter'") & " " & Scalar("select Account_Balance_Gold from Suppliers where Name='Stone Setter'"))
     End Sub
 
+    <Fact>
+    Public Sub A_deleted_order_gives_its_supplier_costs_back_and_one_without_lines_goes_quietly()
+        Scalar("insert into Suppliers (Name,Type,Account_Balance,Account_Balance_Gold,Delete_Flag) values ('Chain Maker','Stock',0,0,'0')")
+        New_Client("Deleted Client")
+        Forms.Frm_Login.T_Access_Right.Text = "2"
+        Dim Form = New_Order("Deleted Client")
+        Form.B_Create_Product.PerformClick()
+        Dim P_ID = Scalar("select max(ID) from Product")
+        Form.CB_Type_Of_Service.SelectedItem = "Labor"
+        Form.CB_Product.SelectedItem = "Ring"
+        Form.T_Weight_Before.Text = "2"
+        Form.T_Description.Text = "Clasp"
+        Form.B_Add.PerformClick()
+        ' The maker charges 10 USD and 2 g of 18K (1.508 g of 24K).
+        Click(Form.DG_Product_Details)
+        Form.Button3.PerformClick()
+        Pick("Chain Maker")
+        Form.T_Weight_After.Text = "2"
+        Form.T_Supplier_USD.Text = "10"
+        Form.T_Supplier_Gold_18.Text = "2"
+        Form.B_Update.PerformClick()
+        Delete_Order(Form, P_ID)
+        Assert.Equal("0 0", Scalar("select Account_Balance from Suppliers where Name='Chain Maker'") & " " & Scalar("select Account_Balance_Gold from Suppliers where Name='Chain Maker'"))
+        Assert.Equal("10", Scalar("select Debit_Dollar from Supplier_Statement where Reference='MO DELETE' and R_ID=@P0", Scalar("select Ref_Number from Product where ID=@P0", P_ID) & "-ID:" & P_ID))
+
+        New_Order("Deleted Client")
+        Form.B_Create_Product.PerformClick()
+        Delete_Order(Form, Scalar("select max(ID) from Product"))
+    End Sub
+
+    ''' <summary>Goes back to the list, opens the order by its number and deletes it, answering Yes; only the question is asked.</summary>
+    Private Shared Sub Delete_Order(Form As Frm_Operations_Maintenance_Order, ID As String)
+        Form.B_Back.PerformClick()
+        Form.T_MO_Reference.Text = ID
+        Form.B_Search.PerformClick()
+        Using Box As New MessageBoxAnswerer(DialogResult.Yes)
+            Form.B_Delete_Product.PerformClick()
+            Assert.Contains("Delete the Product", Box.Texts.Single())
+        End Using
+        Assert.Equal("1", Scalar("select Delete_Flag from Product where ID=@P0", ID))
+    End Sub
+
     ''' <summary>Opens the form, starts a new order with New and picks the client in the lookup it opens.</summary>
     Private Shared Function New_Order(Client As String) As Frm_Operations_Maintenance_Order
         Dim Form = Forms.Frm_Operations_Maintenance_Order
