@@ -85,39 +85,7 @@ Public Class Frm_Accounts_Client_Payment_Voucher
     Private Sub Reverse_Bank_Line(ByVal row As Integer)
         Dim line_A_ID As String = DG_PMT.Item(11, row).Value.ToString
         If line_A_ID = "0" Then Exit Sub
-        Dim line_Amount As String = DG_PMT.Item(5, row).Value.ToString
-
-        sql = " Select Balance from Setup_accounts where ID =@A_ID"
-        cmd = New SqlCommand(sql, con)
-        Add_Parameter("@A_ID", line_A_ID)
-        adp = New SqlDataAdapter(cmd)
-        Dim dt2 As New DataTable
-        con.Open()
-        adp.Fill(dt2)
-        con.Close()
-        Dim bal_before As String = dt2.Rows(0)(0).ToString
-        Dim bal_after As String = CStr(CDbl(bal_before) + CDbl(line_Amount))
-
-        sql = " Insert Into Bank_History ( Entry_date,Debit,Credit,balance_before,balance_after,Reference,S_ID,R_ID,A_ID) values (@Entry_Date,@Debit,'0',@Balance_Before,@Balance_After,'Client PV',@S_ID,@R_ID,@A_ID)"
-        cmd = New SqlCommand(sql, con)
-        Add_Parameter("@Entry_Date", DTP_Entry_Date.Text)
-        Add_Parameter("@Debit", line_Amount)
-        Add_Parameter("@Balance_Before", bal_before)
-        Add_Parameter("@Balance_After", bal_after)
-        Add_Parameter("@S_ID", T_C_ID.Text)
-        Add_Parameter("@R_ID", T_Receipt_Number.Text)
-        Add_Parameter("@A_ID", line_A_ID)
-        con.Open()
-        cmd.ExecuteNonQuery()
-        con.Close()
-
-        sql = " Update Setup_accounts set Balance = @Balance where ID =@A_ID"
-        cmd = New SqlCommand(sql, con)
-        Add_Parameter("@Balance", bal_after)
-        Add_Parameter("@A_ID", line_A_ID)
-        con.Open()
-        cmd.ExecuteNonQuery()
-        con.Close()
+        Give_Back(line_A_ID, DG_PMT.Item(5, row).Value.ToString, DTP_Entry_Date.Text, "Client PV", T_C_ID.Text, T_Receipt_Number.Text)
     End Sub
 
     Private Sub Frm_Account_Client_Payment_Voucher_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

@@ -77,39 +77,7 @@ Public Class Frm_Accounts_Supplier_Payment
     Private Sub Reverse_Bank_Line(ByVal Row As Integer)
         Dim Line_A_ID As String = DG_PMT.Item(11, Row).Value.ToString
         If Line_A_ID = "0" Or Line_A_ID = "" Then Exit Sub
-        Dim Line_Amount As String = DG_PMT.Item(6, Row).Value.ToString
-
-        sql = " Select Balance from Setup_accounts where ID =@A_ID"
-        cmd = New SqlClient.SqlCommand(sql, con)
-        Add_Parameter("@A_ID", Line_A_ID)
-        adp = New SqlClient.SqlDataAdapter(cmd)
-        Dim dt As DataTable = New DataTable
-        con.Open()
-        adp.Fill(dt)
-        con.Close()
-        Dim Line_Balance_Before As String = dt.Rows(0)(0).ToString
-        Dim Line_Balance_After As String = CDbl(Line_Balance_Before) + CDbl(Line_Amount)
-
-        sql = " Insert Into Bank_History ( Entry_date,Debit,Credit,balance_before,balance_after,Reference,S_ID,R_ID,A_ID) values (@Entry_Date,@Debit,'0',@Balance_Before,@Balance_After,'Supplier PV',@S_ID,@R_ID,@A_ID)"
-        cmd = New SqlClient.SqlCommand(sql, con)
-        Add_Parameter("@Entry_Date", DTP_Entry_Date.Text)
-        Add_Parameter("@Debit", Line_Amount)
-        Add_Parameter("@Balance_Before", Line_Balance_Before)
-        Add_Parameter("@Balance_After", Line_Balance_After)
-        Add_Parameter("@S_ID", T_S_ID.Text)
-        Add_Parameter("@R_ID", T_Receipt_Number.Text)
-        Add_Parameter("@A_ID", Line_A_ID)
-        con.Open()
-        cmd.ExecuteNonQuery()
-        con.Close()
-
-        sql = " Update Setup_accounts set Balance = @Balance where ID =@A_ID"
-        cmd = New SqlClient.SqlCommand(sql, con)
-        Add_Parameter("@Balance", Line_Balance_After)
-        Add_Parameter("@A_ID", Line_A_ID)
-        con.Open()
-        cmd.ExecuteNonQuery()
-        con.Close()
+        Give_Back(Line_A_ID, DG_PMT.Item(6, Row).Value.ToString, DTP_Entry_Date.Text, "Supplier PV", T_S_ID.Text, T_Receipt_Number.Text)
     End Sub
 
     ''' <summary>
