@@ -97,6 +97,16 @@ Public Class Frm_Reports_Gold_Stock_Movement
         Catch
         End Try
     End Sub
+
+    ''' <summary>Sets the six total boxes to zero, as each load starts.</summary>
+    Sub Clear_Totals()
+        T_QTY.Text = "0"
+        T_Qty_B.Text = "0"
+        T_Weight_Gold.Text = "0"
+        T_Weight_Gold_B.Text = "0"
+        T_Qty_Total.Text = "0"
+        T_Weight_Gold_Total.Text = "0"
+    End Sub
     ''' <summary>
     ''' The full report covers gold only. A diamond selection shows a message and loads nothing.
     ''' </summary>
@@ -146,12 +156,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
         DG.Rows(0).Selected = False
         ' The totals restart at zero on each load and are kept as text, and each pass parses them
         ' back with CDbl.
-        T_QTY.Text = "0"
-        T_Qty_B.Text = "0"
-        T_Weight_Gold.Text = "0"
-        T_Weight_Gold_B.Text = "0"
-        T_Qty_Total.Text = "0"
-        T_Weight_Gold_Total.Text = "0"
+        Clear_Totals()
         ' A RowCount of 1 means only the placeholder row is present, so the totals stay at zero.
         If DG.RowCount = 1 Then
             Return
@@ -385,12 +390,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
             DG.Rows(0).Selected = False
             DG.Columns(0).Width = 150
             ' The diamond view resets the boxes to zero and adds nothing to them.
-            T_QTY.Text = "0"
-            T_Qty_B.Text = "0"
-            T_Weight_Gold.Text = "0"
-            T_Weight_Gold_B.Text = "0"
-            T_Qty_Total.Text = "0"
-            T_Weight_Gold_Total.Text = "0"
+            Clear_Totals()
 
 
             If DG.RowCount = 1 Then
@@ -441,12 +441,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
 
 
             Dim i As Integer = 0
-            T_QTY.Text = "0"
-            T_Qty_B.Text = "0"
-            T_Weight_Gold.Text = "0"
-            T_Weight_Gold_B.Text = "0"
-            T_Qty_Total.Text = "0"
-            T_Weight_Gold_Total.Text = "0"
+            Clear_Totals()
             If DG.RowCount = 1 Then
                 Return
             End If
@@ -504,12 +499,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
             DG.Rows(0).Selected = False
             DG.Columns(0).Width = 150
             ' As in the diamond showroom view, the boxes are reset to zero and nothing is added.
-            T_QTY.Text = "0"
-            T_Qty_B.Text = "0"
-            T_Weight_Gold.Text = "0"
-            T_Weight_Gold_B.Text = "0"
-            T_Qty_Total.Text = "0"
-            T_Weight_Gold_Total.Text = "0"
+            Clear_Totals()
 
             Dim i As Integer = 0
             Try
@@ -556,12 +546,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
             DG.Columns(0).Width = 150
 
             Dim i As Integer = 0
-            T_QTY.Text = "0"
-            T_Qty_B.Text = "0"
-            T_Weight_Gold.Text = "0"
-            T_Weight_Gold_B.Text = "0"
-            T_Qty_Total.Text = "0"
-            T_Weight_Gold_Total.Text = "0"
+            Clear_Totals()
             If DG.RowCount = 1 Then
                 Return
             End If
