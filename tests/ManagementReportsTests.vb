@@ -147,10 +147,7 @@ Public Class ManagementReportsTests
         Dim Sold = Now.AddDays(-10)
         Scalar("insert into Order_Main (O_ID,I_ID,O_Date,C_ID,Employee,Delete_Flag) values (1,1,@P0,@P1,'ALI','0')", Sold, Client)
         Scalar("insert into Order_Details (O_ID,Entry_Date,Ref_Number,Description,Price,Qty,Total_Price,Item_Discount,Final_Price,Cost_Price,Cost_Price_Gram,Weight_Gold,Stock_Type,Employee,Delete_Flag) values (1,@P0,'R1','Ring',500,1,500,0,500,2,40,10,'GOLD STOCK','ALI','0')", Sold)
-        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
-        Dim Form = Forms.Frm_Reports_Sales
-        Form.DTP_From.Value = Sold
-        Form.DTP_TO.Value = Sold
+        Dim Form = Sales_Report(Sold, Sold)
         Form.B_Load_Details.PerformClick()
         Form.DG.CurrentCell = Form.DG(0, 0)
         Form.DG.Rows(0).Selected = True
@@ -165,10 +162,7 @@ Public Class ManagementReportsTests
 
     <Fact>
     Public Sub Printing_the_sales_details_of_a_period_without_sales_prints_an_empty_report()
-        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
-        Dim Form = Forms.Frm_Reports_Sales
-        Form.DTP_From.Value = New Date(2001, 1, 1)
-        Form.DTP_TO.Value = New Date(2001, 1, 31)
+        Dim Form = Sales_Report(New Date(2001, 1, 1), New Date(2001, 1, 31))
         Form.B_Load_Details.PerformClick()
         Form.B_Print.PerformClick()
         Assert.True(Forms.Frm_Print_Sales_Report.Visible)
@@ -185,10 +179,7 @@ Public Class ManagementReportsTests
             Scalar("insert into Order_Main (O_ID,I_ID,O_Date,C_ID,Delete_Flag) select @P0,@P0,@P1,ID,'0' from Clients where Name='Category Client'", Order, Sold)
             Scalar("insert into Order_Details (O_ID,Entry_Date,Description,Qty,Final_Price,Weight_Gold,CT_ID,Stock_Type,Employee,Delete_Flag) select @P0,@P1,'Bracelet',1,@P2,@P3,ID,'GOLD STOCK','ALI','0' from Setup_Category where Category='Bracelets'", Order, Sold, {500, 300}(Order - 1), {5, 3}(Order - 1))
         Next
-        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
-        Dim Form = Forms.Frm_Reports_Sales
-        Form.DTP_From.Value = Sold
-        Form.DTP_TO.Value = Sold
+        Dim Form = Sales_Report(Sold, Sold)
         Form.Button2.PerformClick()
         Dim Row = CType(Form.DG.DataSource, DataTable).Rows.Cast(Of DataRow).Single()
         Assert.Equal({"Bracelets", "800", "8"}, {Row("Category"), Row("Price"), Row("Gold")}.Select(Function(Value) Value.ToString()))
@@ -203,10 +194,7 @@ Public Class ManagementReportsTests
         Scalar("insert into Order_Main (O_ID,I_ID,O_Date,C_ID,Delete_Flag) select 41,41,@P0,ID,'0' from Clients where Name='Charm Client'", Sold)
         Scalar("insert into Order_Details (O_ID,Entry_Date,Description,Price,Qty,Total_Price,Item_Discount,Final_Price,Cost_Price,Cost_Price_Gram,Weight_Gold,CT_ID,SC_ID,Stock_Type,Delete_Flag) " &
                "select 41,@P0,'Charm',200,1,200,0,200,1,10,4,SSC.C_ID,SSC.ID,'GOLD STOCK','0' from Setup_Sub_Category SSC where Sub_Category='Charm'", Sold)
-        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
-        Dim Form = Forms.Frm_Reports_Sales
-        Form.DTP_From.Value = Sold
-        Form.DTP_TO.Value = Sold
+        Dim Form = Sales_Report(Sold, Sold)
         Form.RB_Others.Checked = True
         Form.B_Load_Details.PerformClick()
         Assert.Equal("Charm", CType(Form.DG.DataSource, DataTable).Rows.Cast(Of DataRow).Single()("Description"))
@@ -225,10 +213,7 @@ Public Class ManagementReportsTests
         Next
         Scalar("insert into Order_Return (Return_Number,Invoice_Number,Entry_Date,Branch) values (1,51,@P0,'')", Sold)
         Scalar("insert into Order_Return_Details (Return_Number,Invoice_Number,Qty,Final_Price,Total_Cost,OD_ID,Branch,Delete_Flag) select 1,51,1,300,100,ID,'','0' from Order_Details where O_ID=51 and Stock_Type='STOCK'")
-        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
-        Dim Form = Forms.Frm_Reports_Sales
-        Form.DTP_From.Value = Sold
-        Form.DTP_TO.Value = Sold
+        Dim Form = Sales_Report(Sold, Sold)
         Form.Button4.PerformClick()
         Dim Row = CType(Form.DG.DataSource, DataTable).Rows.Cast(Of DataRow).Single()
         Assert.Equal({"500", "0", "200"}, {Row("Gold Sales"), Row("Diamonds Sales"), Row("Other Sales")}.Select(Function(Value) Value.ToString()))
@@ -282,6 +267,14 @@ Public Class ManagementReportsTests
         Assert.True(Forms.Frm_Print_Stock_Gold_Movement_Showroom.Visible)
         Assert.Empty(Printed())
     End Sub
+
+    ''' <summary>The sales report opened from the menu for the days From to To.</summary>
+    Private Shared Function Sales_Report(From As Date, [To] As Date) As Frm_Reports_Sales
+        Forms.Frm_Main.SalesReportToolStripMenuItem.PerformClick()
+        Sales_Report = Forms.Frm_Reports_Sales
+        Sales_Report.DTP_From.Value = From
+        Sales_Report.DTP_TO.Value = [To]
+    End Function
 
     ''' <summary>Z_Stock's rows as the prints read them: ref, description, sub-category, source, quantities, weights and user, each dated today.</summary>
     Private Shared Function Printed() As IEnumerable(Of String)
