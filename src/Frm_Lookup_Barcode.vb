@@ -62,7 +62,7 @@ Public Class Frm_Lookup_Barcode
                     DG.DataSource = t
                     ' Columns are read by position, so the SELECT column order must stay Name,
                     ' Account_balance, Mobile, Address. If no client matches, reading row 0 throws
-                    ' and the empty Catch leaves the form unchanged.
+                    ' and the Catch shows the error.
                     Name = DG.Item(0, 0).Value.ToString
 
                     Balance_Before = DG.Item(1, 0).Value.ToString
@@ -100,7 +100,11 @@ Public Class Frm_Lookup_Barcode
                     T_Barcode1.Clear()
                 End If
             Catch ex As Exception
-
+                ' A failed lookup leaves no earlier client for barcode 2.
+                If con.State = ConnectionState.Open Then con.Close()
+                L_Name.Visible = False
+                T_Barcode2.Enabled = False
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
         End If
     End Sub

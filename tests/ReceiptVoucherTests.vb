@@ -46,6 +46,37 @@ Public Class ReceiptVoucherTests
     End Sub
 
     <Fact>
+    Public Sub A_scanned_client_and_sales_order_open_the_receipt_voucher_and_a_scan_that_finds_nothing_says_so()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Barcode Client',40,'70111222','Beirut','0','0')")
+        Dim Client_ID = Scalar("select ID from Clients where Name='Barcode Client'")
+        Scalar("insert into Order_Main (I_ID,C_ID,Rem_Amount,Paid_Amount) values (77,@ID,500,200)", Client_ID)
+        Sign_In()
+
+        Forms.Frm_Main.ClientReceiptVoucherToolStripMenuItem.PerformClick()
+        Dim Lookup = Forms.Frm_Lookup_Barcode
+        Scan(Lookup.T_Barcode1, "1000" & Client_ID)
+        Assert.Equal("Barcode Client", Lookup.L_Name.Text)
+        ' A client ID with no client is shown, and barcode 2 no longer takes the last client's name.
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Scan(Lookup.T_Barcode1, "1000999")
+            Assert.Single(Box.Texts)
+        End Using
+        Assert.False(Lookup.T_Barcode2.Enabled)
+        Scan(Lookup.T_Barcode1, "1000" & Client_ID)
+        Scan(Lookup.T_Barcode2, "30077")
+
+        Dim Voucher = Forms.Frm_Accounts_Client_Receipt_Voucher
+        Assert.True(Voucher.Visible)
+        Assert.Equal({"Barcode Client", Client_ID, "Remaining = $300"}, {Voucher.T_Client_NAME.Text, Voucher.T_C_ID.Text, Voucher.L_Remaining_Amount.Text})
+    End Sub
+
+    ''' <summary>A barcode read into the box, ended by the Enter the scanner sends.</summary>
+    Private Shared Sub Scan(Box As TextBox, Barcode As String)
+        Box.Text = Barcode
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Box, {New KeyPressEventArgs(ChrW(13))})
+    End Sub
+
+    <Fact>
     Public Sub Amounts_are_written_in_words_with_the_currency_names()
         Dim USD As New Global.SyriLix.CurrencyInfo(Global.SyriLix.CurrencyInfo.Currencies.USD)
         Assert.Equal("Zero US Dollars", New Global.SyriLix.ToWord(0D, USD).ConvertToEnglish())
