@@ -119,6 +119,7 @@ Public Class Frm_Lookup_Barcode
 
     Private Sub T_Barcode2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles T_Barcode2.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
+            Try
             ' Each branch needs both the prefix and the Receiver to match. A valid prefix under a
             ' different Receiver falls through to "Invalid Barcode".
             If T_Barcode2.Text.StartsWith("20000") And Receiver = "Client PV" Then
@@ -426,6 +427,11 @@ Public Class Frm_Lookup_Barcode
                 MsgBox("Invalid Barcode", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
                 T_Barcode2.Clear()
             End If
+            Catch ex As Exception
+                ' A reference with no row, or a failed query, is shown and the connection closed.
+                If con.State = ConnectionState.Open Then con.Close()
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            End Try
 
         End If
 

@@ -63,6 +63,11 @@ Public Class ReceiptVoucherTests
         End Using
         Assert.False(Lookup.T_Barcode2.Enabled)
         Scan(Lookup.T_Barcode1, "1000" & Client_ID)
+        ' An order number with no order is shown too, and the next scan still reads.
+        Using Box As New MessageBoxAnswerer(DialogResult.OK)
+            Scan(Lookup.T_Barcode2, "300999")
+            Assert.Single(Box.Texts)
+        End Using
         Scan(Lookup.T_Barcode2, "30077")
 
         Dim Voucher = Forms.Frm_Accounts_Client_Receipt_Voucher
