@@ -145,17 +145,17 @@ Public Class Frm_Report_Client_Details
             T_Total_Sales.Text = "0"
             T_Total_Costs.Text = "0"
             T_TOTAL_GOLD.Text = "0"
-            ' Int16 overflows past 32,767 rows. That exception, and any value CDbl or CInt cannot
-            ' convert, such as a NULL column read as "", ends the loop at that row through the
-            ' empty Catch. The totals then cover only the rows before it, and later rows are not
-            ' coloured.
+            ' A NULL price, weight or cost counts as 0. Int16 overflows past 32,767 rows. That
+            ' exception, and any other value CDbl or CInt cannot convert, ends the loop at that
+            ' row through the empty Catch. The totals then cover only the rows before it, and
+            ' later rows are not coloured.
             Dim x As Int16 = 0
             Do
                 ' The running totals are kept as text and re-parsed on every row. Column 10 is
                 ' Final_Price, 11 is Weight_Gold and 12 is CostPrice.
-                T_Total_Sales.Text = CDbl(T_Total_Sales.Text) + CDbl(DG.Item(10, x).Value.ToString)
-                T_TOTAL_GOLD.Text = CDbl(T_TOTAL_GOLD.Text) + CDbl(DG.Item(11, x).Value.ToString)
-                T_Total_Costs.Text = CDbl(T_Total_Costs.Text) + CDbl(DG.Item(12, x).Value.ToString)
+                T_Total_Sales.Text = CDbl(T_Total_Sales.Text) + If(IsDBNull(DG.Item(10, x).Value), 0, CDbl(DG.Item(10, x).Value.ToString))
+                T_TOTAL_GOLD.Text = CDbl(T_TOTAL_GOLD.Text) + If(IsDBNull(DG.Item(11, x).Value), 0, CDbl(DG.Item(11, x).Value.ToString))
+                T_Total_Costs.Text = CDbl(T_Total_Costs.Text) + If(IsDBNull(DG.Item(12, x).Value), 0, CDbl(DG.Item(12, x).Value.ToString))
 
                 ' Only return rows have a negative Qty, so this marks them.
                 If CInt(DG.Item(7, x).Value.ToString) < 0 Then

@@ -402,15 +402,15 @@ and Orr.Entry_Date between @From and @To   "
             T_Total_Sales.Text = "0"
             T_Total_Costs.Text = "0"
             T_TOTAL_GOLD.Text = "0"
-            ' i is a Short, so past 32,767 rows the increment overflows. That overflow, a NULL
-            ' cell (an empty string passed to CDbl) or the blank new row's Nothing value all
-            ' throw, and the empty Catch keeps the totals summed so far.
+            ' A NULL price, weight or cost cell counts as 0. i is a Short, so past 32,767 rows
+            ' the increment overflows. That overflow or the blank new row's Nothing value
+            ' throws, and the empty Catch keeps the totals summed so far.
             Dim i As Short = 0
             Do
-                T_Total_Sales.Text = CDbl(T_Total_Sales.Text) + CDbl(DG.Item(11, i).Value.ToString)
-                T_TOTAL_GOLD.Text = CDbl(T_TOTAL_GOLD.Text) + CDbl(DG.Item(12, i).Value.ToString)
+                T_Total_Sales.Text = CDbl(T_Total_Sales.Text) + If(IsDBNull(DG.Item(11, i).Value), 0, CDbl(DG.Item(11, i).Value.ToString))
+                T_TOTAL_GOLD.Text = CDbl(T_TOTAL_GOLD.Text) + If(IsDBNull(DG.Item(12, i).Value), 0, CDbl(DG.Item(12, i).Value.ToString))
 
-                T_Total_Costs.Text = CDbl(T_Total_Costs.Text) + CDbl(DG.Item(13, i).Value.ToString)
+                T_Total_Costs.Text = CDbl(T_Total_Costs.Text) + If(IsDBNull(DG.Item(13, i).Value), 0, CDbl(DG.Item(13, i).Value.ToString))
                 ' A negative Qty marks a return row.
                 If CInt(DG.Item(8, i).Value.ToString) < 0 Then
                     DG.Rows(i).DefaultCellStyle.BackColor = Color.SkyBlue

@@ -243,6 +243,30 @@ Public Class ManagementReportsTests
     End Sub
 
     <Fact>
+    Public Sub A_line_without_a_gold_weight_counts_in_the_client_details_and_sales_totals()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Pearl Client',0,'70333555','Beirut','0','0')")
+        ' A pearl of 300 at a cost of 100, with no gold weight, then a bangle of 500 and 10 g at 2 + 40 a gram.
+        Dim Sold = {Now.AddDays(-16), Now.AddDays(-15)}
+        For Each Order In {0, 1}
+            Scalar("insert into Order_Main (O_ID,I_ID,O_Date,C_ID,Employee,Delete_Flag) select @P0,@P0,@P1,ID,'ALI','0' from Clients where Name='Pearl Client'", 61 + Order, Sold(Order))
+        Next
+        Scalar("insert into Order_Details (O_ID,Entry_Date,Ref_Number,Description,Price,Qty,Total_Price,Item_Discount,Final_Price,Cost_Price,Stock_Type,Employee,Delete_Flag) values (61,@P0,'P1','Pearl',300,1,300,0,300,100,'STOCK','ALI','0')", Sold(0))
+        Scalar("insert into Order_Details (O_ID,Entry_Date,Ref_Number,Description,Price,Qty,Total_Price,Item_Discount,Final_Price,Cost_Price,Cost_Price_Gram,Weight_Gold,Stock_Type,Employee,Delete_Flag) values (62,@P0,'B1','Bangle',500,1,500,0,500,2,40,10,'GOLD STOCK','ALI','0')", Sold(1))
+        Forms.Frm_Main.ClientDetailsToolStripMenuItem.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = "Pearl Client"
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Dim Details = Forms.Frm_Report_Client_Details
+        Details.DTP_From.Value = Sold(0)
+        Details.DTP_TO.Value = Sold(1)
+        Details.B_Load_Details.PerformClick()
+        Assert.Equal({"800.00", "520.00", "10", "280"}, {Details.T_Total_Sales.Text, Details.T_Total_Costs.Text, Details.T_TOTAL_GOLD.Text, Details.T_Total_Revenue.Text})
+
+        Dim Sales = Sales_Report(Sold(0), Sold(1))
+        Sales.B_Load_Details.PerformClick()
+        Assert.Equal({"800.00", "520.00", "10", "280"}, {Sales.T_Total_Sales.Text, Sales.T_Total_Costs.Text, Sales.T_TOTAL_GOLD.Text, Sales.T_Total_Revenue.Text})
+    End Sub
+
+    <Fact>
     Public Sub Gold_stock_movements_totals_are_the_loaded_views_own()
         ' Two rings of 20 g enter the safe; one of 10 g goes on to the showroom.
         Scalar("insert into Stock_Trace (Image_File_Directory,Ref_Number,Description,Category,Sub_Category,Source,Cost_Price_USD,Qty,Weight_Gold,Qty_B,Weight_Gold_B,Last_Modified,Last_Modified_By,Qty_B_Stock,Weight_Gold_B_Stock) values " &
