@@ -723,9 +723,10 @@ and Orr.Entry_Date between @From and @To   "
 
     End Sub
     ''' <summary>
-    ''' Receiver and B_Print visibility stay as the previous loader set them.
+    ''' Receiver stays as the previous loader set it; this view has no print.
     ''' </summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        B_Print.Visible = False
         sql = "select C.Name, o.I_ID as [Invoice#],O.O_Date as [Date],Total,Rem_Amount,Paid_Amount,Counter,Employee    " +
             "from Order_Main O, CLients C where o.C_ID=C.id and " +
 "O.O_Date between @From and @To " + _
@@ -771,6 +772,7 @@ and Orr.Entry_Date between @From and @To   "
     ''' first, so earlier runs leave nothing behind.
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        B_Print.Visible = False
         ' Load Sales Per Month
         ' Fill From Order Main and Order Details
         sql = " Truncate table  Z_Sales_Summary"

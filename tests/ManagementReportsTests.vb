@@ -158,6 +158,15 @@ Public Class ManagementReportsTests
 
         Form.B_Print.PerformClick()
         Assert.Equal("Ring ALI", Scalar("select Description+' '+Employee from Z_Sales"))
+
+        ' The paid/remaining and per-month views have no print, as the category view.
+        For Each Load In {Form.Button3, Form.Button4}
+            Form.B_Load_Details.PerformClick()
+            Load.PerformClick()
+            Form.B_Print.PerformClick()
+            Assert.False(Form.B_Print.Visible)
+        Next
+        Assert.Equal("Ring ALI", Scalar("select Description+' '+Employee from Z_Sales"))
     End Sub
 
     <Fact>
