@@ -196,7 +196,7 @@ Public Class Frm_Operations_Print_Management
             If RB_RV_SAO.Checked = True Then
                 C_ID_BC = "*1000" & Client_ID & "*"
                 ' A sales voucher barcodes the receipt number with 500 and the order id with 300.
-                ' The other two branches build both barcodes from Rf_ID.
+                ' The maintenance branch builds both barcodes from Rf_ID.
                 SO_ID_BC = "*500" & RC_ID & "*"
                 Dim O_ID_BC As String = "*300" & Rf_ID & "*"
                 Dim O_Amount As String = Amount
@@ -227,7 +227,7 @@ Public Class Frm_Operations_Print_Management
 
             ElseIf RB_RV_SPO.Checked = True Then
                 C_ID_BC = "*1000" & Client_ID & "*"
-                SO_ID_BC = "*600" & Rf_ID & "*"
+                SO_ID_BC = "*500" & RC_ID & "*"
                 Dim O_ID_BC As String = "*400" & Rf_ID & "*"
                 Dim O_Amount As String = Amount
 

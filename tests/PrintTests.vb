@@ -71,6 +71,25 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub A_special_order_receipt_printed_from_print_management_carries_its_receipt_and_order_numbers()
+        Scalar("insert into Clients (Title,Name,Account_Balance,Delete_Flag,Block_Client) values ('Mr','Special Payer',0,'0','0')")
+        Dim Client_ID = Scalar("select ID from Clients where Name='Special Payer'")
+        Scalar("insert into Client_Payment_Details (Receipt_Number,I_ID,Entry_Date,Total_Amount,C_ID,Delete_Flag,Source) values (12,34,@P0,150,@P1,'0','Special Order')", Now, Client_ID)
+        Sign_In()
+        Dim Folder = Configuration.ConfigurationManager.AppSettings("Print Output Directory")
+        Dim Before = If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder), {})
+        Forms.Frm_Main.PrintManagementToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Operations_Print_Management
+        Form.RB_RV_SPO.Checked = True
+        Form.B_RV.PerformClick()
+        PaymentVoucherTests.Click(Form.DG_RV, "12")
+
+        Dim Printed = IO.File.ReadAllLines(IO.Directory.GetFiles(Folder).Except(Before).Single())
+        Dim Columns = Printed(2).Split(vbTab(0)), Row = Printed(3).Split(vbTab(0))
+        Assert.Equal({"Special Order - PAID", "*50012*", "*40034*"}, {"Type", "R_ID", "I_ID"}.Select(Function(Column) Row(Array.IndexOf(Columns, Column))))
+    End Sub
+
+    <Fact>
     Public Sub Printers_set_up_on_a_counter_without_printers_are_kept_for_that_counter()
         Forms.Frm_Main.Counter = "2"
         Dim Setup = Forms.Frm_Setup_Configure_Printers
