@@ -767,6 +767,7 @@ Public Class Frm_Operations_Return
 
         'if the this form was loaded for print, no need to insert anything, bring back the invoice printed
         If Receiver = "PRINT" Then
+            Print_Return()
             Skip_Close_Confirmation = 1
             Me.Close()
 
@@ -1028,20 +1029,20 @@ Public Class Frm_Operations_Return
             For Row_2 = 0 To DG_Return_Details.Rows.Count - 2
                 'remove the .00 from the prices for print purposes
                 Dim Line_Price As String
-                Line_Price = DG_Return_Details(1, Row_2).Value.ToString.Replace(".00", "")
+                Line_Price = DG_Return_Details(3, Row_2).Value.ToString.Replace(".00", "")
                 Dim Line_Total As String
-                Line_Total = DG_Return_Details(3, Row_2).Value.ToString.Replace(".00", "")
+                Line_Total = DG_Return_Details(5, Row_2).Value.ToString.Replace(".00", "")
                 Dim Line_Final As String
-                Line_Final = DG_Return_Details(5, Row_2).Value.ToString.Replace(".00", "")
+                Line_Final = DG_Return_Details(7, Row_2).Value.ToString.Replace(".00", "")
 
 
                 sql = "insert into Z_Receipt_Details ( DESCRIPTION,PRICE,Qty,TOTAL_PRICE,ITEM_DISCOUNT ,FINAL_PRICE) values  (@Description,@Price,@Qty,@Total_Price,@Item_Discount,@Final_Price)"
                 cmd = New SqlCommand(sql, con)
-                Add_Parameter("@Description", DG_Return_Details(0, Row_2).Value.ToString)
+                Add_Parameter("@Description", DG_Return_Details(2, Row_2).Value.ToString)
                 Add_Parameter("@Price", Line_Price)
-                Add_Parameter("@Qty", DG_Return_Details(2, Row_2).Value.ToString)
+                Add_Parameter("@Qty", DG_Return_Details(4, Row_2).Value.ToString)
                 Add_Parameter("@Total_Price", Line_Total)
-                Add_Parameter("@Item_Discount", DG_Return_Details(4, Row_2).Value.ToString)
+                Add_Parameter("@Item_Discount", DG_Return_Details(6, Row_2).Value.ToString)
                 Add_Parameter("@Final_Price", Line_Final)
                 con.Open()
                 cmd.ExecuteNonQuery()

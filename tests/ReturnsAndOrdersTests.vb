@@ -50,6 +50,9 @@ Public Class ReturnsAndOrdersTests
         Form.Show()
         Assert.Equal("Ring", Form.DG_Return_Details(2, 0).Value.ToString())
         Assert.Equal("120", Form.T_Total.Text)
+
+        Form.B_Save_Mini_Statement.PerformClick()
+        Assert.Equal("120 Ring 120 1", Scalar("select Total from Z_Receipt") & " " & Scalar("select Description+' '+Final_Price+' '+Qty from Z_Receipt_Details"))
     End Sub
 
     <Fact>
