@@ -68,6 +68,21 @@ Public Class Frm_Setup_Products
 
     Private Sub B_Update_Click(sender As Object, e As EventArgs) Handles B_Update.Click
         Try
+            If T_Products.Text = "" Then
+                MsgBox("Product name is mandatory", MsgBoxStyle.Information, "")
+                Exit Sub
+            End If
+            sql = " select count(ID)FROM Setup_Products where Product=@Product and Product<>@OldProduct "
+            cmd = New SqlCommand(sql, con)
+            cmd.Parameters.AddWithValue("@Product", T_Products.Text)
+            cmd.Parameters.AddWithValue("@OldProduct", DG.Item(1, DG.SelectedRows(0).Index).Value.ToString())
+            con.Open()
+            Dim Existing_Count As Integer = CInt(cmd.ExecuteScalar())
+            con.Close()
+            If Existing_Count > 0 Then
+                MsgBox("Product Already Exists!", MsgBoxStyle.Information, "")
+                Exit Sub
+            End If
             Dim Message, Style, Title, Response
             Message = "Are you sure you want to Update the Type Entry ?"
             Style = vbYesNo + vbCritical + vbDefaultButton2

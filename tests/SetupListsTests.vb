@@ -1,5 +1,5 @@
 ''' <summary>
-''' The setup lists of stone types, expense types and other contacts, each opened from Frm_Main's
+''' The setup lists of stone types, expense types, products and other contacts, each opened from Frm_Main's
 ''' menus against the SQL Server stand-in.
 ''' </summary>
 Public Class SetupListsTests
@@ -45,6 +45,23 @@ Public Class SetupListsTests
             End Using
         Next
         Assert.Equal("Petrol Rent", String.Join(" ", Table("select Expense from Setup_Expense order by Expense").Rows.Cast(Of DataRow).Select(Function(Row) Row(0))))
+    End Sub
+
+    <Fact>
+    Public Sub A_product_is_not_updated_to_an_empty_or_an_existing_name()
+        Scalar("insert into Setup_Products (Product) values ('Ring')")
+        Scalar("insert into Setup_Products (Product) values ('Chain')")
+        Forms.Frm_Main.ProductsToolStripMenuItem.PerformClick()
+        Dim Form = Forms.Frm_Setup_Products
+        For Each Name In {"Ring", "", "Bangle"}
+            Click_Row(Form.DG, 0)
+            Form.T_Products.Text = Name
+            Using Box As New MessageBoxAnswerer(DialogResult.Yes, DialogResult.OK)
+                Form.B_Update.PerformClick()
+                Assert.Contains(If(Name = "", "Product name is mandatory", If(Name = "Ring", "Product Already Exists!", "Are you sure")), Box.Texts.Single())
+            End Using
+        Next
+        Assert.Equal("Bangle Ring", String.Join(" ", Table("select Product from Setup_Products order by Product").Rows.Cast(Of DataRow).Select(Function(Row) Row(0))))
     End Sub
 
     <Fact>
