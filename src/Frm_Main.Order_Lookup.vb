@@ -26,6 +26,9 @@ Partial Public Class Frm_Main
                     ' keep the same eleven column positions as the Product query. The label code
                     ' below depends on that order.
                     sql = "Select 'Finished',C.Name,C.Account_Balance,'Sales Order',Rem_Amount,Delivery_Status,Delivered_To,Delivered_By,Delivered_Time,Delivery_Notes,Paid_Amount  FROM   Order_Main o, Clients C  where C_ID = C.ID and O.I_ID =@ID "
+                Else
+                    MsgBox("Order doesn't exist", vbInformation, "")
+                    Exit Sub
                 End If
 
                 cmd = New SqlCommand(sql, con)
@@ -101,6 +104,8 @@ Partial Public Class Frm_Main
                     ElseIf (T_O_Number.Text.StartsWith("400") Or T_O_Number.Text.StartsWith("600")) And Len(T_O_Number.Text) > 3 Then
                         Order_ID = T_O_Number.Text.Substring(3)
                         sql = "Select S.Name from product_Details pd, Suppliers S where S.ID=pd.S_ID and P_ID= @ID order by pd.id asc"
+                    Else
+                        Exit Try
                     End If
 
                     cmd = New SqlCommand(sql, con)

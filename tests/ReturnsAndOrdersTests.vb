@@ -112,6 +112,11 @@ Public Class ReturnsAndOrdersTests
         Scalar("insert into Order_Main (O_ID,I_ID,C_ID,Total,Delete_Flag,Delivery_Status) values (73,73,@P0,100,'0','Pending')", Client_ID)
         Scalar("insert into Product (Type,Ref_Number,Client_ID,Status,Delete_Flag,Delivery_Status) values ('Special Order','L2',@P0,'Finished','0','Pending')", Client_ID)
         Deliver("30073", "Alice")
+        ' A sales order has no supplier to add to its type.
+        Assert.Equal("Type: Sales Order", Forms.Frm_Main.L_O_Type.Text)
+        ' The number without a known prefix runs no earlier statement, such as the Reports menu's restore of deleted orders.
+        Forms.Frm_Main.MI_Reports.PerformClick()
+        Scalar("update Order_Main set Delete_Flag='1' where O_ID=73")
         Forms.Frm_Main.Button3.PerformClick()
         For Each Number In {"12345", "400" & Scalar("select ID from Product where Ref_Number='L2'")}
             Forms.Frm_Main.T_O_Number.Text = Number
@@ -121,6 +126,7 @@ Public Class ReturnsAndOrdersTests
             End Using
         Next
         Assert.Equal("Client: Lookup Client", Forms.Frm_Main.L_O_Client.Text)
+        Assert.Equal("1", Scalar("select Delete_Flag from Order_Main where O_ID=73"))
     End Sub
 
     <Fact>
