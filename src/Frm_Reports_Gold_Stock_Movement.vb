@@ -26,6 +26,9 @@ Public Class Frm_Reports_Gold_Stock_Movement
     End Sub
     Private Sub CB_S_Category_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CB_S_Category.SelectedIndexChanged
         Try
+            ' A changed category drops both IDs, so a lookup that fails leaves neither stale.
+            C_ID = Nothing
+            SC_ID = Nothing
             sql = " Select ID FROM Setup_Category where Category =@Category and delete_flag ='0'  "
             cmd = New SqlClient.SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Category", CB_S_Category.Text)
@@ -37,8 +40,8 @@ Public Class Frm_Reports_Gold_Stock_Movement
             con.Close()
             DG_DROP.DataSource = dt
             ' DG_DROP is a hidden grid used as a row buffer. If no category matches, row 0 is the
-            ' placeholder and ToString on Nothing throws. The Catch then leaves C_ID and the
-            ' sub-category list as they were, because the Clear below is never reached.
+            ' placeholder and ToString on Nothing throws. The Catch then leaves C_ID Nothing and the
+            ' sub-category list as it was, because the Clear below is never reached.
             C_ID = DG_DROP(0, 0).Value.ToString
 
             CB_S_SubCategory.Items.Clear()
@@ -116,9 +119,9 @@ Public Class Frm_Reports_Gold_Stock_Movement
             Exit Sub
         End If
 
-        ' A ref number takes priority over any category choice. C_ID and SC_ID are Nothing until a
-        ' lookup succeeds, and Nothing <> "" is False in Visual Basic, so with no lookup the
-        ' report covers all categories.
+        ' A ref number takes priority over any category choice. C_ID and SC_ID are Nothing unless
+        ' the lookup of the name shown succeeded, and Nothing <> "" is False in Visual Basic, so
+        ' with no such lookup the report covers all categories.
         Temp = "ALL"
         If T_S_REF_NUMBER.Text <> "" Then
             ' The five parts are joined with UNION ALL, so the column names come from the first
@@ -211,7 +214,7 @@ Public Class Frm_Reports_Gold_Stock_Movement
     End Sub
     Private Sub CB_S_SubCategory_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CB_S_SubCategory.SelectedIndexChanged
         Try
-
+            SC_ID = Nothing
             sql = " Select ID FROM Setup_Sub_Category where C_ID=@C_ID and  Sub_Category =@SubCategory and delete_flag ='0'  "
             cmd = New SqlClient.SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@C_ID", If(C_ID, ""))
@@ -230,11 +233,11 @@ Public Class Frm_Reports_Gold_Stock_Movement
 
     ''' <summary>
     ''' This mirrors SelectedIndexChanged so that a typed name also sets SC_ID. If no sub-category
-    ''' matches, the Catch keeps the previous SC_ID.
+    ''' matches, SC_ID stays Nothing.
     ''' </summary>
     Private Sub CB_S_SubCategory_TextChanged(sender As Object, e As EventArgs) Handles CB_S_SubCategory.TextChanged
         Try
-
+            SC_ID = Nothing
             sql = " Select ID FROM Setup_Sub_Category where C_ID=@C_ID and  Sub_Category =@SubCategory and delete_flag ='0'  "
             cmd = New SqlClient.SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@C_ID", If(C_ID, ""))
@@ -256,6 +259,9 @@ Public Class Frm_Reports_Gold_Stock_Movement
     ''' </summary>
     Private Sub CB_S_Category_TextChanged(sender As Object, e As EventArgs) Handles CB_S_Category.TextChanged
         Try
+            ' A changed category drops both IDs, so a lookup that fails leaves neither stale.
+            C_ID = Nothing
+            SC_ID = Nothing
             sql = " Select ID FROM Setup_Category where Category =@Category and delete_flag ='0'  "
             cmd = New SqlClient.SqlCommand(sql, con)
             cmd.Parameters.AddWithValue("@Category", CB_S_Category.Text)

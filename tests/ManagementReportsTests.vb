@@ -109,6 +109,11 @@ Public Class ManagementReportsTests
         Assert.True(Forms.Frm_Print_Gold_Stock_Movement.Visible)
         Assert.Equal({"GC1 Chain GC1 Gold Chain NEW 2 20 0 0 SUPPORT", "GC1 Chain GC1 Gold Chain TRANSFER 0 0 1 10 MANAGER"}, Printed())
 
+        ' With the category cleared again, the report covers every category.
+        Form.CB_S_Category.Text = ""
+        Form.B_Load_Report.PerformClick()
+        Assert.Contains("GC1", Form.DG.Rows.Cast(Of DataGridViewRow).Select(Function(Row) CStr(Row.Cells(2).Value)))
+
         ' The showroom's movements, with the showroom's stock after each.
         Form.T_S_REF_NUMBER.Text = "GC1"
         Form.Button3.PerformClick()
