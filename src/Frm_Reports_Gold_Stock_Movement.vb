@@ -150,9 +150,12 @@ Public Class Frm_Reports_Gold_Stock_Movement
         adp = New SqlClient.SqlDataAdapter(cmd)
         Dim dt As DataTable = New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
         ' The placeholder row always exists, so Rows(0) is there even for an empty result. This
         ' line only clears the default selection of the first row.
@@ -389,9 +392,12 @@ Public Class Frm_Reports_Gold_Stock_Movement
             adp = New SqlClient.SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable
             con.Open()
-            adp.SelectCommand.ExecuteNonQuery()
-            adp.Fill(dt)
-            con.Close()
+            Try
+                adp.SelectCommand.ExecuteNonQuery()
+                adp.Fill(dt)
+            Finally
+                con.Close()
+            End Try
             DG.DataSource = dt
             DG.Rows(0).Selected = False
             DG.Columns(0).Width = 150
@@ -438,9 +444,12 @@ Public Class Frm_Reports_Gold_Stock_Movement
             adp = New SqlClient.SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable
             con.Open()
-            adp.SelectCommand.ExecuteNonQuery()
-            adp.Fill(dt)
-            con.Close()
+            Try
+                adp.SelectCommand.ExecuteNonQuery()
+                adp.Fill(dt)
+            Finally
+                con.Close()
+            End Try
             DG.DataSource = dt
             DG.Rows(0).Selected = False
             DG.Columns(0).Width = 150
@@ -498,9 +507,12 @@ Public Class Frm_Reports_Gold_Stock_Movement
             adp = New SqlClient.SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable
             con.Open()
-            adp.SelectCommand.ExecuteNonQuery()
-            adp.Fill(dt)
-            con.Close()
+            Try
+                adp.SelectCommand.ExecuteNonQuery()
+                adp.Fill(dt)
+            Finally
+                con.Close()
+            End Try
             DG.DataSource = dt
             DG.Rows(0).Selected = False
             DG.Columns(0).Width = 150
@@ -544,9 +556,12 @@ Public Class Frm_Reports_Gold_Stock_Movement
             adp = New SqlClient.SqlDataAdapter(cmd)
             Dim dt As DataTable = New DataTable
             con.Open()
-            adp.SelectCommand.ExecuteNonQuery()
-            adp.Fill(dt)
-            con.Close()
+            Try
+                adp.SelectCommand.ExecuteNonQuery()
+                adp.Fill(dt)
+            Finally
+                con.Close()
+            End Try
             DG.DataSource = dt
             DG.Rows(0).Selected = False
             DG.Columns(0).Width = 150
@@ -619,9 +634,12 @@ Public Class Frm_Reports_Gold_Stock_Movement
         adp = New SqlClient.SqlDataAdapter(cmd)
         dt = New DataTable
         con.Open()
-        adp.SelectCommand.ExecuteNonQuery()
-        adp.Fill(dt)
-        con.Close()
+        Try
+            adp.SelectCommand.ExecuteNonQuery()
+            adp.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         DG.DataSource = dt
 
     End Sub
