@@ -78,7 +78,7 @@ Public Class ReceiptVoucherTests
     ''' <summary>A barcode read into the box, ended by the Enter the scanner sends.</summary>
     Private Shared Sub Scan(Box As TextBox, Barcode As String)
         Box.Text = Barcode
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Box, {New KeyPressEventArgs(ChrW(13))})
+        Press_Enter(Box)
     End Sub
 
     <Fact>

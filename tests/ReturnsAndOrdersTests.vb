@@ -121,7 +121,7 @@ Public Class ReturnsAndOrdersTests
         For Each Number In {"12345", "400" & Scalar("select ID from Product where Ref_Number='L2'")}
             Forms.Frm_Main.T_O_Number.Text = Number
             Using Box As New MessageBoxAnswerer(DialogResult.OK)
-                GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Frm_Main.T_O_Number, {New KeyPressEventArgs(ChrW(13))})
+                Press_Enter(Forms.Frm_Main.T_O_Number)
                 Assert.Equal(If(Number = "12345", 1, 0), Box.Texts.Count)
             End Using
         Next
@@ -181,7 +181,7 @@ Public Class ReturnsAndOrdersTests
     Private Shared Sub Deliver(Number As String, Delivered_To As String)
         Forms.Frm_Main.Button3.PerformClick()
         Forms.Frm_Main.T_O_Number.Text = Number
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Frm_Main.T_O_Number, {New KeyPressEventArgs(ChrW(13))})
+        Press_Enter(Forms.Frm_Main.T_O_Number)
         Forms.Frm_Main.T_O_D_Delivered_To.Text = Delivered_To
         Using Box As New MessageBoxAnswerer(DialogResult.OK)
             Forms.Frm_Main.B_O_Update.PerformClick()

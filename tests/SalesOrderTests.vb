@@ -147,10 +147,6 @@ Public Class SalesOrderTests
         Form.Button3.PerformClick()
     End Sub
 
-    Private Shared Sub Press_Enter(Box As TextBox)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Box, {New KeyPressEventArgs(ChrW(13))})
-    End Sub
-
     Private Shared Function New_Client(Name As String) As String
         Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Delete_Flag,Block_Client) values ('Mr',@P0,100,'70111222','0','0')", Name)
         Return Scalar("select ID from Clients where Name=@P0", Name)

@@ -169,10 +169,6 @@ Public Class SpecialOrderTests
         GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, Row)})
     End Sub
 
-    Private Shared Sub Press_Enter(Box As TextBox)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Box, {New KeyPressEventArgs(ChrW(13))})
-    End Sub
-
     ''' <summary>
     ''' Answers the form's open-file dialog with a file, as if it were chosen there and Open
     ''' pressed. The dialog's fields are Mono's; its file name box is not typed into, since it

@@ -71,6 +71,11 @@ Friend Module TestData
         End Using
     End Function
 
+    ''' <summary>Presses Enter in the box, as a user or a scanner ends what was typed.</summary>
+    Public Sub Press_Enter(Box As TextBox)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Box, {New KeyPressEventArgs(ChrW(13))})
+    End Sub
+
     ''' <summary>Closes every form and drops every default instance, so the next test starts afresh.</summary>
     Public Sub Close_Forms()
         For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
