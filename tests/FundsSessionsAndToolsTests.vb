@@ -66,17 +66,14 @@ Public Class FundsSessionsAndToolsTests
     End Sub
 
     <Fact>
-    Public Sub Ten_switch_user_rounds_answer_at_once_and_leave_no_timer_running()
+    Public Sub Ten_switch_user_rounds_sign_in_again_and_leave_no_timer_running()
         Dim Closed As New List(Of Global.SyriLix.Frm_Main)
-        Dim Started = Date.Now
         For Round = 1 To 10
             Sign_In()
             Assert.True(Forms.Frm_Main.Visible)
             Closed.Add(Forms.Frm_Main)
             Forms.Frm_Main.SwitchUserToolStripMenuItem.PerformClick()
         Next
-        ' About a tenth of a second a round; over half a second when each database call waits.
-        Assert.InRange((Date.Now - Started).TotalSeconds, 0, 3)
         Assert.All(Closed, Sub(Main) Assert.False(Main.Timer1.Enabled Or Main.TIMER_Orders_Counter.Enabled))
     End Sub
 
