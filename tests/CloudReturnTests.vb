@@ -84,13 +84,6 @@ Public Class CloudReturnTests
         Return Grid.Rows.Cast(Of DataGridViewRow).Where(Function(Row) Not Row.IsNewRow).Select(Function(Row) Row.Cells.Cast(Of DataGridViewCell).Select(Function(Cell) Convert.ToString(Cell.Value)).ToArray()).ToList()
     End Function
 
-    ''' <summary>Clicks the SELECT button of the grid's first row.</summary>
-    Private Shared Sub Click_Row(Grid As DataGridView)
-        Grid.CurrentCell = Grid(0, 0)
-        Grid.Rows(0).Selected = True
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, 0)})
-    End Sub
-
     ''' <summary>Runs SQL against the cloud database, values given as @P0, @P1, ….</summary>
     Private Shared Sub Cloud(sql As String, ParamArray Values As Object())
         Using Connection As New SqlConnection(Configuration.ConfigurationManager.AppSettings.Get("Cloud Connectionstring")), Command As New SqlCommand(sql, Connection)

@@ -45,7 +45,7 @@ Public Class MaintenanceOrderTests
         Form.B_Add.PerformClick()
 
         ' The workshop's costs: 10 USD and 2 g of 18K, worth 1.508 g of 24K.
-        Click(Form.DG_Product_Details)
+        Click_Row(Form.DG_Product_Details)
         Form.Button3.PerformClick()
         Pick("Repair Workshop")
         Form.T_Weight_After.Text = "5.4"
@@ -87,7 +87,7 @@ Public Class MaintenanceOrderTests
         Revoke.T_SO_Reference.Text = P_ID
         Revoke.B_Search.PerformClick()
         Using Box As New MessageBoxAnswerer(DialogResult.OK)
-            Click(Revoke.DG)
+            Click_Row(Revoke.DG)
             Assert.Contains("successfully Revoked", Box.Texts.Single())
         End Using
         Assert.Equal("100", Scalar("select Account_Balance from Clients where ID=@P0", Client_ID))
@@ -122,7 +122,7 @@ Public Class MaintenanceOrderTests
         Form.T_Description.Text = "Polish"
         Form.B_Add.PerformClick()
         ' The line starts with the "0" supplier, which counts as none.
-        Click(Form.DG_Product_Details)
+        Click_Row(Form.DG_Product_Details)
         Form.T_Weight_After.Text = "3"
         Form.T_Supplier_USD.Text = "5"
         Using Box As New MessageBoxAnswerer(DialogResult.OK)
@@ -146,14 +146,14 @@ Public Class MaintenanceOrderTests
 
         ' The smith charges 10 USD and 2 g of 18K (1.508 g of 24K); then the setter takes the
         ' line at 10 USD and 4 g of 18K (3.015 g).
-        Click(Form.DG_Product_Details)
+        Click_Row(Form.DG_Product_Details)
         Form.Button3.PerformClick()
         Pick("Gold Smith")
         Form.T_Weight_After.Text = "4"
         Form.T_Supplier_USD.Text = "10"
         Form.T_Supplier_Gold_18.Text = "2"
         Form.B_Update.PerformClick()
-        Click(Form.DG_Product_Details)
+        Click_Row(Form.DG_Product_Details)
         Form.Button3.PerformClick()
         Pick("Stone Setter")
         Form.T_Supplier_Gold_18.Text = "4"
@@ -177,7 +177,7 @@ Public Class MaintenanceOrderTests
         Form.T_Description.Text = "Clasp"
         Form.B_Add.PerformClick()
         ' The maker charges 10 USD and 2 g of 18K (1.508 g of 24K).
-        Click(Form.DG_Product_Details)
+        Click_Row(Form.DG_Product_Details)
         Form.Button3.PerformClick()
         Pick("Chain Maker")
         Form.T_Weight_After.Text = "2"
@@ -225,13 +225,6 @@ Public Class MaintenanceOrderTests
         Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr',@P0,100,'70111222','Beirut','0','0')", Name)
         Return Scalar("select ID from Clients where Name=@P0", Name)
     End Function
-
-    ''' <summary>Clicks the button of the grid's first row, as a user selects it.</summary>
-    Private Shared Sub Click(Grid As DataGridView)
-        Grid.CurrentCell = Grid(0, 0)
-        Grid.Rows(0).Selected = True
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, 0)})
-    End Sub
 
     Private Shared Function Files(Folder As String) As String()
         IO.Directory.CreateDirectory(Folder)

@@ -154,9 +154,7 @@ Public Class ManagementReportsTests
         Scalar("insert into Order_Details (O_ID,Entry_Date,Ref_Number,Description,Price,Qty,Total_Price,Item_Discount,Final_Price,Cost_Price,Cost_Price_Gram,Weight_Gold,Stock_Type,Employee,Delete_Flag) values (1,@P0,'R1','Ring',500,1,500,0,500,2,40,10,'GOLD STOCK','ALI','0')", Sold)
         Dim Form = Sales_Report(Sold, Sold)
         Form.B_Load_Details.PerformClick()
-        Form.DG.CurrentCell = Form.DG(0, 0)
-        Form.DG.Rows(0).Selected = True
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.DG, {New DataGridViewCellEventArgs(0, 0)})
+        Click_Row(Form.DG)
         Assert.True(Form.P_Option.Visible)
         Form.Button1.PerformClick()
         Assert.Equal({Client, "Detail Client"}, {Forms.Frm_Accounts_Client_Statement.T_Client_ID.Text, Forms.Frm_Accounts_Client_Statement.T_NAME.Text})

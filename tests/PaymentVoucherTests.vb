@@ -384,9 +384,7 @@ Public Class PaymentVoucherTests
     ''' <summary>Clicks the first row of a grid, or the row whose voucher number (column 1) is given.</summary>
     Friend Shared Sub Click(Grid As DataGridView, Optional Number As String = Nothing)
         Dim Row = If(Number Is Nothing, 0, Grid.Rows.Cast(Of DataGridViewRow).Single(Function(R) Convert.ToString(R.Cells(1).Value) = Number).Index)
-        Grid.CurrentCell = Grid(0, Row)
-        Grid.Rows(Row).Selected = True
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, Row)})
+        Click_Row(Grid, Row)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

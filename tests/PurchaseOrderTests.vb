@@ -107,9 +107,7 @@ Public Class PurchaseOrderTests
             Add_Piece(PO, "6", "0", "2", "0", False, "Bangles")
             ' Stock maintenance gave the piece another number, so no stock row has the line's.
             Scalar("update Stock set Ref_Number='B900' where Ref_Number='B101'")
-            PO.DG.CurrentCell = PO.DG(0, 0)
-            PO.DG.Rows(0).Selected = True
-            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(PO.DG, {New DataGridViewCellEventArgs(0, 0)})
+            Click_Row(PO.DG)
             Assert.Equal("Deleted Successfully", Box.Texts.Last())
         End Using
         Assert.Equal("1", Scalar("select Delete_Flag from Purchase_Order_Details where Ref_Number='B101'"))

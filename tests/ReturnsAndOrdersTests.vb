@@ -189,13 +189,6 @@ Public Class ReturnsAndOrdersTests
         End Using
     End Sub
 
-    ''' <summary>Clicks the first row of the grid, selected as a user's click selects it.</summary>
-    Private Shared Sub Click_Row(Grid As DataGridView)
-        Grid.CurrentCell = Grid(0, 0)
-        Grid.Rows(0).Selected = True
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, 0)})
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Close_Forms()
     End Sub

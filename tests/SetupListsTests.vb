@@ -78,13 +78,6 @@ Public Class SetupListsTests
         Assert.Equal("0", Scalar("select Delete_Flag from Other_Contacts where Mobile='70111222'"))
     End Sub
 
-    ''' <summary>Clicks the button cell of a row, selected as a user's click selects it.</summary>
-    Private Shared Sub Click_Row(Grid As DataGridView, Row As Integer)
-        Grid.CurrentCell = Grid(0, Row)
-        Grid.Rows(Row).Selected = True
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, Row)})
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Close_Forms()
     End Sub

@@ -76,6 +76,13 @@ Friend Module TestData
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Box, {New KeyPressEventArgs(ChrW(13))})
     End Sub
 
+    ''' <summary>Clicks the button cell of a grid's row (the first unless given), selected as a user's click selects it.</summary>
+    Public Sub Click_Row(Grid As DataGridView, Optional Row As Integer = 0)
+        Grid.CurrentCell = Grid(0, Row)
+        Grid.Rows(Row).Selected = True
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(0, Row)})
+    End Sub
+
     ''' <summary>Closes every form and drops every default instance, so the next test starts afresh.</summary>
     Public Sub Close_Forms()
         For Each Form In Application.OpenForms.Cast(Of Form)().ToList()
