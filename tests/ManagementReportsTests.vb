@@ -12,13 +12,7 @@ Public Class ManagementReportsTests
 
     <Fact>
     Public Sub The_adjustments_report_shows_who_made_each_adjustment()
-        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Adjusted Client',100,'70777888','Beirut','0','0')")
-        Forms.Frm_Main.AdjustmentNewToolStripMenuItem.PerformClick()
-        Dim Adjustment = Forms.Frm_Operations_Adjustments_New
-        Adjustment.CB_Type.SelectedItem = "Client - USD"
-        Adjustment.B_Load.PerformClick()
-        Forms.Frm_LookUp.T_LookUp.Text = "Adjusted Client"
-        Forms.Frm_LookUp.B_Search.PerformClick()
+        Dim Adjustment = Client_Adjustment("Adjusted Client")
         Adjustment.RB_DR.Checked = True
         Adjustment.T_Amount.Text = "25"
         Adjustment.T_Reason.Text = "Rounding"
@@ -35,13 +29,7 @@ Public Class ManagementReportsTests
 
     <Fact>
     Public Sub An_adjustment_whose_type_changes_after_its_client_needs_its_supplier()
-        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Switched Client',100,'70777999','Beirut','0','0')")
-        Forms.Frm_Main.AdjustmentNewToolStripMenuItem.PerformClick()
-        Dim Adjustment = Forms.Frm_Operations_Adjustments_New
-        Adjustment.CB_Type.SelectedItem = "Client - USD"
-        Adjustment.B_Load.PerformClick()
-        Forms.Frm_LookUp.T_LookUp.Text = "Switched Client"
-        Forms.Frm_LookUp.B_Search.PerformClick()
+        Dim Adjustment = Client_Adjustment("Switched Client")
         Adjustment.CB_Type.SelectedItem = "Supplier - USD"
         Adjustment.RB_DR.Checked = True
         Adjustment.T_Amount.Text = "25"
@@ -55,15 +43,9 @@ Public Class ManagementReportsTests
 
     <Fact>
     Public Sub An_adjustment_takes_its_number_and_bank_balance_as_they_stand_at_save()
-        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr','Late Client',100,'70777555','Beirut','0','0')")
-        Forms.Frm_Main.AdjustmentNewToolStripMenuItem.PerformClick()
-        Dim Adjustment = Forms.Frm_Operations_Adjustments_New
+        Dim Adjustment = Client_Adjustment("Late Client")
         ' Another user saves an adjustment under the number that this form saw when it opened.
         Scalar("insert into Adjustments (A_ID,Adjustment_Type,Debit,Credit,Reason) values (@P0,'Client - USD',5,0,'Other user')", Adjustment.A_ID)
-        Adjustment.CB_Type.SelectedItem = "Client - USD"
-        Adjustment.B_Load.PerformClick()
-        Forms.Frm_LookUp.T_LookUp.Text = "Late Client"
-        Forms.Frm_LookUp.B_Search.PerformClick()
         Adjustment.RB_DR.Checked = True
         Adjustment.T_Amount.Text = "25"
         Adjustment.T_Reason.Text = "Late save"
@@ -317,6 +299,18 @@ Public Class ManagementReportsTests
         Dim Rows = Table("select * from Z_Stock").Rows.Cast(Of DataRow).ToList()
         Assert.All(Rows, Sub(Row) Assert.Equal(Today, CDate(Row("Entry_Date")).Date))
         Return Rows.Select(Function(Row) String.Join(" ", {"Ref_Number", "Description", "Sub_Category", "Source", "Qty", "Weight_Gold", "Qty_B", "Weight_Gold_B", "Employee"}.Select(Function(Column) Row(Column)))).ToList()
+    End Function
+
+    ''' <summary>A new client, and Adjustment New from the menu for it: the type Client - USD, the client looked up.</summary>
+    Private Shared Function Client_Adjustment(Client As String) As Global.SyriLix.Frm_Operations_Adjustments_New
+        Scalar("insert into Clients (Title,Name,Account_Balance,Mobile,Address,Delete_Flag,Block_Client) values ('Mr',@P0,100,'70777888','Beirut','0','0')", Client)
+        Forms.Frm_Main.AdjustmentNewToolStripMenuItem.PerformClick()
+        Dim Adjustment = Forms.Frm_Operations_Adjustments_New
+        Adjustment.CB_Type.SelectedItem = "Client - USD"
+        Adjustment.B_Load.PerformClick()
+        Forms.Frm_LookUp.T_LookUp.Text = Client
+        Forms.Frm_LookUp.B_Search.PerformClick()
+        Return Adjustment
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
